@@ -180,6 +180,26 @@ Public Interface ILorroTix
     Property UploadCompleted() As Boolean
 
     ''' <summary>
+    ''' Whether the client account number is validated with the field device before a transfer
+    ''' </summary>
+    ReadOnly Property VerifyClientCode() As Boolean
+
+    ''' <summary>
+    ''' Whether the field device is told to save its EEPROM after data is sent to it
+    ''' </summary>
+    ReadOnly Property SendSaveEeprom() As Boolean
+
+    ''' <summary>
+    ''' The client account number sent with a Validate or Callback packet
+    ''' </summary>
+    ReadOnly Property ClientAccountNumber() As String
+
+    ''' <summary>
+    ''' The largest number of data bytes in one packet
+    ''' </summary>
+    ReadOnly Property MaximumPacketDataLength() As Integer
+
+    ''' <summary>
     ''' This function is used to refer to any special values which need to be remembered for the product type, such as different 
     ''' baud rates available for direct connect.
     ''' </summary>

@@ -114,6 +114,14 @@ Public Class LorroTix
     End Enum
 
     ''' <summary>
+    ''' Local is the zone type whose bit the V60 layout keeps in the word at &amp;H1F3, which the
+    ''' V60 decoder reads back as a reed switch.
+    ''' </summary>
+    Public Enum ZoneType
+        Local = clsD8_D16.ZoneTypes.RadioReedSwitch
+    End Enum
+
+    ''' <summary>
     ''' Upload and Download share ProgramOptionsData. Every TransmissionTypes member is mapped, so
     ''' only an out-of-range value falls to Size rather than NoDataType.
     ''' </summary>
@@ -252,9 +260,9 @@ Public Class LorroTix
 
     Public Shared Function getProductClass(ByVal PanelType As ProductModels) As ILorroTix
 
-        ' Each call returns a new handler instance. One class serves all the D8 and D16 variants
-        ' and another serves R8, R16 and R8Version2. R8CBus, R16CBus, the medical models and the
-        ' older models return Nothing.
+        ' Each call returns a new handler instance. One class serves all the D8 and D16 variants,
+        ' another serves R8, R16 and R8Version2, and another R8CBus and R16CBus. The medical models
+        ' and the older models return Nothing.
         Select Case PanelType
             Case ProductModels.D8Version4, ProductModels.D16, ProductModels.D8Version5,
                 ProductModels.D16Version5,
@@ -268,6 +276,8 @@ Public Class LorroTix
                 Return New clsD16xCBus
             Case ProductModels.Eco8x
                 Return New clsEco8x
+            Case ProductModels.R8CBus, ProductModels.R16CBus
+                Return New clsR8_R16CBus
             Case Else
                 Return Nothing
         End Select

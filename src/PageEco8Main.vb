@@ -24,11 +24,11 @@ Public Class pageEco8Main
 
     Private Sub CheckChanges()
 
-        With CheckData
+        With CheckData.OptionsChanged
             ' The array needs at least 40 entries. 0-2 are the time fields, 3-7 P60, 8-15 P62,
             ' 16-23 P64 and 24-39 the P61/P63 outputs. P60 E2, E5 and E8 have no slot and are
             ' neither loaded nor saved.
-            Dim blnMemoryOffset() As Boolean = .OptionsChanged
+            Dim blnMemoryOffset() As Boolean = CheckData.OptionsChanged
             If blnMemoryOffset(0) = True Then lblAlarmEntryDelayTime.ForeColor = Color.Red 'P26
             If blnMemoryOffset(1) = True Then lblAlarmExitDelay.ForeColor = Color.Red 'P28
             If blnMemoryOffset(2) = True Then lblAlarmResetTime.ForeColor = Color.Red 'P29

@@ -9,7 +9,6 @@ Partial Friend Class clsD16xCBus
     ''' Eighty 6-byte records; the byte right after them, at offset 480, holds the current-event
     ''' pointer, so the buffer needs at least 481 bytes.
     ''' </summary>
-    Const EVENT_DATA_LENGTH As Integer = (80 * 6)
 
 
     Private Sub DecodeEventsData(ByVal CustomerProductDetails As clsCustomer, ByVal ProductData() As Byte)

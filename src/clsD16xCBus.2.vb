@@ -285,7 +285,7 @@ Partial Friend Class clsD16xCBus
                 ' Changed-item flags are cleared only when program data was actually built. Time
                 ' data never clears them.
                 If bytReturnData IsNot Nothing Then
-                    CheckData.ResetItemsChanged(Database.clsDatabase.SortTypes.C_B_US)
+                    CheckData.ResetItemsChanged(clsD8_D16.ProductOption.NumberOfItems)
                 End If
             Case LorroTix.ProductDataTypes.ProductTime
                 bytReturnData = EncodeTimeData(CustomerProductDetails)

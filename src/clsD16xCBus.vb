@@ -51,14 +51,14 @@ Partial Friend Class clsD16xCBus
     Public Event RequestUpDownload As ILorroTix.RequestUpDownloadEventHandler Implements ILorroTix.RequestUpDownload
 
     '---------------------------------------------------------------------------
-    Private ReadOnly Property VerifyClientCode() As Boolean
+    Private ReadOnly Property VerifyClientCode() As Boolean Implements ILorroTix.VerifyClientCode
         Get
             Return blnVerifyClientCode
         End Get
     End Property
 
     '---------------------------------------------------------------------------
-    Friend ReadOnly Property SendSaveEeprom() As Boolean
+    Friend ReadOnly Property SendSaveEeprom() As Boolean Implements ILorroTix.SendSaveEeprom
         Get
             ' Always True for this product.
             Return True
@@ -66,7 +66,7 @@ Partial Friend Class clsD16xCBus
     End Property
 
     '---------------------------------------------------------------------------
-    Friend ReadOnly Property ClientAccountNumber() As String
+    Friend ReadOnly Property ClientAccountNumber() As String Implements ILorroTix.ClientAccountNumber
         Get
             ' The account number is read from the first dialler account column of this customer's
             ' dialler record.
@@ -75,7 +75,7 @@ Partial Friend Class clsD16xCBus
     End Property
 
     '---------------------------------------------------------------------------
-    Friend ReadOnly Property MaximumPacketDataLength As Integer
+    Friend ReadOnly Property MaximumPacketDataLength As Integer Implements ILorroTix.MaximumPacketDataLength
         Get
             Return MAX_PACKET_DATA_LENGTH
         End Get
@@ -145,7 +145,7 @@ Partial Friend Class clsD16xCBus
     End Function
     '---------------------------------------------------------------------------
     Friend Sub ResetProductOptionsChanged()
-        CheckData.ResetItemsChanged(ProductOptions)
+        CheckData.ResetItemsChanged(clsD8_D16.ProductOption.NumberOfItems)
     End Sub
     Private Sub ILorroTix_ResetProductOptionsChanged() Implements ILorroTix.ResetProductOptionsChanged
         ResetProductOptionsChanged()

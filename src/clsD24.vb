@@ -739,7 +739,7 @@ Friend Class clsD24
     ''' <summary>
     ''' Set in InitiateUpdownload from the chosen link option.
     ''' </summary>
-    Friend ReadOnly Property VerifyClientCode() As Boolean
+    Friend ReadOnly Property VerifyClientCode() As Boolean Implements ILorroTix.VerifyClientCode
         Get
             Return blnVerifyClientCode
         End Get
@@ -748,7 +748,7 @@ Friend Class clsD24
     ''' <summary>
     ''' Always False for this panel.
     ''' </summary>
-    Friend ReadOnly Property SendSaveEeprom() As Boolean
+    Friend ReadOnly Property SendSaveEeprom() As Boolean Implements ILorroTix.SendSaveEeprom
         Get
             Return False
         End Get
@@ -757,13 +757,13 @@ Friend Class clsD24
     ''' <summary>
     ''' The account number is the administrator client code from the dialler table.
     ''' </summary>
-    Friend ReadOnly Property ClientAccountNumber() As String
+    Friend ReadOnly Property ClientAccountNumber() As String Implements ILorroTix.ClientAccountNumber
         Get
             Return LorroTix.getClientAccountNumber(Globals.cCustomer.CustomerID, "tblD24Dialler", "DiallerCodeAdministrator")
         End Get
     End Property
 
-    Friend ReadOnly Property MaximumPacketDataLength() As Integer
+    Friend ReadOnly Property MaximumPacketDataLength() As Integer Implements ILorroTix.MaximumPacketDataLength
         Get
             Return MAX_PACKET_DATA_LENGTH
         End Get
@@ -2162,7 +2162,7 @@ Friend Class clsD24
     ''' AddProductDetailsSQLStatements does. Users, radio, dialler and Contact ID mapping are left
     ''' as they are.
     ''' </summary>
-    Private Sub D24MainPage_RequestDefaultPanelOptions(sender As Object) Handles D24MainPage.RequestDefaultPanelOptions
+    Private Sub D24MainPage_RequestDefaultPanelOptions(sender As Object) Handles D24MainPage.RequestDefaultPanelOptions, D24Pages.RequestDefault
         Dim SQLList As New List(Of String)
         Dim strCustomerNumber As String
         Dim i As Integer

@@ -10,6 +10,8 @@ Partial Friend Class clsD8_D16
     ''' Any code that stores these numbers or indexes by them then reads a different option. The
     ''' list is grouped by field, not by unit. The same setting for consecutive users, zones or
     ''' readers sits in one contiguous run, so one unit's settings are spread across many runs.
+    ''' The aliases that the shared-option routers name equal the member just above them and
+    ''' shift nothing.
     ''' </summary>
     Enum ProductOption As Integer
         ''' <summary>
@@ -85,8 +87,14 @@ Partial Friend Class clsD8_D16
         AccessReader2OutputTimer
         AccessReader3OutputTimer
         AccessReader1RequestToExit
+        AccessDisarmWithAlarmOnly = AccessReader1RequestToExit
+        AccessLowSecurityPushbutton = AccessReader1RequestToExit
         AccessReader2RequestToExit
+        AccessDisarmWithOutputOn = AccessReader2RequestToExit
+        AccessDisarmX2Pushbutton = AccessReader2RequestToExit
         AccessReader3RequestToExit
+        AccessSingleReadPushbutton = AccessReader3RequestToExit
+        AccessAutoDisarmPushbutton = AccessReader3RequestToExit
         ''' <summary>
         ''' AlarmEntryDelayTime1 is 57, the first of the alarm options.
         ''' </summary>
@@ -98,7 +106,11 @@ Partial Friend Class clsD8_D16
         AlarmSupervisoryRate
         AlarmEntryBeeps
         AlarmKeyswitchMonitorDisarm
+        MainOptionsPartialArm = AlarmKeyswitchMonitorDisarm
+        FA50Hz = AlarmKeyswitchMonitorDisarm
         AlarmKeyswitchArmDisarm
+        MainOptionsSensitivity = AlarmKeyswitchArmDisarm
+        LineFaultPanicDetection = AlarmKeyswitchArmDisarm
         AlarmTamperLockout
         AlarmDuressReset
         AlarmAutoExclude
@@ -1878,7 +1890,7 @@ Partial Friend Class clsD8_D16
         Zone16SMSReportRestores
         ''' <summary>
         ''' NumberOfItems is 1688, the count of options before it, because it is last and no member
-        ''' has an explicit value. Looping from 0 to NumberOfItems - 1 visits every option once.
+        ''' but an alias has an explicit value. Looping from 0 to NumberOfItems - 1 visits every option once.
         ''' Anything added after this line is not counted.
         ''' </summary>
         NumberOfItems

@@ -473,9 +473,9 @@ Partial Friend Class clsD8_D16
 
     Public Sub ZonesSharedComponentChanged(ChangedOption As ProductOption, OptionValue As Object) Handles D8Zones.SharedOptionChanged
         Select Case ChangedOption
-            ' The pushbutton access options are forwarded to the access-control page, and the 50Hz
-            ' and line fault options to the main page, so both pages stay in step with the zones
-            ' page.
+            ' The pushbutton (request-to-exit) options are forwarded to the access-control page, and
+            ' the two keyswitch options (FA50Hz, LineFaultPanicDetection) to the main page, so both
+            ' pages stay in step with the zones page.
             Case ProductOption.AccessArmSingleReadPushbutton, ProductOption.AccessLowSecurityPushbutton, ProductOption.AccessDisarmX2Pushbutton, ProductOption.AccessAutoDisarmPushbutton
                 D8AccessControl.ExternalSharedOptionChanged(ChangedOption, OptionValue)
 

@@ -54,26 +54,26 @@ Partial Friend Class clsD8_D16
     Private Event RequestHangUp As ILorroTix.RequestHangupEventHandler Implements ILorroTix.RequestHangup
     Public Event RequestUpDownload As ILorroTix.RequestUpDownloadEventHandler Implements ILorroTix.RequestUpDownload
 
-    Friend ReadOnly Property VerifyClientCode() As Boolean
+    Friend ReadOnly Property VerifyClientCode() As Boolean Implements ILorroTix.VerifyClientCode
         Get
             Return blnVerifyClientCode
         End Get
     End Property
 
-    Friend ReadOnly Property SendSaveEeprom() As Boolean
+    Friend ReadOnly Property SendSaveEeprom() As Boolean Implements ILorroTix.SendSaveEeprom
         Get
             ' This is always True, so an EEPROM save is requested for every version.
             Return True
         End Get
     End Property
 
-    Friend ReadOnly Property ClientAccountNumber() As String
+    Friend ReadOnly Property ClientAccountNumber() As String Implements ILorroTix.ClientAccountNumber
         Get
             Return LorroTix.getClientAccountNumber(cCustomer.CustomerID, "tblD8_D16Dialler", "DiallerAccountNumber1")
         End Get
     End Property
 
-    Friend ReadOnly Property MaximumPacketDataLength() As Integer
+    Friend ReadOnly Property MaximumPacketDataLength() As Integer Implements ILorroTix.MaximumPacketDataLength
         Get
             ' Version 80 and later use a smaller packet size (60) than versions 50 to 79 (124).
             ' The thresholds must be tested from the highest version down.

@@ -5,7 +5,6 @@ Partial Friend Class clsEco8x
     ''' 80 event records of 6 bytes each; the byte at this offset is the index of the record stored
     ''' as EventNumber 1.
     ''' </summary>
-    Private Const EVENT_DATA_LENGTH_V1 As Integer = 480
 
 #Region "Decode"
 
@@ -537,6 +536,7 @@ Partial Friend Class clsEco8x
         WiredZone
         RadioPIR
         RadioReedSwitch
+        notDefined = 0
 
     End Enum
 

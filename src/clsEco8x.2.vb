@@ -75,7 +75,7 @@ Partial Friend Class clsEco8x
 		Next 
 	End Sub
 	
-	Private Sub RequestDefaultP97E(ByVal sender As Object) Handles Eco8MainPage.RequestFactoryDefaultP97E
+	Private Sub RequestDefaultP97E(ByVal sender As Object) Handles Eco8MainPage.RequestFactoryDefaultP97E, Eco8Pages.RequestDefault
 		' Pending user edits are saved first so the refresh keeps them, while the area reset that
 		' follows overrides their area settings.
 		If Eco8Users IsNot Nothing Then Eco8Users.SaveFormData()

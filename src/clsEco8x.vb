@@ -36,18 +36,18 @@ Partial Friend Class clsEco8x
     Const DATABASE_VERSION_LSB As Integer = 1
 
 
-    Friend ReadOnly Property SendSaveEeprom() As Boolean
+    Friend ReadOnly Property SendSaveEeprom() As Boolean Implements ILorroTix.SendSaveEeprom
         Get
             ' Eco8x always reports False, so callers never send a save-EEPROM step for this panel.
             Return False
         End Get
     End Property
-    Friend ReadOnly Property ClientAccountNumber() As String
+    Friend ReadOnly Property ClientAccountNumber() As String Implements ILorroTix.ClientAccountNumber
         Get
             Return getClientAccountNumber(cCustomer.CustomerID, "tblEco8Dialler", "DiallerClientAccountNumber")
         End Get
     End Property
-    Friend ReadOnly Property MaximumPacketDataLength() As Integer
+    Friend ReadOnly Property MaximumPacketDataLength() As Integer Implements ILorroTix.MaximumPacketDataLength
         Get
             Return MAX_PACKET_DATA_LENGTH_V1
         End Get
@@ -95,7 +95,7 @@ Partial Friend Class clsEco8x
             blnUploadCompleted = Value
         End Set
     End Property
-    Private ReadOnly Property VerifyClientCode() As Boolean
+    Private ReadOnly Property VerifyClientCode() As Boolean Implements ILorroTix.VerifyClientCode
         Get
             Return blnVerifyClientCode
         End Get

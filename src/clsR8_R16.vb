@@ -351,27 +351,27 @@ Implements ILorroTix
 
 #Region "Class Properties"
 
-    Friend ReadOnly Property VerifyClientCode() As Boolean
+    Friend ReadOnly Property VerifyClientCode() As Boolean Implements ILorroTix.VerifyClientCode
         Get
             VerifyClientCode = blnVerifyClientCode
         End Get
     End Property
 
-    Friend ReadOnly Property SendSaveEeprom() As Boolean
+    Friend ReadOnly Property SendSaveEeprom() As Boolean Implements ILorroTix.SendSaveEeprom
         Get
             ' This is always False for these panels.
             SendSaveEeprom = False
         End Get
     End Property
 
-    Friend ReadOnly Property ClientAccountNumber() As String
+    Friend ReadOnly Property ClientAccountNumber() As String Implements ILorroTix.ClientAccountNumber
         Get
             ' Reads DiallerClientAccountNumber of the current customer from tblR8_R16Dialler.
             ClientAccountNumber = getClientAccountNumber(cCustomer.CustomerID, "tblR8_R16Dialler", "DiallerClientAccountNumber")
         End Get
     End Property
 
-    Friend ReadOnly Property MaximumPacketDataLength() As Integer
+    Friend ReadOnly Property MaximumPacketDataLength() As Integer Implements ILorroTix.MaximumPacketDataLength
         Get
             MaximumPacketDataLength = MAX_PACKET_DATA_LENGTH
         End Get
@@ -921,7 +921,7 @@ Implements ILorroTix
     ''' Resets the panel options to defaults by recreating the rows, then reloads every open page
     ''' from the database.
     ''' </summary>
-    Private Sub RequestFactoryDefaultPanelOptions(ByVal sender As Object) Handles R8MainPage.RequestFactoryDefaultPanelOptions
+    Private Sub RequestFactoryDefaultPanelOptions(ByVal sender As Object) Handles R8MainPage.RequestFactoryDefaultPanelOptions, R8Pages.RequestDefault
         ' The delete must come before the add. Otherwise the inserts would add a second set of
         ' rows for the same customer.
         Call DeleteProductDetails(cCustomer)

@@ -16,6 +16,13 @@ Friend Class clsR8_R16CBus
 
 #Region "Enumerations"
 
+    ''' <summary>The zone's entry delay type, as the zones page stores it in ZoneEntryDelayType.</summary>
+    Friend Enum ZoneEntryDelayTypes As Byte
+        InstantNoExitDelay = 0
+        EntryDelay1 = 1
+        EntryDelay2 = 2
+    End Enum
+
     Public Enum R8CBusPage
         Main
         Zones
@@ -52,7 +59,7 @@ Friend Class clsR8_R16CBus
     Private Event RequestHangUp As ILorroTix.RequestHangupEventHandler Implements ILorroTix.RequestHangup
     Public Event RequestUpDownload As ILorroTix.RequestUpDownloadEventHandler Implements ILorroTix.RequestUpDownload
 
-    Friend ReadOnly Property VerifyClientCode() As Boolean
+    Friend ReadOnly Property VerifyClientCode() As Boolean Implements ILorroTix.VerifyClientCode
         Get
             Return blnVerifyClientCode
         End Get
@@ -61,20 +68,20 @@ Friend Class clsR8_R16CBus
     ''' <summary>
     ''' Always False.
     ''' </summary>
-    Friend ReadOnly Property SendSaveEeprom() As Boolean
+    Friend ReadOnly Property SendSaveEeprom() As Boolean Implements ILorroTix.SendSaveEeprom
         Get
             Return False
         End Get
     End Property
 
-    Friend ReadOnly Property ClientAccountNumber() As String
+    Friend ReadOnly Property ClientAccountNumber() As String Implements ILorroTix.ClientAccountNumber
         Get
             ' Read from DiallerClientAccountNumber in tblR8_R16Dialler for the current customer.
             Return LorroTix.getClientAccountNumber(Globals.cCustomer.CustomerID, "tblR8_R16Dialler", "DiallerClientAccountNumber")
         End Get
     End Property
 
-    Friend ReadOnly Property MaximumPacketDataLength() As Integer
+    Friend ReadOnly Property MaximumPacketDataLength() As Integer Implements ILorroTix.MaximumPacketDataLength
         Get
             Return MAX_PACKET_DATA_LENGTH
         End Get
@@ -503,7 +510,7 @@ Friend Class clsR8_R16CBus
     ''' Delete must come before Add because Add inserts new rows for the same CustomerID. The
     ''' results of both are ignored before the pages are refreshed.
     ''' </summary>
-    Private Sub RequestFactoryDefaultPanelOptions(ByVal sender As Object) Handles R8MainPage.RequestFactoryDefaultPanelOptions
+    Private Sub RequestFactoryDefaultPanelOptions(ByVal sender As Object) Handles R8MainPage.RequestFactoryDefaultPanelOptions, R8Pages.RequestDefault
         Me.DeleteProductDetails(Globals.cCustomer)
         Me.AddProductDetails(Globals.cCustomer)
         Me.RefreshFormData()

@@ -78,7 +78,7 @@ Public Class clsSQLEncoder
 		Return FieldName & " = '" & Replace(CheckData.CheckString(DataConversion.getPhoneNoOrIPAddressString(bytProductData, Address, Length), dbRow.Item(FieldName).ToString, ProductOption), "'", "''") & "', "
 	End Function
 
-	Public Function getBigIndianValue16(ByVal DataArray() As Byte, ByVal MSBAddress As Integer) As Integer
+	Public Shared Function getBigIndianValue16(ByVal DataArray() As Byte, ByVal MSBAddress As Integer) As Integer
 		' Reads a big-endian 16-bit value, so both MSBAddress and MSBAddress + 1 must be in range.
 		' For example, &H01 and &H02 give 258.
 		Return DataArray(MSBAddress) * 256 + DataArray(MSBAddress + 1)

@@ -279,7 +279,7 @@ Public Class frmMain
     End Sub
 
     Private Sub mnuHelpAbout_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuHelpAbout.Click
-        Dim frmAbtBox As New frmAbout
+        Dim frmAbtBox As New frmAboutLorsalix
 
         frmAbtBox.ShowDialog(Me)
         frmAbtBox.Dispose()

@@ -51,7 +51,7 @@ Public Class pageD8_D16Main
     Private Sub CheckChanges()
 
         'If there is a change, change the colour of that item
-        With CheckData.OptionsChanged
+        With CType(CheckData.OptionsChanged, IList(Of Boolean))
             ' The delay and reset labels are coloured rather than the text boxes.
             If .Item(57) Then lblAlarmEntryDelayTime1.ForeColor = Drawing.Color.Red
             If .Item(58) Then lblAlarmEntryDelayTime2.ForeColor = Drawing.Color.Red

@@ -69,7 +69,7 @@ Partial Public Class pageD8_D16MainOptions
     ''' As with the factory default event, raising this with no subscriber is a silent no-op.
     ''' Handlers run on the raising thread, before RaiseEvent returns.
     ''' </summary>
-    Public Event SharedOptionChanged As SharedOptionChangedEventHandler
+    Friend Event SharedOptionChanged As SharedOptionChangedEventHandler
 
     ''' <summary>
     ''' Every WithEvents control in this class stays Nothing until InitializeComponent creates it.
