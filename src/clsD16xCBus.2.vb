@@ -178,7 +178,7 @@ Partial Friend Class clsD16xCBus
         Next
     End Sub
 
-    Private Sub RequestDefaultP97E(ByVal sender As Object) Handles D16MainPage.RequestFactoryDefaultP97E
+    Private Sub RequestDefaultP97E(ByVal sender As Object) Handles D16MainPage.RequestFactoryDefaultP97E, D16Pages.RequestDefault
         ' Pending user edits are saved first because the default below updates the same user rows.
         ' The refresh then shows the new values.
         If (D16Users IsNot Nothing) Then

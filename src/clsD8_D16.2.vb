@@ -448,7 +448,7 @@ Partial Friend Class clsD8_D16
     ''' Saves the users page first so that names and codes edited on screen reach the database. The
     ''' default keeps the user rows and only rewrites their area and arm-only flags.
     ''' </summary>
-    Private Sub RequestDefaultP97E(sender As Object) Handles D8MainPage.RequestFactoryDefaultP97E
+    Private Sub RequestDefaultP97E(sender As Object) Handles D8MainPage.RequestFactoryDefaultP97E, D8Pages.RequestDefault
         If Not (D8Users Is Nothing) Then D8Users.SaveFormData()
 
         DefaultP97E(cCustomer)

@@ -175,13 +175,9 @@ Namespace Global.System.Data.OleDb
             End Set
         End Property
 
-        ''' <summary>
-        ''' "?" markers are bound by position, as under Jet: SQLite binds unnamed markers to the
-        ''' parameters in the order they were added, whatever their names.
-        ''' </summary>
-        Public Shadows ReadOnly Property Parameters As Global.Mono.Data.Sqlite.SqliteParameterCollection
+        Public Shadows ReadOnly Property Parameters As OleDbParameterCollection
             Get
-                Return Sqlite.Parameters
+                Return New OleDbParameterCollection(Sqlite.Parameters)
             End Get
         End Property
 
@@ -202,6 +198,7 @@ Namespace Global.System.Data.OleDb
         Protected Overrides Function CreateDbParameter() As Common.DbParameter
             Return Sqlite.CreateParameter()
         End Function
+
 
         Public Overrides Function ExecuteNonQuery() As Integer
             Try
@@ -252,6 +249,27 @@ Namespace Global.System.Data.OleDb
             Next
             Return String.Concat(Parts)
         End Function
+    End Class
+
+    ''' <summary>
+    ''' Jet binds "?" markers by position, and the program names its parameters "?" or alike. SQLite's
+    ''' collection replaces a parameter of the same name, so the parameters are added unnamed and
+    ''' SQLite binds them in the order they were added.
+    ''' </summary>
+    Public Class OleDbParameterCollection
+        Private ReadOnly Sqlite As Global.Mono.Data.Sqlite.SqliteParameterCollection
+
+        Friend Sub New(Parameters As Global.Mono.Data.Sqlite.SqliteParameterCollection)
+            Sqlite = Parameters
+        End Sub
+
+        Public Function AddWithValue(parameterName As String, value As Object) As Global.Mono.Data.Sqlite.SqliteParameter
+            Return Sqlite.AddWithValue(Nothing, value)
+        End Function
+
+        Public Sub Clear()
+            Sqlite.Clear()
+        End Sub
     End Class
 
     Public Class OleDbDataReader
