@@ -14,12 +14,18 @@ Public Class CommonApplicationData
     ''' Starts as Nothing. Nothing = String.Empty is True in VB, so the first use builds the path.
     ''' </summary>
     Private Shared strApplicationDataDirectory As String
+    ''' <summary>
+    ''' Access control lists are Windows's; elsewhere (Mono on Linux) the folder and files keep the
+    ''' permissions they are created with.
+    ''' </summary>
+    Private Shared ReadOnly HasAccessControl As Boolean = (Environment.OSVersion.Platform = PlatformID.Win32NT)
 
     ''' <summary>
     ''' Does nothing if the file is missing. Otherwise it adds the Users rule without looking at
     ''' existing rules.
     ''' </summary>
     Public Shared Sub GrantAccessToAllUsers(ByVal FileName As String)
+        If Not HasAccessControl Then Return
 
         ' Sets a discretionary ACL that allows full control for all users.
         ' This method is used to create an ACL that allows full access to the file.
@@ -124,6 +130,7 @@ Public Class CommonApplicationData
     Private Shared Sub CreateFolder()
         If Not System.IO.Directory.Exists(strApplicationDataDirectory) Then
             Dim di As DirectoryInfo = System.IO.Directory.CreateDirectory(strApplicationDataDirectory)
+            If Not HasAccessControl Then Return
 
             Dim builtinUsersSid As New SecurityIdentifier(WellKnownSidType.BuiltinUsersSid, Nothing)
 
@@ -165,7 +172,7 @@ Public Class CommonApplicationData
 
 		If Not System.IO.Directory.Exists(strApplicationDataDirectory) Then
 			Call CreateFolder()
-		Else
+		ElseIf HasAccessControl Then
 
 			Dim builtinUsersSid As New SecurityIdentifier(WellKnownSidType.BuiltinUsersSid, Nothing)
 
