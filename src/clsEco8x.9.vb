@@ -294,11 +294,11 @@ Partial Class clsEco8x
                 strSQL = strSQL & "DiallerEnableRemoteUDload = " & CheckData.CheckBoolean((bytPanelData(LATEST_VERSION) And 1) <> 0, CBool(drRow("DiallerEnableRemoteUDload")), 99).ToString() & ", "
                 strSQL = strSQL & "DiallerEnableRemoteEventReporting = " & CheckData.CheckBoolean((bytPanelData(LATEST_VERSION) And 64) <> 0, CBool(drRow("DiallerEnableRemoteEventReporting")), 100).ToString() & ", "
                 strSQL = strSQL & "DiallerEnableRemoteCallBack = " & CheckData.CheckBoolean((bytPanelData(LATEST_VERSION) And 128) <> 0, CBool(drRow("DiallerEnableRemoteCallBack")), 101).ToString() & ", "
-                ' Each phone number's digit count sits two bytes before its digits: 90 for primary
-                ' digits at 92, 106 for secondary at 108, and 138 for call back at 140.
-                strSQL = strSQL & "DiallerPrimaryPhoneNo = '" & CheckData.CheckString(DataConversion.getPhoneNoString(bytPanelData, 92, bytPanelData(90)), CStr(drRow("DiallerPrimaryPhoneNo")), 60) & "', "
-                strSQL = strSQL & "DiallerSecondaryPhoneNo = '" & CheckData.CheckString(DataConversion.getPhoneNoString(bytPanelData, 108, bytPanelData(106)), CStr(drRow("DiallerSecondaryPhoneNo")), 61) & "', "
-                strSQL = strSQL & "DiallerCallBackPhoneNo = '" & CheckData.CheckString(DataConversion.getPhoneNoString(bytPanelData, 140, bytPanelData(138)), CStr(drRow("DiallerCallBackPhoneNo")), 62) & "', "
+                ' Each phone number's digit count sits just before its digits: 91 for primary
+                ' digits at 92, 107 for secondary at 108, and 139 for call back at 140.
+                strSQL = strSQL & "DiallerPrimaryPhoneNo = '" & CheckData.CheckString(DataConversion.getPhoneNoString(bytPanelData, 92, bytPanelData(91)), CStr(drRow("DiallerPrimaryPhoneNo")), 60) & "', "
+                strSQL = strSQL & "DiallerSecondaryPhoneNo = '" & CheckData.CheckString(DataConversion.getPhoneNoString(bytPanelData, 108, bytPanelData(107)), CStr(drRow("DiallerSecondaryPhoneNo")), 61) & "', "
+                strSQL = strSQL & "DiallerCallBackPhoneNo = '" & CheckData.CheckString(DataConversion.getPhoneNoString(bytPanelData, 140, bytPanelData(139)), CStr(drRow("DiallerCallBackPhoneNo")), 62) & "', "
                 ' The account number is 4 hex characters read from the two bytes at 155 and 156.
                 strSQL = strSQL & "DiallerClientAccountNumber = '" & CheckData.CheckString(DataConversion.getHexString(bytPanelData, 155, 4), CStr(drRow("DiallerClientAccountNumber")), 63) & "', "
                 strSQL = strSQL & "DiallerMiscAlarmRadioTamper = " & CheckData.CheckBoolean((bytPanelData(159) And 1) <> 0, CBool(drRow("DiallerMiscAlarmRadioTamper")), 78).ToString() & ", "
