@@ -1132,8 +1132,9 @@ Implements ILorroTix
                     If intUser <= 15 Then
                         ' User types take one byte each, at 139 to 153 for users 1 to 15.
                         bytPanelData(139 + intUser - 1) = CByte(thisRow.Item("UserType"))
-                        ' User operations use a stride of 2, so user 15 lands at 319 + 28 = 347.
-                        bytPanelData(319 + (intUser - 1) * 2) = CByte(thisRow.Item("UserOperation"))
+                        ' User operations take one byte each, at 319 to 333, just before the entry
+                        ' delay time at 334.
+                        bytPanelData(319 + intUser - 1) = CByte(thisRow.Item("UserOperation"))
                     End If
                 Next intUser
                 ' Spare
@@ -1648,7 +1649,7 @@ Implements ILorroTix
                         ' being declared consecutively in the enum. The same holds for every
                         ' per-user and per-zone group used below.
                         strSQL &= "UserType = " & CheckByte(bytUserType, CByte(thisRow.Item("UserType")), ProductOption.User1Type + intItem - 1).ToString() & ", "
-                        strSQL &= "UserOperation = " & CheckByte(bytPanelData(319 + (intItem - 1) * 2), CByte(thisRow.Item("UserOperation")), ProductOption.User1Operation + intItem - 1).ToString() & ", "
+                        strSQL &= "UserOperation = " & CheckByte(bytPanelData(319 + intItem - 1), CByte(thisRow.Item("UserOperation")), ProductOption.User1Operation + intItem - 1).ToString() & ", "
                     Else
                         ' User 16 has no type byte and is always treated as FE.
                         bytUserType = &HFEUS

@@ -949,9 +949,9 @@ Friend Class clsR8_R16CBus
 
                     If UserNumber <= 15 Then
                         ' User n's operations are in byte 358 + (n - 1) \ 2, two users per byte,
-                        ' so user 15 is in 365.
+                        ' so user 15 is in 365: odd users in the low nibble, even users in the high.
                         bytUserOperations = bytPanelData(358 + (UserNumber - 1) \ 2)
-                        If UserNumber Mod 2 = 0 Then
+                        If UserNumber Mod 2 = 1 Then
                             bytUserOperations = CType(bytUserOperations And &HFS, Byte)
                         Else
                             bytUserOperations = CType(bytUserOperations \ 16, Byte)

@@ -468,14 +468,15 @@ Public Class pageR8_R16CBus
         blnOptionsChanged = CheckData.OptionsChanged
 
         'Update Option Changes
-        If blnOptionsChanged(449) = True Then chkCBusEnable.ForeColor = Color.Red
-        ' Output n maps to flag 449 + n, so outputs 1 to 16 use flags 450 to 465. Flag 449 is the
-        ' enable option, and 466 and 467 are the two ARM addresses.
+        If blnOptionsChanged(25) = True Then chkCBusEnable.ForeColor = Color.Red
+        ' The flags are clsR8_R16.ProductOption's, as the C-Bus decoder sets them: output n maps
+        ' to flag 25 + n, so outputs 1 to 16 use flags 26 to 41. Flag 25 is the enable option,
+        ' and 42 and 43 are the two ARM addresses.
         For intLoop = 1 To NumberOfOptions
-            If blnOptionsChanged(449 + intLoop) Then lblOption(intLoop).ForeColor = Color.Red
+            If blnOptionsChanged(25 + intLoop) Then lblOption(intLoop).ForeColor = Color.Red
         Next intLoop
-        If blnOptionsChanged(465 + 1) Then lblCBusARMApplicationAddress.ForeColor = Color.Red
-        If blnOptionsChanged(465 + 2) Then lblCBusARMArea1GroupAddress.ForeColor = Color.Red
+        If blnOptionsChanged(41 + 1) Then lblCBusARMApplicationAddress.ForeColor = Color.Red
+        If blnOptionsChanged(41 + 2) Then lblCBusARMArea1GroupAddress.ForeColor = Color.Red
 
     End Sub
 
