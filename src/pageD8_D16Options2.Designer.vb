@@ -1,3 +1,4 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class pageD8_D16Options2
     Inherits System.Windows.Forms.UserControl
 
