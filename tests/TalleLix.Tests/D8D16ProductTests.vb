@@ -22,14 +22,14 @@ Public Class D8D16ProductTests
         TestData.UseFreshDatabase()
         Dim customer As clsCustomer = TestData.AddClient("Memory map", Model, Version)
         Dim product As ILorroTix = LorroTix.getProductClass(Model)
-        Execute("UPDATE tblD8_D16 SET AlarmSupervisoryTime = ? WHERE CustomerID = ?", 123, customer.CustomerID)
+        TestData.Execute("UPDATE tblD8_D16 SET AlarmSupervisoryTime = ? WHERE CustomerID = ?", 123, customer.CustomerID)
 
         Dim memory() As Byte = Nothing
-        AssertNoMessages(Sub() memory = CType(product.getProductData(customer, LorroTix.ProductDataTypes.ProgramOptionsData), Byte()))
+        Assert.Empty(TestData.CloseDialogs(Sub() memory = CType(product.getProductData(customer, LorroTix.ProductDataTypes.ProgramOptionsData), Byte())))
         Assert.Equal(CByte(123), memory(Address))
 
-        Execute("UPDATE tblD8_D16 SET AlarmSupervisoryTime = ? WHERE CustomerID = ?", 0, customer.CustomerID)
-        AssertNoMessages(Sub() product.UpdateProductData(customer, LorroTix.ProductDataTypes.ProgramOptionsData, memory))
+        TestData.Execute("UPDATE tblD8_D16 SET AlarmSupervisoryTime = ? WHERE CustomerID = ?", 0, customer.CustomerID)
+        Assert.Empty(TestData.CloseDialogs(Sub() product.UpdateProductData(customer, LorroTix.ProductDataTypes.ProgramOptionsData, memory)))
         Assert.Equal(123L, CLng(TestData.Query("SELECT AlarmSupervisoryTime FROM tblD8_D16 WHERE CustomerID = ?", customer.CustomerID).Rows(0)(0)))
         Assert.True(CheckData.OptionsChanged(clsD8_D16.ProductOption.AlarmSupervisoryTime))
     End Sub
@@ -39,15 +39,15 @@ Public Class D8D16ProductTests
         TestData.UseFreshDatabase()
         Dim customer As clsCustomer = TestData.AddClient("Default", LorroTix.ProductModels.D16, 80)
         Dim id As Integer = customer.CustomerID
-        Execute("UPDATE tblD8_D16 SET AlarmSupervisoryTime = ? WHERE CustomerID = ?", 123, id)
-        Execute("UPDATE tblD8_D16Zones SET ZoneIdCode = ? WHERE CustomerID = ? AND ZoneNumber = ?", "9999", id, 16)
-        Execute("UPDATE tblD8_D16Users SET UserName = ?, UserCode = ?, UserArea1 = ?, UserArea2 = ?, UserArmOnly = ? WHERE CustomerID = ? AND UserNumber IN (?, ?)",
+        TestData.Execute("UPDATE tblD8_D16 SET AlarmSupervisoryTime = ? WHERE CustomerID = ?", 123, id)
+        TestData.Execute("UPDATE tblD8_D16Zones SET ZoneIdCode = ? WHERE CustomerID = ? AND ZoneNumber = ?", "9999", id, 16)
+        TestData.Execute("UPDATE tblD8_D16Users SET UserName = ?, UserCode = ?, UserArea1 = ?, UserArea2 = ?, UserArmOnly = ? WHERE CustomerID = ? AND UserNumber IN (?, ?)",
                 "Ann", "4321", False, True, True, id, 56, 99)
-        Execute("UPDATE tblD8_D16Events SET EventData = ? WHERE CustomerID = ? AND EventNumber = ?", 7, id, 3)
-        Execute("UPDATE tblD8_D16RealTimeClock SET RTCHour = ? WHERE CustomerID = ?", 5, id)
-        Execute("UPDATE tblD8_D16PanelStatus SET Arming = ? WHERE CustomerID = ?", 9, id)
+        TestData.Execute("UPDATE tblD8_D16Events SET EventData = ? WHERE CustomerID = ? AND EventNumber = ?", 7, id, 3)
+        TestData.Execute("UPDATE tblD8_D16RealTimeClock SET RTCHour = ? WHERE CustomerID = ?", 5, id)
+        TestData.Execute("UPDATE tblD8_D16PanelStatus SET Arming = ? WHERE CustomerID = ?", 9, id)
 
-        AssertNoMessages(Sub() DirectCast(LorroTix.getProductClass(customer.ProductModel), clsD8_D16).DefaultP97E(customer))
+        Assert.Empty(TestData.CloseDialogs(Sub() DirectCast(LorroTix.getProductClass(customer.ProductModel), clsD8_D16).DefaultP97E(customer)))
 
         Assert.Equal(0L, CLng(TestData.Query("SELECT AlarmSupervisoryTime FROM tblD8_D16 WHERE CustomerID = ?", id).Rows(0)(0)))
         Dim zones As DataTable = TestData.Query("SELECT ZoneIdCode FROM tblD8_D16Zones WHERE CustomerID = ? ORDER BY ZoneNumber", id)
@@ -79,10 +79,10 @@ Public Class D8D16ProductTests
         ' Record 1: event 4 at 9:05 on 1 December 2023.
         Array.Copy(New Byte() {4, 0, 5, 9, 1 * 4 + (12 >> 2), ((12 And 3) << 6) Or 23}, 0, events, 6, 6)
 
-        AssertNoMessages(Sub()
-                             product.UpdateProductData(customer, LorroTix.ProductDataTypes.EventsTime, New Byte() {45, 16, 20, 7, 24})
-                             product.UpdateProductData(customer, LorroTix.ProductDataTypes.EventsHistoryData, events)
-                         End Sub)
+        Assert.Empty(TestData.CloseDialogs(Sub()
+                                               product.UpdateProductData(customer, LorroTix.ProductDataTypes.EventsTime, New Byte() {45, 16, 20, 7, 24})
+                                               product.UpdateProductData(customer, LorroTix.ProductDataTypes.EventsHistoryData, events)
+                                           End Sub))
 
         Dim rows As DataTable = TestData.Query("SELECT EventNumber, EventData, EventDataID, EventDataStatus, EventTimeMinute, EventTimeHour, EventTimeDay, EventTimeMonth, EventTimeYear " &
                                                "FROM tblD8_D16Events WHERE CustomerID = ? AND EventNumber IN (0, 1, 2) ORDER BY EventNumber", customer.CustomerID)
@@ -106,7 +106,7 @@ Public Class D8D16ProductTests
         status(512 + 6 * 2) = 1
         status(544) = &H80
 
-        AssertNoMessages(Sub() product.UpdateProductData(customer, LorroTix.ProductDataTypes.ProductStatus, status))
+        Assert.Empty(TestData.CloseDialogs(Sub() product.UpdateProductData(customer, LorroTix.ProductDataTypes.ProductStatus, status)))
 
         Dim row As DataRow = TestData.Query("SELECT ZoneInAlarm, ZoneExcluded, Arming, AuxOutputs, StatusTime FROM tblD8_D16PanelStatus WHERE CustomerID = ?", customer.CustomerID).Rows(0)
         Assert.Equal({4L, 256L, 1L, 128L}, {CLng(row(0)), CLng(row(1)), CLng(row(2)), CLng(row(3))})
@@ -116,38 +116,5 @@ Public Class D8D16ProductTests
     Private Shared Function Texts(Row As DataRow) As String()
         Return Array.ConvertAll(Row.ItemArray, Function(v) v.ToString())
     End Function
-
-    ''' <summary>Runs a parameterized statement on the program's database.</summary>
-    Private Shared Sub Execute(Sql As String, ParamArray Values() As Object)
-        Using cn As New Mono.Data.Sqlite.SqliteConnection("Data Source=" & clsDatabase.getDatabaseFileName().Replace("\", "/"))
-            cn.Open()
-            Dim cmd As New Mono.Data.Sqlite.SqliteCommand(Sql, cn)
-            For Each value As Object In Values
-                cmd.Parameters.Add(New Mono.Data.Sqlite.SqliteParameter With {.Value = value})
-            Next
-            cmd.ExecuteNonQuery()
-        End Using
-    End Sub
-
-    ''' <summary>
-    ''' The product code reports its faults in message boxes, which would wait for a click for
-    ''' ever: a timer closes each one and the test fails with its text.
-    ''' </summary>
-    Private Shared Sub AssertNoMessages(Action As Action)
-        Dim messages As New List(Of String)
-        Using timer As New System.Windows.Forms.Timer With {.Interval = 200}
-            AddHandler timer.Tick, Sub()
-                                       For Each box As System.Windows.Forms.Form In System.Linq.Enumerable.ToArray(System.Linq.Enumerable.Cast(Of System.Windows.Forms.Form)(System.Windows.Forms.Application.OpenForms))
-                                           If box.GetType().Name <> "MessageBoxForm" Then Continue For
-                                           Dim text As System.Reflection.FieldInfo = box.GetType().GetField("msgbox_text", System.Reflection.BindingFlags.NonPublic Or System.Reflection.BindingFlags.Instance)
-                                           messages.Add(box.Text & ": " & If(text Is Nothing, "", CStr(text.GetValue(box))))
-                                           box.Close()
-                                       Next
-                                   End Sub
-            timer.Start()
-            Action()
-        End Using
-        Assert.Empty(messages)
-    End Sub
 
 End Class

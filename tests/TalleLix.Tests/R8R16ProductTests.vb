@@ -27,7 +27,7 @@ Public Class R8R16ProductTests
         Dim image() As Byte = Nothing
         SetOption(customer, Table, Number, Column, Value)
 
-        Dim messages As List(Of String) = CloseDialogs(
+        Dim messages As List(Of String) = TestData.CloseDialogs(
             Sub()
                 image = CType(product.getProductData(customer, LorroTix.ProductDataTypes.ProgramOptionsData), Byte())
                 product.DeleteProductDetails(customer)
@@ -50,7 +50,7 @@ Public Class R8R16ProductTests
         SetOption(customer, "tblR8_R16Users", 5, "UserCode", "5555")
         product.ResetProductOptionsChanged()
 
-        Dim messages As List(Of String) = ShowAndDo(product.getProductDetailsDisplay(LorroTix.PagesToShow.FirstPage),
+        Dim messages As List(Of String) = TestData.ShowAndDo(product.getProductDetailsDisplay(LorroTix.PagesToShow.FirstPage),
             Sub(screen)
                 Dim main As pageR8_R16Main = CType(CType(screen, pageProductDetails2).TreeView1.Nodes.Find("Main", True)(0).Tag, pageR8_R16Main)
                 main.btnFactoryDefaultPanelOptions.PerformClick()
@@ -83,7 +83,7 @@ Public Class R8R16ProductTests
         LorroTix.getProductClass(Model).ResetProductOptionsChanged()
         Dim value As System.Windows.Forms.TextBox = Nothing
 
-        Dim messages As List(Of String) = ShowAndDo(New pageR8_R16CBus,
+        Dim messages As List(Of String) = TestData.ShowAndDo(New pageR8_R16CBus,
             Sub(page)
                 value = CType(page, pageR8_R16CBus).txtValue(1)
                 Raise(value, "OnEnter", EventArgs.Empty)
@@ -101,14 +101,7 @@ Public Class R8R16ProductTests
     End Sub
 
     Private Sub SetOption(Customer As clsCustomer, Table As String, Number As Integer, Column As String, Value As Object)
-        Using cn As New Mono.Data.Sqlite.SqliteConnection("Data Source=" & clsDatabase.getDatabaseFileName().Replace("\", "/"))
-            cn.Open()
-            Dim cmd As New Mono.Data.Sqlite.SqliteCommand("UPDATE " & Table & " SET " & Column & " = ? WHERE CustomerID = ?" & RowCondition(Table), cn)
-            For Each parameter As Object In {Value, Customer.CustomerID, Number}
-                cmd.Parameters.Add(New Mono.Data.Sqlite.SqliteParameter With {.Value = parameter})
-            Next
-            Assert.Equal(1, cmd.ExecuteNonQuery())
-        End Using
+        Assert.Equal(1, TestData.Execute("UPDATE " & Table & " SET " & Column & " = ? WHERE CustomerID = ?" & RowCondition(Table), Value, Customer.CustomerID, Number))
     End Sub
 
     Private Function ReadOption(Customer As clsCustomer, Table As String, Number As Integer, Column As String) As Object
@@ -128,48 +121,5 @@ Public Class R8R16ProductTests
     Private Sub Raise(Target As System.Windows.Forms.Control, Method As String, Args As EventArgs)
         GetType(System.Windows.Forms.Control).GetMethod(Method, System.Reflection.BindingFlags.NonPublic Or System.Reflection.BindingFlags.Instance).Invoke(Target, New Object() {Args})
     End Sub
-
-    ''' <summary>Shows a page in a window as the product screen does, then runs the action on it.</summary>
-    Private Function ShowAndDo(Page As System.Windows.Forms.Control, Action As Action(Of System.Windows.Forms.Control)) As List(Of String)
-        Using window As New System.Windows.Forms.Form With {.Size = New System.Drawing.Size(1000, 700)}
-            Return CloseDialogs(
-                Sub()
-                    window.Controls.Add(Page)
-                    window.Show()
-                    System.Windows.Forms.Application.DoEvents()
-                    Action(Page)
-                End Sub)
-        End Using
-    End Function
-
-    ''' <summary>
-    ''' Runs the action, closing every modal dialog it opens; returns the dialogs' titles and the
-    ''' messages of errors that reached the window's message loop.
-    ''' </summary>
-    Private Function CloseDialogs(Action As Action) As List(Of String)
-        Dim titles As New List(Of String)
-        Dim errors As System.Threading.ThreadExceptionEventHandler = Sub(sender, e) titles.Add(e.Exception.Message)
-        AddHandler System.Windows.Forms.Application.ThreadException, errors
-        Using closer As New System.Windows.Forms.Timer With {.Interval = 50}
-            AddHandler closer.Tick,
-                Sub()
-                    For i As Integer = System.Windows.Forms.Application.OpenForms.Count - 1 To 0 Step -1
-                        Dim dialog As System.Windows.Forms.Form = System.Windows.Forms.Application.OpenForms(i)
-                        If dialog.Modal Then
-                            titles.Add(dialog.Text)
-                            dialog.Close()
-                        End If
-                    Next
-                End Sub
-            closer.Start()
-            Try
-                Action()
-                System.Windows.Forms.Application.DoEvents()
-            Finally
-                RemoveHandler System.Windows.Forms.Application.ThreadException, errors
-            End Try
-        End Using
-        Return titles
-    End Function
 
 End Class

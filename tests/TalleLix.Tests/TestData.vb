@@ -63,6 +63,60 @@ Friend Module TestData
         Return table
     End Function
 
+    ''' <summary>Runs a parameterized statement on the program's database; returns the rows it changed.</summary>
+    Friend Function Execute(Sql As String, ParamArray Values() As Object) As Integer
+        Using cn As SqliteConnection = Open()
+            Dim cmd As New SqliteCommand(Sql, cn)
+            For Each value As Object In Values
+                cmd.Parameters.Add(New SqliteParameter With {.Value = value})
+            Next
+            Return cmd.ExecuteNonQuery()
+        End Using
+    End Function
+
+    ''' <summary>Shows a page in a window as the product screen does, then runs the action on it.</summary>
+    Friend Function ShowAndDo(Page As System.Windows.Forms.Control, Action As Action(Of System.Windows.Forms.Control)) As List(Of String)
+        Using window As New System.Windows.Forms.Form With {.Size = New System.Drawing.Size(1000, 700)}
+            Return CloseDialogs(
+                Sub()
+                    window.Controls.Add(Page)
+                    window.Show()
+                    System.Windows.Forms.Application.DoEvents()
+                    Action(Page)
+                End Sub)
+        End Using
+    End Function
+
+    ''' <summary>
+    ''' Runs the action, closing every modal dialog it opens; returns the dialogs' titles and the
+    ''' messages of errors that reached the window's message loop.
+    ''' </summary>
+    Friend Function CloseDialogs(Action As Action) As List(Of String)
+        Dim titles As New List(Of String)
+        Dim errors As System.Threading.ThreadExceptionEventHandler = Sub(sender, e) titles.Add(e.Exception.Message)
+        AddHandler System.Windows.Forms.Application.ThreadException, errors
+        Using closer As New System.Windows.Forms.Timer With {.Interval = 50}
+            AddHandler closer.Tick,
+                Sub()
+                    For i As Integer = System.Windows.Forms.Application.OpenForms.Count - 1 To 0 Step -1
+                        Dim dialog As System.Windows.Forms.Form = System.Windows.Forms.Application.OpenForms(i)
+                        If dialog.Modal Then
+                            titles.Add(dialog.Text)
+                            dialog.Close()
+                        End If
+                    Next
+                End Sub
+            closer.Start()
+            Try
+                Action()
+                System.Windows.Forms.Application.DoEvents()
+            Finally
+                RemoveHandler System.Windows.Forms.Application.ThreadException, errors
+            End Try
+        End Using
+        Return titles
+    End Function
+
     Private Function Open() As SqliteConnection
         Dim cn As New SqliteConnection("Data Source=" & clsDatabase.getDatabaseFileName().Replace("\", "/"))
         cn.Open()
