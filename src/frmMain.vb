@@ -229,6 +229,20 @@ Public Class frmMain
         Me.BeginInvoke(method, args)
 
     End Sub
+    ''' <summary>
+    ''' Mono's SerialPort raises neither DataReceived nor PinChanged, so there the open port is polled
+    ''' for incoming bytes and for a change of CTS.
+    ''' </summary>
+    Private WithEvents SerialPortPoll As New System.Windows.Forms.Timer With {.Interval = 20, .Enabled = Type.GetType("Mono.Runtime") IsNot Nothing}
+    Private blnLastCtsHolding As Boolean
+    Private Sub SerialPortPoll_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles SerialPortPoll.Tick
+        If SerialPort1 Is Nothing OrElse Not SerialPort1.IsOpen Then Return
+        If SerialPort1.BytesToRead > 0 Then SerialPort_DataReceived(SerialPort1, Nothing)
+        If SerialPort1.CtsHolding <> blnLastCtsHolding Then
+            blnLastCtsHolding = SerialPort1.CtsHolding
+            SerialPort_PinChanged_UI(System.IO.Ports.SerialPinChange.CtsChanged)
+        End If
+    End Sub
     Public Sub SerialPort_DataReceived_UI(ByVal bytData() As Byte)
         If Not UDLControl Is Nothing Then UDLControl.ReceivedData(bytData)
     End Sub

@@ -178,7 +178,8 @@ Public Class pageUDLoad
                     SerialPort1.DiscardInBuffer()
                     ' A threshold of 1 raises the port's DataReceived event for every byte, so
                     ' replies arrive in pieces and are assembled by clsPacket.
-                    SerialPort1.ReceivedBytesThreshold = 1
+                    ' Mono's SerialPort has no ReceivedBytesThreshold (frmMain polls the port there).
+                    Try : SerialPort1.ReceivedBytesThreshold = 1 : Catch ex As NotImplementedException : End Try
                 End If
 
 
