@@ -46,7 +46,7 @@ Partial Class pageR8_R16CBus
         'lblCBusIdentity
         '
         Me.lblCBusIdentity.BackColor = System.Drawing.SystemColors.Control
-        Me.lblCBusIdentity.Location = New System.Drawing.Point(536, 42)
+        Me.lblCBusIdentity.Location = New System.Drawing.Point(591, 42)
         Me.lblCBusIdentity.Name = "lblCBusIdentity"
         Me.lblCBusIdentity.Size = New System.Drawing.Size(55, 16)
         Me.lblCBusIdentity.TabIndex = 20
@@ -56,7 +56,7 @@ Partial Class pageR8_R16CBus
         'lblDiallerDiallingMethod
         '
         Me.lblDiallerDiallingMethod.BackColor = System.Drawing.SystemColors.Control
-        Me.lblDiallerDiallingMethod.Location = New System.Drawing.Point(601, 42)
+        Me.lblDiallerDiallingMethod.Location = New System.Drawing.Point(656, 42)
         Me.lblDiallerDiallingMethod.Name = "lblDiallerDiallingMethod"
         Me.lblDiallerDiallingMethod.Size = New System.Drawing.Size(55, 16)
         Me.lblDiallerDiallingMethod.TabIndex = 18
@@ -68,7 +68,7 @@ Partial Class pageR8_R16CBus
         Me.lblCBusEvent.BackColor = System.Drawing.SystemColors.Control
         Me.lblCBusEvent.Location = New System.Drawing.Point(66, 42)
         Me.lblCBusEvent.Name = "lblCBusEvent"
-        Me.lblCBusEvent.Size = New System.Drawing.Size(200, 16)
+        Me.lblCBusEvent.Size = New System.Drawing.Size(225, 16)
         Me.lblCBusEvent.TabIndex = 16
         Me.lblCBusEvent.Text = "Event"
         Me.lblCBusEvent.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
@@ -76,9 +76,9 @@ Partial Class pageR8_R16CBus
         'lblDiallerApplicationIdentity
         '
         Me.lblDiallerApplicationIdentity.BackColor = System.Drawing.SystemColors.Control
-        Me.lblDiallerApplicationIdentity.Location = New System.Drawing.Point(276, 42)
+        Me.lblDiallerApplicationIdentity.Location = New System.Drawing.Point(301, 42)
         Me.lblDiallerApplicationIdentity.Name = "lblDiallerApplicationIdentity"
-        Me.lblDiallerApplicationIdentity.Size = New System.Drawing.Size(100, 16)
+        Me.lblDiallerApplicationIdentity.Size = New System.Drawing.Size(120, 16)
         Me.lblDiallerApplicationIdentity.TabIndex = 12
         Me.lblDiallerApplicationIdentity.Text = "Application Identity"
         Me.lblDiallerApplicationIdentity.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
@@ -86,9 +86,9 @@ Partial Class pageR8_R16CBus
         'lblCBusFunctionality
         '
         Me.lblCBusFunctionality.BackColor = System.Drawing.SystemColors.Control
-        Me.lblCBusFunctionality.Location = New System.Drawing.Point(386, 42)
+        Me.lblCBusFunctionality.Location = New System.Drawing.Point(431, 42)
         Me.lblCBusFunctionality.Name = "lblCBusFunctionality"
-        Me.lblCBusFunctionality.Size = New System.Drawing.Size(140, 16)
+        Me.lblCBusFunctionality.Size = New System.Drawing.Size(150, 16)
         Me.lblCBusFunctionality.TabIndex = 10
         Me.lblCBusFunctionality.Text = "Functionality"
         Me.lblCBusFunctionality.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
@@ -98,7 +98,7 @@ Partial Class pageR8_R16CBus
         Me.chkCBusEnable.BackColor = System.Drawing.SystemColors.Control
         Me.chkCBusEnable.Location = New System.Drawing.Point(16, 16)
         Me.chkCBusEnable.Name = "chkCBusEnable"
-        Me.chkCBusEnable.Size = New System.Drawing.Size(150, 16)
+        Me.chkCBusEnable.Size = New System.Drawing.Size(180, 16)
         Me.chkCBusEnable.TabIndex = 0
         Me.chkCBusEnable.Text = "P150E1E: Enable C-Bus"
         Me.chkCBusEnable.UseVisualStyleBackColor = False
@@ -124,7 +124,7 @@ Partial Class pageR8_R16CBus
         'PictureBox1
         '
         Me.PictureBox1.Image = CType(resources.GetObject("PictureBox1.Image"), System.Drawing.Image)
-        Me.PictureBox1.Location = New System.Drawing.Point(676, 16)
+        Me.PictureBox1.Location = New System.Drawing.Point(721, 16)
         Me.PictureBox1.Name = "PictureBox1"
         Me.PictureBox1.Size = New System.Drawing.Size(98, 44)
         Me.PictureBox1.SizeMode = System.Windows.Forms.PictureBoxSizeMode.AutoSize

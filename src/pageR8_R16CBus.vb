@@ -68,7 +68,7 @@ Public Class pageR8_R16CBus
             cboComboBox.Location = New System.Drawing.Point(66, intYPos)
             cboComboBox.MaxDropDownItems = 16
             cboComboBox.Name = "cboApplicationIdentity" & intLoop.ToString
-            cboComboBox.Size = New System.Drawing.Size(200, 21)
+            cboComboBox.Size = New System.Drawing.Size(225, 21)
             ' Tag carries the output number that every shared handler uses to find the other
             ' controls in the same row.
             cboComboBox.Tag = intLoop
@@ -81,10 +81,10 @@ Public Class pageR8_R16CBus
             'Set up lblApplicationIdentity controls
             cboComboBox = New ComboBox()
             cboComboBox.DropDownStyle = ComboBoxStyle.DropDownList
-            cboComboBox.Location = New System.Drawing.Point(276, intYPos)
+            cboComboBox.Location = New System.Drawing.Point(301, intYPos)
             cboComboBox.MaxDropDownItems = 10
             cboComboBox.Name = "cboApplicationIdentity" & intLoop.ToString
-            cboComboBox.Size = New System.Drawing.Size(100, 21)
+            cboComboBox.Size = New System.Drawing.Size(120, 21)
             cboComboBox.Tag = intLoop
             cboComboBox.TabIndex = 0
             cboApplicationIdentity(intLoop) = cboComboBox
@@ -95,10 +95,10 @@ Public Class pageR8_R16CBus
             'Set up lblFunctionality controls
             cboComboBox = New ComboBox()
             cboComboBox.DropDownStyle = ComboBoxStyle.DropDownList
-            cboComboBox.Location = New System.Drawing.Point(386, intYPos)
+            cboComboBox.Location = New System.Drawing.Point(431, intYPos)
             cboComboBox.MaxDropDownItems = 10
             cboComboBox.Name = "cboApplicationIdentity" & intLoop.ToString
-            cboComboBox.Size = New System.Drawing.Size(140, 21)
+            cboComboBox.Size = New System.Drawing.Size(150, 21)
             cboComboBox.Tag = intLoop
             cboComboBox.TabIndex = 0
             cboFunctionality(intLoop) = cboComboBox
@@ -109,7 +109,7 @@ Public Class pageR8_R16CBus
             'Set up lblValue controls
             '___________Identity___________
             txtTextBox = New TextBox()
-            txtTextBox.Location = New System.Drawing.Point(536, intYPos)
+            txtTextBox.Location = New System.Drawing.Point(591, intYPos)
             txtTextBox.Name = "txtIdentity" & intLoop.ToString
             txtTextBox.Size = New System.Drawing.Size(55, 20)
             txtTextBox.MaxLength = 3
@@ -126,7 +126,7 @@ Public Class pageR8_R16CBus
 
             '_____________Value_____________
             txtTextBox = New TextBox()
-            txtTextBox.Location = New System.Drawing.Point(601, intYPos)
+            txtTextBox.Location = New System.Drawing.Point(656, intYPos)
             txtTextBox.Name = "txtArgument" & intLoop.ToString
             txtTextBox.Size = New System.Drawing.Size(55, 20)
             txtTextBox.MaxLength = 3
@@ -142,9 +142,9 @@ Public Class pageR8_R16CBus
             AddHandler txtArgument(intLoop).Validated, AddressOf txtArgument_Validated
 
             txtTextBox = New TextBox()
-            txtTextBox.Location = New System.Drawing.Point(676, intYPos)
+            txtTextBox.Location = New System.Drawing.Point(721, intYPos)
             txtTextBox.Name = "txtValue" & intLoop.ToString
-            txtTextBox.Size = New System.Drawing.Size(75, 20)
+            txtTextBox.Size = New System.Drawing.Size(90, 20)
             txtTextBox.MaxLength = 11
             txtTextBox.TabIndex = 0
             txtTextBox.Tag = intLoop
