@@ -77,7 +77,7 @@ Public Class R8R16PageTests
         Dim customer As clsCustomer = TestData.AddClient("Client", LorroTix.ProductModels.R8CBus, 10)
         Dim product As ILorroTix = LorroTix.getProductClass(customer.ProductModel)
         Dim id As Integer = customer.CustomerID
-        TestData.Execute("UPDATE tblR8_R16Main SET AlarmResetTime = 4 WHERE CustomerID = ?", id)
+        TestData.Execute("UPDATE tblR8_R16Main SET AlarmResetTime = 6 WHERE CustomerID = ?", id)
         TestData.Execute("UPDATE tblR8_R16Zones SET ZoneLockout = 1 WHERE CustomerID = ? AND ZoneNumber = 3", id)
         TestData.Execute("UPDATE tblR8_R16Users SET UserCode = '4444', UserType = 254 WHERE CustomerID = ? AND UserNumber = 4", id)
         TestData.Execute("UPDATE tblR8_R16Dialler SET DiallerRingsRequired = 6 WHERE CustomerID = ?", id)
@@ -112,7 +112,7 @@ Public Class R8R16PageTests
     Public Sub DefaultButtonPutsBackTheDefaultsOnTheOpenPages()
         TestData.UseFreshDatabase()
         Dim id As Integer = TestData.AddClient("Client", LorroTix.ProductModels.R16CBus, 10).CustomerID
-        TestData.Execute("UPDATE tblR8_R16Main SET AlarmResetTime = 4 WHERE CustomerID = ?", id)
+        TestData.Execute("UPDATE tblR8_R16Main SET AlarmResetTime = 6 WHERE CustomerID = ?", id)
         TestData.Execute("UPDATE tblR8_R16CBus SET CBusOutputControl3 = '97115005' WHERE CustomerID = ?", id)
 
         Assert.Empty(ShowScreen(FromClientPage(LorroTix.ProductModels.R16CBus), LorroTix.PagesToShow.FirstPage,
@@ -122,11 +122,11 @@ Public Class R8R16PageTests
                 Assert.False(screen.btnDefault.Visible)
                 screen.ShowDefaultButton = True
                 screen.btnDefault.PerformClick()
-                Assert.Equal("0", main.txtAlarmResetTime.Text)
+                Assert.Equal("4", main.txtAlarmResetTime.Text)
                 Assert.Equal({"", "None"}, {page.txtValue(3).Text, page.cboEvent(3).Text})
             End Sub))
 
-        Assert.Equal({"0"}, Row("SELECT AlarmResetTime FROM tblR8_R16Main WHERE CustomerID = ?", id))
+        Assert.Equal({"4"}, Row("SELECT AlarmResetTime FROM tblR8_R16Main WHERE CustomerID = ?", id))
         Assert.Equal({""}, Row("SELECT CBusOutputControl3 FROM tblR8_R16CBus WHERE CustomerID = ?", id))
         Assert.Equal(16, TestData.Query("SELECT * FROM tblR8_R16Zones WHERE CustomerID = ?", id).Rows.Count)
     End Sub

@@ -57,7 +57,7 @@ Public Class R8R16ProductTests
             End Sub)
 
         Assert.Empty(messages)
-        Assert.Equal(0, CInt(ReadOption(customer, "tblR8_R16Main", 0, "AlarmResetTime")))
+        Assert.Equal(4, CInt(ReadOption(customer, "tblR8_R16Main", 0, "AlarmResetTime")))
         Assert.Equal("", CStr(ReadOption(customer, "tblR8_R16Users", 5, "UserCode")))
         Assert.Equal(1, TestData.Query("SELECT * FROM tblR8_R16Main WHERE CustomerID = ?", customer.CustomerID).Rows.Count)
         Assert.Equal(16, TestData.Query("SELECT * FROM tblR8_R16Users WHERE CustomerID = ?", customer.CustomerID).Rows.Count)
