@@ -400,10 +400,10 @@ Public Class frmMain
         If openFileDlg.ShowDialog() = DialogResult.OK Then
             Dim strFileName As String = openFileDlg.FileName
 
-            If strFileName = clsDatabase.getDefaultDatabaseFileName() Then
+            If System.IO.Path.GetFullPath(strFileName) = System.IO.Path.GetFullPath(clsDatabase.getDefaultDatabaseFileName()) Then
                 MessageBox.Show("Default021.mdb " & My.Resources.frmMainText.FileNameCannotBeUsed, _
                     My.Resources.frmMainText.InvalidFilename, MessageBoxButtons.OK, MessageBoxIcon.Warning)
-            ElseIf strFileName = clsDatabase.getDatabaseFileName() Then
+            ElseIf System.IO.Path.GetFullPath(strFileName) = System.IO.Path.GetFullPath(clsDatabase.getDatabaseFileName()) Then
                 MessageBox.Show("ZenritroUDLoad.mdb " & My.Resources.frmMainText.FileNameCannotBeUsed, _
                     My.Resources.frmMainText.InvalidFilename, MessageBoxButtons.OK, MessageBoxIcon.Warning)
             ElseIf strFileName <> "" Then
