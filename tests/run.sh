@@ -3,9 +3,11 @@
 set -euo pipefail
 cd "$(dirname "$0")/.."
 dotnet build tests/TalleLix.Tests/TalleLix.Tests.vbproj -nologo -v q
+dotnet build stubs/PanelStandIn/PanelStandIn.vbproj -nologo -v q
+gcc -shared -fPIC -o stubs/ptymodem.so stubs/ptymodem.c -ldl
 out=$(mktemp)
 set +e
-MONO_IOMAP=all xvfb-run -a -s "-screen 0 1280x1024x24" mono "$HOME/.nuget/packages/xunit.runner.console/2.9.3/tools/net472/xunit.console.exe" \
+MONO_IOMAP=all xvfb-run -a -s "-screen 0 1280x1024x24" env LD_PRELOAD="$PWD/stubs/ptymodem.so" mono "$HOME/.nuget/packages/xunit.runner.console/2.9.3/tools/net472/xunit.console.exe" \
   tests/TalleLix.Tests/bin/Debug/net48/TalleLix.Tests.dll -noshadow -parallel none 2>&1 | tee "$out"
 rc=${PIPESTATUS[0]}
 set -e
