@@ -110,6 +110,7 @@ Public Class frmMain
             ClientsPage.RefreshFormData()
             DisplayClientPage(True)
             cAlarmPanel.CloseProductForms()
+            cAlarmPanel = Nothing
         End If
         Me.ResumeLayout()
     End Sub
@@ -194,6 +195,7 @@ Public Class frmMain
             ClientsPage.RefreshFormData()
             DisplayClientPage(True)
             cAlarmPanel.CloseProductForms()
+            cAlarmPanel = Nothing
             blnClosingProductPages = False
         Else
             If cCustomer.UDLFunction = TalleLix.clsCustomer.TalleLixFunctions.ReceiveEventsFromProduct Then
