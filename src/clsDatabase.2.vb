@@ -152,11 +152,11 @@ Class clsDatabaseCreator
     ''' </summary>
     Friend Function UpdateDatabase(OldDatabaseName As String) As Boolean
         UpdateDatabaseForm = New frmUpdateDatabase
-        ' TopMost and Update() keep the status form visible and painted while the UI thread is
-        ' busy with the import.
+        ' TopMost and DoEvents() keep the status form visible and painted while the UI thread is
+        ' busy with the import (Mono paints a new window only from its message queue).
         UpdateDatabaseForm.TopMost = True
         UpdateDatabaseForm.Show()
-        UpdateDatabaseForm.Update()
+        Application.DoEvents()
 
         ' CreateDatabase overwrites any Temp.mdb left behind by an earlier run.
         Dim tempDatabaseName As String = CommonApplicationData.ApplicationDataDirectory & "\" & "Temp.mdb"

@@ -115,7 +115,8 @@ Public Class frmMain
         Me.ResumeLayout()
     End Sub
     Private Sub frmMain_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        If SerialPort1.IsOpen = True Then SerialPort1.Close()
+        ' SerialPort1 is Nothing when Load closes the form after a failed password.
+        If SerialPort1 IsNot Nothing AndAlso SerialPort1.IsOpen = True Then SerialPort1.Close()
     End Sub
     Private Sub StartUpDownload(ByVal UpDownloadFunction As clsCustomer.TalleLixFunctions) _
         Handles ClientsPage.RequestUpDownload, cAlarmPanel.RequestUpDownload

@@ -83,9 +83,7 @@ Public Class frmProductManuals
     ''' reader download page.
     ''' </summary>
     Private Sub picGetAdobeReader_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles picGetAdobeReader.Click, lblGetAdobeReader.Click
-        ' On .NET Framework, Process.Start with a URL goes through the shell and opens the default
-        ' browser.
-        System.Diagnostics.Process.Start("http://get.adobe.com/reader/")
+        OpenLink("http://get.adobe.com/reader/")
     End Sub
 
     ''' <summary>
@@ -93,7 +91,7 @@ Public Class frmProductManuals
     ''' throw on ToString.
     ''' </summary>
     Private Sub lklManual_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lklD8xD16xUserManualV8_0.LinkClicked, lklD8xD16xInstallerManualV8_0.LinkClicked, lklD8xD16xUserManualV7_8.LinkClicked, lklD8xD16xUserManualV6_2.LinkClicked, lklD8xD16xUserManualV5_6.LinkClicked, lklD8xD16xInstallerManualV7_8.LinkClicked, lklD8xD16xInstallerManualV6_2.LinkClicked, lklD8xD16xInstallerManualV5_6.LinkClicked, lklECO8xUserManualV1_4.LinkClicked, lklECO8xInstallerManualV1_5.LinkClicked, lklD24UserManualV2_0.LinkClicked, lklR16UserManualV1_0.LinkClicked, lklD24InstallerManualV1_9.LinkClicked, lklR16InstallerManualV1_0.LinkClicked, lklD8xD16xUserManualNavV7_8.LinkClicked, lklD8xD16xUserManualNavV8_0.LinkClicked, lklD8xD16xUserManualNavV10_0.LinkClicked, lklD8xD16xInstallerManualV10_0.LinkClicked, lklD8xD16xUserManualV10_0.LinkClicked
-        System.Diagnostics.Process.Start(e.Link.LinkData.ToString())
+        OpenLink(e.Link.LinkData.ToString())
     End Sub
 
     ''' <summary>
@@ -101,7 +99,20 @@ Public Class frmProductManuals
     ''' Load, or ToString throws.
     ''' </summary>
     Private Sub picManual_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles picECO8xUserManualV1_4.Click, picECO8xInstallerManualV1_5.Click, picD8xD16xUserManualV5_6.Click, picD8xD16xInstallerManualV5_6.Click, picD24InstallerManualV1_9.Click, picD24UserManualV2_0.Click, picR16UserManualV1_0.Click, picR16InstallerManualV1_0.Click, picD8xD16xUserManualV6_2.Click, picD8xD16xInstallerManualV6_2.Click, picD8xD16xUserManualNavV8_0.Click, picD8xD16xUserManualV7_8.Click, picD8xD16xInstallerManualV7_8.Click, picD8xD16xUserManualV8_0.Click, picD8xD16xInstallerManualV8_0.Click, picD8xD16xUserManualNavV7_8.Click, picD8xD16xUserManualNavV10_0.Click, picD8xD16xInstallerManualV10_0.Click, picD8xD16xUserManualV10_0.Click
-        System.Diagnostics.Process.Start(DirectCast(sender, PictureBox).Tag.ToString)
+        OpenLink(DirectCast(sender, PictureBox).Tag.ToString)
+    End Sub
+
+    ''' <summary>
+    ''' On Windows, Process.Start with a URL goes through the shell and opens the default browser.
+    ''' Mono cannot shell-execute a URL (it throws "Cannot find the specified file"), so elsewhere
+    ''' the URL goes to xdg-open, which opens the desktop's default browser.
+    ''' </summary>
+    Private Shared Sub OpenLink(ByVal Url As String)
+        If Environment.OSVersion.Platform = PlatformID.Win32NT Then
+            System.Diagnostics.Process.Start(Url)
+        Else
+            System.Diagnostics.Process.Start("xdg-open", Url)
+        End If
     End Sub
 
 End Class

@@ -10,9 +10,11 @@ Public Class frmUpdateDatabase
     End Sub
 
     ''' <summary>
-    ''' Replaces the whole status line text; nothing is appended.
+    ''' Replaces the whole status line text; nothing is appended. The label is painted at once,
+    ''' because under Mono the caller's Update() of the form does not paint its child controls.
     ''' </summary>
     Public Sub UpdateStatus(ByVal UpdateStatusText As String)
         Me.lblUpdateStatus.Text = UpdateStatusText
+        Me.lblUpdateStatus.Update()
     End Sub
 End Class

@@ -32,6 +32,14 @@ Module mdlMain
         ' instance gets createdNew True. The mutex is kept alive by the running message loop
         ' below.
         Dim mutex As New Mutex(True, System.Windows.Forms.Application.UserAppDataPath.Replace("\", "_"), createdNew)
+        ' Mono's named mutexes are local to one process, so a lock on a file in the same per-user
+        ' folder, held while main runs, keeps a second start out there too.
+        Dim instanceLock As New FileStream(Path.Combine(Application.UserAppDataPath, "Instance.lock"), FileMode.OpenOrCreate, FileAccess.ReadWrite, FileShare.ReadWrite)
+        Try
+            instanceLock.Lock(0, 1)
+        Catch ex As IOException
+            createdNew = False
+        End Try
 
         If createdNew Then
             '' Application is starting for the first time
@@ -44,8 +52,9 @@ Module mdlMain
 
             ''Show the start-up form
             StartUpForm.Show()
-            ' Forces an immediate repaint, because no message loop runs until Application.Run.
-            StartUpForm.Update()
+            ' Runs the pending window messages so the splash is painted now, because no message loop
+            ' runs until Application.Run (Mono paints a new window only from its message queue).
+            Application.DoEvents()
 
             '' Initialise the resource manager
             LocRM = New ResourceManager("TalleLix.TalleLixText", GetType(frmStartUp2).Assembly)
