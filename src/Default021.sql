@@ -767,7 +767,7 @@ CREATE TABLE tblD24Dialler (
     DiallerPhone2 VARCHAR(50) DEFAULT '',
     DiallerPhone3 VARCHAR(50) DEFAULT '',
     DiallerPhoneNumberOptions TINYINT DEFAULT 1,
-    DiallerReportingFormat TINYINT DEFAULT 1,
+    DiallerReportingFormat TINYINT DEFAULT 3,
     DiallerReportProgAccess BIT DEFAULT 0,
     DiallerTestCallTime TINYINT DEFAULT 0,
     PRIMARY KEY (CustomerID)

@@ -36,8 +36,8 @@ Friend Class clsD24
         SystemKeyswitchAlarmOutput
         SystemKeyswitchLockout
         SystemKeyswitchExclude
-        TamperExternalLockout
         TamperExternalAlarmOutput
+        TamperExternalLockout
         TamperExternalExclude
         PowerSupplyVoltageLowAlarmOutput
         PowerSupplyVoltageLowLockout

@@ -60,12 +60,11 @@ Partial Public Class pageD24Main
         If blnChanged(74) = True Then chkDisableZoneTamper.ForeColor = Color.Red
         If blnChanged(75) = True Then chkAux1ArmedOutput.ForeColor = Color.Red
         If blnChanged(76) = True Then chkZoneWarning.ForeColor = Color.Red
-        ' Each fault uses three indexes in a row, normally alarm n, lockout n+1, exclude n+2
-        ' (Keyswitch is 9, 10, 11). Tamper External is the exception, with lockout 12, alarm 13
-        ' and exclude 14, so check each line before reordering.
-        If blnChanged(13) = True Then txtAlarmTamperExternal.BackColor = Color.LightCoral
+        ' Each fault uses three indexes in a row: alarm n, lockout n+1, exclude n+2
+        ' (Keyswitch is 9, 10, 11; Tamper External 12, 13, 14).
+        If blnChanged(12) = True Then txtAlarmTamperExternal.BackColor = Color.LightCoral
         If blnChanged(14) = True Then chkExcludeTamperExternal.BackColor = Color.Red
-        If blnChanged(12) = True Then chkLockoutTamperExternal.BackColor = Color.Red
+        If blnChanged(13) = True Then chkLockoutTamperExternal.BackColor = Color.Red
         If blnChanged(21) = True Then txtAlarmTamperPanel.BackColor = Color.LightCoral
         If blnChanged(23) = True Then chkExcludeTamperPanel.BackColor = Color.Red
         If blnChanged(22) = True Then chkLockoutTamperPanel.BackColor = Color.Red

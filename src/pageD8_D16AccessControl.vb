@@ -394,18 +394,6 @@ Public Class pageD8_D16AccessControl
         If chkDiff(16) = True Then
             chkAccessReader1OutputAux8.ForeColor = Color.Red
         End If
-        If chkDiff(13) = True Then
-            chkAccessReader1OutputAux1.ForeColor = Color.Red
-        End If
-        If chkDiff(14) = True Then
-            chkAccessReader1OutputAux2.ForeColor = Color.Red
-        End If
-        If chkDiff(15) = True Then
-            chkAccessReader1OutputAux3.ForeColor = Color.Red
-        End If
-        If chkDiff(16) = True Then
-            chkAccessReader1OutputAux4.ForeColor = Color.Red
-        End If
         If chkDiff(17) = True Then
             chkAccessReader2OutputAux1.ForeColor = Color.Red
         End If

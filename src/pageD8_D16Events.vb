@@ -121,9 +121,9 @@ Public Class pageD8_D16Events
 
     Public Sub RefreshFormData()
         If Not blnFormLoaded Then Exit Sub
-        ' Must match the test in CreatePageControls. The D16xCBus model always uses the older
-        ' decoder, even at version 50 or above.
-        If (cCustomer.Version >= 50) AndAlso (Not cCustomer.ProductModel = LorroTix.ProductModels.D16xCBus) Then
+        ' Must match the test in CreatePageControls. The D16xCBus model, whose rows are laid out as
+        ' from version 50 (row 0, events 1 to 80, the year in full), uses the newer decoder.
+        If (cCustomer.Version >= 50) OrElse (cCustomer.ProductModel = LorroTix.ProductModels.D16xCBus) Then
             RefreshFormDataV5()
         Else
             RefreshFormDataV4()

@@ -9,7 +9,8 @@ Public Class pageD8_D16Zones3
     Private blnDataChanged As Boolean
     Private blnFormDataLoaded As Boolean
     ''' <summary>
-    ''' This is set in CreatePageControls: D8Version4 gets 8 zones and every other model gets 16.
+    ''' This is set in CreatePageControls: D16 gets 16 zones and every other model gets 8, as the
+    ''' product class makes the zone rows.
     ''' </summary>
     Private intNumberOfZones As Integer ' 8 or 16
     ''' <summary>
@@ -130,7 +131,7 @@ Public Class pageD8_D16Zones3
 
         Dim i, x, y As Integer
 
-        If Globals.cCustomer.ProductModel = LorroTix.ProductModels.D8Version4 Then
+        If Globals.cCustomer.ProductModel <> LorroTix.ProductModels.D16 Then
             intNumberOfZones = 8
         Else
             intNumberOfZones = 16
@@ -156,7 +157,8 @@ Public Class pageD8_D16Zones3
          chkZoneXpandLatch(intNumberOfZones), chkZoneInputEnable(intNumberOfZones)
 
         ' Zone Column
-        Const XfromZoneLabels As Integer = 240
+        ' The columns start 22 pixels right of the headings, whose width grows with the font scaling.
+        Dim XfromZoneLabels As Integer = lblZoneType.Right + 22
 
         Me.SuspendLayout()
 
@@ -1140,7 +1142,7 @@ Public Class pageD8_D16Zones3
         Next i
 
         If CCustomer.Version >= 50 OrElse CCustomer.ProductModel = LorroTix.ProductModels.D16xCBus Then
-            If OptChanged(2) Then chkZoneInputEnable(i).BackColor = Color.Red
+            If OptChanged(2) Then chkZoneInputEnable(8).BackColor = Color.Red
         End If
 
     End Sub

@@ -625,7 +625,7 @@ Public Class pageEco8Users
                     End If
 
                 Next
-                strUserCode(intUserNumber) = strCurrentCode
+                If intUserNumber = InstallerCode Then strInstallerCode = strCurrentCode Else strUserCode(intUserNumber) = strCurrentCode
             End If
         End If
 
