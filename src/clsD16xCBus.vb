@@ -273,17 +273,9 @@ Partial Friend Class clsD16xCBus
     End Function
     '---------------------------------------------------------------------------
     Private Sub setEventsTime(bytTimeData() As Byte)
-        'Gets the time in the event and sets the intPanelTimer variable,
-        'which is subtracted from dateCurrentTime in the Display routine
+        'Gets the panel's time from the events time data into datePanelTime; every D16xCBus
+        'version sends it as minutes, hours, day, month and year
         dateCurrentTime = Date.Now
-        If cCustomer.Version < 50 Then
-            ' Versions below 50 read a 23-bit tick count from the first three bytes, with the top
-            ' bit of byte 0 masked off. For example, bytes &H81, &H02, &H03 give 1*65536 + 2*256 +
-            ' 3 = 66051. This path needs at least three bytes, and it returns before datePanelTime
-            ' is touched.
-            intPanelTimer = ((bytTimeData(0) And &H7F) * 65536) + (bytTimeData(1) * 256) + bytTimeData(2)
-            Exit Sub
-        End If
         Dim BytMinutes As Integer = bytTimeData(0)
         Dim bytHours As Integer = bytTimeData(1)
         Dim bytDays As Integer = bytTimeData(2)

@@ -67,10 +67,12 @@ Public Class D8D16ProductTests
     ''' one before it event 2; row 0 gets the panel time read first; the full year, as the events page
     ''' reads it from version 50.
     ''' </summary>
-    <Fact>
-    Public Sub EventsDecodeNewestFirstIntoTheEventRows()
+    <Theory>
+    <InlineData(LorroTix.ProductModels.D16, 80)>
+    <InlineData(LorroTix.ProductModels.D16xCBus, 14)>
+    Public Sub EventsDecodeNewestFirstIntoTheEventRows(Model As LorroTix.ProductModels, Version As Integer)
         TestData.UseFreshDatabase()
-        Dim customer As clsCustomer = TestData.AddClient("Events", LorroTix.ProductModels.D16, 80)
+        Dim customer As clsCustomer = TestData.AddClient("Events", Model, Version)
         Dim product As ILorroTix = LorroTix.getProductClass(customer.ProductModel)
         Dim events(480) As Byte
         events(480) = 2
