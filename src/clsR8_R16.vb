@@ -961,7 +961,7 @@ Implements ILorroTix
         ' If we are trying to send data to a product and the upload has not already been completed
         If UDLFunction = clsCustomer.TalleLixFunctions.SendDataToProduct AndAlso Not blnUploadCompleted Then
             ' Verify the user wants to continue as we are sending data without receiving the current data from the panel
-            If MessageBox.Show(My.Resources.clsR8_R16Resources.ReceiveFirst, My.Resources.clsR8_R16Resources.SynchroniseOptions, MessageBoxButtons.OKCancel, MessageBoxIcon.Question, MessageBoxDefaultButton.Button1) <> Windows.Forms.DialogResult.OK Then
+            If MessageBox.Show(My.Resources.clsD8_D16Text.ReceiveFirst, My.Resources.clsD8_D16Text.SynchroniseOptions, MessageBoxButtons.OKCancel, MessageBoxIcon.Question, MessageBoxDefaultButton.Button1) <> Windows.Forms.DialogResult.OK Then
                 Exit Sub
             End If
         End If

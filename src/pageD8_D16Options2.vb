@@ -37,8 +37,8 @@ Public Class pageD8_D16Options2
             ' From version 46 to 49, these two boxes are relabelled as Aux2 radio toggle and
             ' pulse. They read and write Aux2RadioAuxButtonToggle and Aux2RadioAuxButtonPulse.
             If GLOBALS.cCustomer.Version >= 46 Then
-                chkP69E7E.Text = My.Resources.pageD8_D16Options2Text.P69E7ERadioAuxTogglesAux2
-                chkP69E8E.Text = My.Resources.pageD8_D16Options2Text.P69E8ERadioAuxPulsesAux2
+                chkP69E7E.Text = My.Resources.pageD8_D16MainOptionsText.P69E7ERadioAuxTogglesAux2
+                chkP69E8E.Text = My.Resources.pageD8_D16MainOptionsText.P69E8ERadioAuxPulsesAux2
                 chkP69E7E.Visible = True
                 chkP69E8E.Visible = True
             End If
@@ -51,7 +51,7 @@ Public Class pageD8_D16Options2
                 chkAlarmSupervisionP66E5E.Text = "P66E5E:"
             Else
                 chkAlarmSupervisionP66E5E.Enabled = True
-                chkAlarmSupervisionP66E5E.Text = My.Resources.pageD8_D16Options2Text.P66E5EWiredZoneInputs
+                chkAlarmSupervisionP66E5E.Text = My.Resources.pageD8_D16MainOptionsText.P66E5EWiredZoneInputs
             End If
 
             ' Radio bit check, P120E7E and P120E8E stay disabled and show raw parameter labels.
@@ -66,7 +66,7 @@ Public Class pageD8_D16Options2
                 chkAlarmKeyswitchArea2DisarmAllowed.Text = "P120E8E:"
             Else
                 chkAlarmRadioP68E3E.Enabled = True
-                chkAlarmRadioP68E3E.Text = My.Resources.pageD8_D16Options2Text.P68E3ERadioBitCheck
+                chkAlarmRadioP68E3E.Text = My.Resources.pageD8_D16MainOptionsText.P68E3ERadioBitCheck
             End If
 
             ' In this branch, these three options are always disabled with raw labels. Their
@@ -113,10 +113,10 @@ Public Class pageD8_D16Options2
         oList = New List(Of KeyValuePair(Of Integer, String))
         ' The stored rate is the Key, not the list position. The keys are 0 to 3 times 64, so 10
         ' minutes saves 64 and the last entry saves 192.
-        oList.Add(New KeyValuePair(Of Integer, String)(0, My.Resources.pageD8_D16Options2Text.Hours))
-        oList.Add(New KeyValuePair(Of Integer, String)(64, My.Resources.pageD8_D16Options2Text.Minutes10))
-        oList.Add(New KeyValuePair(Of Integer, String)(128, My.Resources.pageD8_D16Options2Text.Minutes6))
-        oList.Add(New KeyValuePair(Of Integer, String)(192, My.Resources.pageD8_D16Options2Text.Minutes))
+        oList.Add(New KeyValuePair(Of Integer, String)(0, My.Resources.pageD8_D16MainOptionsText.Hours))
+        oList.Add(New KeyValuePair(Of Integer, String)(64, My.Resources.pageD8_D16MainOptionsText.Minutes10))
+        oList.Add(New KeyValuePair(Of Integer, String)(128, My.Resources.pageD8_D16MainOptionsText.Minutes6))
+        oList.Add(New KeyValuePair(Of Integer, String)(192, My.Resources.pageD8_D16MainOptionsText.Minutes))
         setComboDataSource(cboAlarmSupervisoryRate, oList)
 
         oList = New List(Of KeyValuePair(Of Integer, String))
@@ -411,7 +411,7 @@ Public Class pageD8_D16Options2
 
         ' The allowed range is 1 to 24. On failure, Cancel keeps focus in the box, so the user
         ' cannot leave it with an out-of-range value.
-        If Not CheckData.ValidateNumber(sender, 1, 24, My.Resources.pageD8_D16Options2Text.AlarmSupervisoryTime_Validate, strOriginalText) Then
+        If Not CheckData.ValidateNumber(sender, 1, 24, My.Resources.pageD8_D16MainOptionsText.AlarmSupervisoryTime_Validate, strOriginalText) Then
             e.Cancel = True
             Return
         End If
