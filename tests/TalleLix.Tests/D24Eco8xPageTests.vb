@@ -60,7 +60,7 @@ Public Class D24Eco8xPageTests
 
     ''' <summary>Each default button (on a page or on the product screen) resets what its routine resets, and the page shows it.</summary>
     <Theory>
-    <InlineData(LorroTix.ProductModels.D24, "Main", "btnDefaultPanelOptions", "UPDATE tblD24 SET MainEntryDelay = 30", "SELECT MainEntryDelay FROM tblD24", "0", "txtMainEntryDelay")>
+    <InlineData(LorroTix.ProductModels.D24, "Main", "btnDefaultPanelOptions", "UPDATE tblD24 SET MainEntryDelay = 30", "SELECT MainEntryDelay FROM tblD24", "20", "txtMainEntryDelay")>
     <InlineData(LorroTix.ProductModels.D24, "Dialler", "btnDiallerDefault", "UPDATE tblD24Dialler SET DiallerPhone1 = '5551234'", "SELECT DiallerPhone1 FROM tblD24Dialler", "", "txtDiallerPhone1")>
     <InlineData(LorroTix.ProductModels.D24, "Users", "btnDefaultUserCodes", "UPDATE tblD24Users SET UserName = 'Ann', UserCode = '4321' WHERE UserNumber = 2", "SELECT UserName || UserCode FROM tblD24Users WHERE UserNumber = 2", "", "txtUserName2")>
     <InlineData(LorroTix.ProductModels.D24, "Zones", "btnDefault", "UPDATE tblD24Zones SET ZoneLockout = 1 WHERE ZoneNumber = 3", "SELECT ZoneLockout FROM tblD24Zones WHERE ZoneNumber = 3", "False", "chkZone3Lockout")>

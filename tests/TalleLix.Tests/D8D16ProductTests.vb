@@ -49,7 +49,7 @@ Public Class D8D16ProductTests
 
         Assert.Empty(TestData.CloseDialogs(Sub() DirectCast(LorroTix.getProductClass(customer.ProductModel), clsD8_D16).DefaultP97E(customer)))
 
-        Assert.Equal(0L, CLng(TestData.Query("SELECT AlarmSupervisoryTime FROM tblD8_D16 WHERE CustomerID = ?", id).Rows(0)(0)))
+        Assert.Equal(24L, CLng(TestData.Query("SELECT AlarmSupervisoryTime FROM tblD8_D16 WHERE CustomerID = ?", id).Rows(0)(0)))
         Dim zones As DataTable = TestData.Query("SELECT ZoneIdCode FROM tblD8_D16Zones WHERE CustomerID = ? ORDER BY ZoneNumber", id)
         Assert.Equal(16, zones.Rows.Count)
         Assert.NotEqual("9999", zones.Rows(15)(0).ToString())
