@@ -57,8 +57,4 @@ Public Class ScrollableHeaderContentPage
             ctl.Top = NoYScrollTops(ctl)
         Next
     End Sub
-
-    Protected Overrides Sub Dispose(disposing As Boolean)
-        MyBase.Dispose(disposing)
-    End Sub
 End Class
