@@ -18,13 +18,13 @@ Public Class frmAboutLorsalix
 
     Private Sub llbWeb_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles llbWeb.LinkClicked
         ' This address is fixed here, separate from llbWeb.Text, so change both together.
-        System.Diagnostics.Process.Start("http://www.vendors.example/")
+        frmProductManuals.OpenLink("http://www.vendors.example/")
         llbWeb.LinkVisited = True
     End Sub
 
     Private Sub llbEmail_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles llbEmail.LinkClicked
         ' This address is fixed here, separate from llbEmail.Text, so change both together.
-        System.Diagnostics.Process.Start("Mailto:support@vendorname.example")
+        frmProductManuals.OpenLink("Mailto:support@vendorname.example")
         llbEmail.LinkVisited = True
     End Sub
 End Class

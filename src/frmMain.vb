@@ -199,7 +199,11 @@ Public Class frmMain
             cAlarmPanel = Nothing
             blnClosingProductPages = False
         Else
-            If cCustomer.UDLFunction = TalleLix.clsCustomer.TalleLixFunctions.ReceiveEventsFromProduct Then
+            If cAlarmPanel Is Nothing AndAlso UDLControl.Product IsNot Nothing Then
+                ' A client with no model gets its product from the panel's identity on the link page.
+                cAlarmPanel = UDLControl.Product
+                RequestDisplayDetails(LorroTix.PagesToShow.FirstPage)
+            ElseIf cCustomer.UDLFunction = TalleLix.clsCustomer.TalleLixFunctions.ReceiveEventsFromProduct Then
                 RequestDisplayDetails(LorroTix.PagesToShow.EventsPage)
             Else
                 RequestDisplayDetails(LorroTix.PagesToShow.CurrentPage)
@@ -274,16 +278,19 @@ Public Class frmMain
     End Sub
 
     Private Sub mnuClientAddClient_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuClientAddClient.Click
+        ClientsPage.ValidateChildren()
         ClientsPage.ActiveControl = Nothing
         ClientsPage.cmdAddClient_Click(sender, e)
     End Sub
 
     Private Sub mnuClientDeleteClient_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuClientDeleteClient.Click
+        ClientsPage.ValidateChildren()
         ClientsPage.ActiveControl = Nothing
         ClientsPage.cmdDeleteClient_Click(sender, e)
     End Sub
 
     Private Sub mnuClientAlarmDetails_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuClientProductDetails.Click
+        ClientsPage.ValidateChildren()
         ClientsPage.ActiveControl = Nothing
         ClientsPage.cmdAlarmDetails_Click(sender, e)
     End Sub
@@ -352,7 +359,7 @@ Public Class frmMain
 
     Private Sub mnuFileImportDatabase_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuFileImportDatabase.Click
 
-        ClientsPage.Validate()
+        ClientsPage.ValidateChildren()
         ClientsPage.SavePageData()
 
         If MessageBox.Show(My.Resources.frmMainText.ComfirmReplaceDatabase, _
@@ -389,7 +396,7 @@ Public Class frmMain
     End Sub
 
     Private Sub mnuFileSaveCopyOfDatabase_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuFileSaveCopyOfDatabase.Click
-        ClientsPage.Validate()
+        ClientsPage.ValidateChildren()
         ClientsPage.SavePageData()
 
         Dim openFileDlg As New SaveFileDialog

@@ -107,7 +107,7 @@ Public Class frmProductManuals
     ''' Mono cannot shell-execute a URL (it throws "Cannot find the specified file"), so elsewhere
     ''' the URL goes to xdg-open, which opens the desktop's default browser.
     ''' </summary>
-    Private Shared Sub OpenLink(ByVal Url As String)
+    Friend Shared Sub OpenLink(ByVal Url As String)
         If Environment.OSVersion.Platform = PlatformID.Win32NT Then
             System.Diagnostics.Process.Start(Url)
         Else

@@ -894,12 +894,12 @@ Partial Class pageD24Main
         Me.txtArea1ExitDelay.Cursor = System.Windows.Forms.Cursors.IBeam
         Me.txtArea1ExitDelay.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.txtArea1ExitDelay.ForeColor = System.Drawing.SystemColors.WindowText
-        Me.txtArea1ExitDelay.Location = New System.Drawing.Point(184, 166)
+        Me.txtArea1ExitDelay.Location = New System.Drawing.Point(184, 146)
         Me.txtArea1ExitDelay.MaxLength = 2
         Me.txtArea1ExitDelay.Name = "txtArea1ExitDelay"
         Me.txtArea1ExitDelay.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.txtArea1ExitDelay.Size = New System.Drawing.Size(30, 20)
-        Me.txtArea1ExitDelay.TabIndex = 6
+        Me.txtArea1ExitDelay.TabIndex = 5
         Me.txtArea1ExitDelay.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
         '
         'txtArea2ExitDelay
@@ -1790,12 +1790,12 @@ Partial Class pageD24Main
         Me.txtMainExitDelay.Cursor = System.Windows.Forms.Cursors.IBeam
         Me.txtMainExitDelay.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.txtMainExitDelay.ForeColor = System.Drawing.SystemColors.WindowText
-        Me.txtMainExitDelay.Location = New System.Drawing.Point(184, 146)
+        Me.txtMainExitDelay.Location = New System.Drawing.Point(184, 166)
         Me.txtMainExitDelay.MaxLength = 2
         Me.txtMainExitDelay.Name = "txtMainExitDelay"
         Me.txtMainExitDelay.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.txtMainExitDelay.Size = New System.Drawing.Size(30, 20)
-        Me.txtMainExitDelay.TabIndex = 5
+        Me.txtMainExitDelay.TabIndex = 6
         Me.txtMainExitDelay.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
         '
         'txtSirenResetTime

@@ -497,7 +497,7 @@ Public Class pageR8_R16CBus
         'Permit only numeric and backspace buttons
     End Sub
 
-    Private Sub Control_Validated(ByVal sender As Object, ByVal e As EventArgs) Handles chkCBusEnable.Validated, txtCBusARMApplicationAddress.Validated, txtCBusARMArea1GroupAddress.Validated
+    Private Sub Control_Validated(ByVal sender As Object, ByVal e As EventArgs) Handles chkCBusEnable.Validated, txtCBusARMApplicationAddress.Validated, txtCBusARMArea1GroupAddress.Validated, lblCBusARMArea1GroupAddress.Validated
         ' Any validation marks the page as changed, even when the value is the same, so saving
         ' writes the whole row.
         blnDataChanged = True

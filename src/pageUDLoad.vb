@@ -119,6 +119,12 @@ Public Class pageUDLoad
         oProduct = Product
     End Sub
 
+    Friend ReadOnly Property Product() As ILorroTix
+        Get
+            Return oProduct
+        End Get
+    End Property
+
     Private Sub pageUDLoad_Load(sender As Object, e As EventArgs) Handles Me.Load
         ' Opened in append mode, so each session adds to the same debug file. It is closed by
         ' StopTimersCloseDebugFile.

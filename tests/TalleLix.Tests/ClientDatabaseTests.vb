@@ -134,7 +134,8 @@ Public Class ClientDatabaseTests
 
     ''' <summary>
     ''' File > Save copy of database, answered in its file dialog: the program's template and its live
-    ''' database are refused by name and left as they are; any other name gets the copy.
+    ''' database are refused by name and left as they are; any other name gets the copy, with the
+    ''' field being edited saved first.
     ''' </summary>
     <Theory>
     <InlineData("template", "Default021.mdb ")>
@@ -147,7 +148,10 @@ Public Class ClientDatabaseTests
         Dim fileName As String = If(Target = "template", TestData.DefaultDatabase, If(Target = "live", live, IO.Path.Combine(folder, "Copy.mdb")))
         Dim before() As Byte = If(IO.File.Exists(fileName), IO.File.ReadAllBytes(fileName), Nothing)
         Dim main As New frmMain
-        GetType(frmMain).GetProperty("ClientsPage", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(main, ShowClientsPage())
+        Dim page As pageClients = ShowClientsPage()
+        GetType(frmMain).GetProperty("ClientsPage", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(main, page)
+        ' An edit still in its field, not yet left, goes into the copy.
+        If Refusal Is Nothing Then page.txtCity.Focus() : page.txtCity.Text = "Darwin North"
 
         Dim messages As List(Of String) = Answer(Sub() main.mnuFileSaveCopyOfDatabase.PerformClick(), Sub(window) SaveAs(window, fileName))
 
@@ -156,6 +160,7 @@ Public Class ClientDatabaseTests
         If Target = "template" Then IO.File.WriteAllBytes(fileName, before)
         If Refusal Is Nothing Then
             Assert.Equal(IO.File.ReadAllBytes(live), after)
+            Assert.Equal({"Darwin North"}, Texts(TestData.Query("SELECT City FROM tblCustomer")))
         Else
             Assert.Contains(Refusal & Global.TalleLix.My.Resources.frmMainText.FileNameCannotBeUsed, messages)
             Assert.Equal(before, after)
