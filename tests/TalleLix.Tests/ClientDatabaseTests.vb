@@ -246,7 +246,7 @@ Public Class ClientDatabaseTests
     ''' message boxes' texts. Buttons are pressed from the message queue, so that what they open
     ''' is answered too.
     ''' </summary>
-    Private Shared Function Answer(Action As Action, Optional Other As Action(Of Windows.Forms.Form) = Nothing) As List(Of String)
+    Friend Shared Function Answer(Action As Action, Optional Other As Action(Of Windows.Forms.Form) = Nothing) As List(Of String)
         Dim messages As New List(Of String)
         Dim answered As New HashSet(Of Windows.Forms.Form)
         Using timer As New Windows.Forms.Timer With {.Interval = 200}

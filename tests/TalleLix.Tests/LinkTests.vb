@@ -62,21 +62,11 @@ Public Class LinkTests
         Dim memory(PanelLink.D8V55MemorySize - 1) As Byte
         memory(42) = 30
 
-        Using link As New PanelLink(folder, memory, "D8Version5 5.5 1234", "--modem"), main As New frmMain,
-              answer As New Windows.Forms.Timer With {.Interval = 200}
+        Using link As New PanelLink(folder, memory, "D8Version5 5.5 1234", "--modem"), main As New frmMain
             GetType(mdlMain).GetField("StartUpForm", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).SetValue(Nothing, New Windows.Forms.Form)
             main.Show()
             Global.TalleLix.My.MySettings.Default.SerialPort = link.ProgramEnd
-            AddHandler answer.Tick, Sub()
-                                        For Each box As Windows.Forms.Form In Windows.Forms.Application.OpenForms
-                                            If box.GetType().Name <> "MessageBoxForm" Then Continue For
-                                            Dim ok As Windows.Forms.Control = box.Controls.Cast(Of Windows.Forms.Control).First(Function(c) c.Text = "OK")
-                                            box.BeginInvoke(New Action(AddressOf DirectCast(ok, Windows.Forms.Button).PerformClick))
-                                            Return
-                                        Next
-                                    End Sub
-            answer.Start()
-            main.mnuClientProductDetails.PerformClick()
+            ClientDatabaseTests.Answer(Sub() main.mnuClientProductDetails.PerformClick())
             Dim screen As Func(Of pageProductDetails2) = Function() main.pnlDisplay.Controls.OfType(Of pageProductDetails2).FirstOrDefault(Function(c) c.Visible)
             Dim deadline As Date = Date.Now.AddSeconds(60)
             Do Until screen() IsNot Nothing OrElse Date.Now > deadline
@@ -88,7 +78,8 @@ Public Class LinkTests
             Assert.Equal({"True", "Main"}, {screen().ShowHangupButton.ToString(), screen().SelectedPage})
             Assert.Equal({CInt(LorroTix.ProductModels.D8Version4), 55}, Array.ConvertAll(TestData.Query("SELECT LorroTixID, ProductVersion FROM tblCustomer").Rows(0).ItemArray, Function(v) CInt(v)))
             Assert.Equal(30, CInt(TestData.Query("SELECT AlarmAreaExitDelay FROM tblD8_D16").Rows(0)(0)))
-            main.Close()
+            ' Closing validates the pages, whose blank fields each refuse with a message box.
+            ClientDatabaseTests.Answer(AddressOf main.Close)
         End Using
     End Sub
 
