@@ -208,9 +208,12 @@ Friend Class CheckData
         If IsNumeric(oTextBox.Text) Then
             ' IsNumeric and CInt both accept VB literals such as "&H1F", which the success
             ' branch turns into "31". CInt also rounds decimals, e.g. "2.5" gives 2.
-            If CInt(oTextBox.Text) >= MinValue And CInt(oTextBox.Text) <= MaxValue Then
-                blnReturnValue = True
-            End If
+            Try
+                If CInt(oTextBox.Text) >= MinValue And CInt(oTextBox.Text) <= MaxValue Then
+                    blnReturnValue = True
+                End If
+            Catch ex As OverflowException
+            End Try
         End If
 
         If blnReturnValue = False Then
@@ -238,9 +241,12 @@ Friend Class CheckData
     Public Shared Function ValidateNumber(ByVal oTextBox As TextBox, ByVal MinValue As Integer, ByVal MaxValue As Integer, ByVal ValidationText As String, ByVal strOriginalValue As String) As Boolean
         Dim blnReturnValue As Boolean = False
         If IsNumeric(oTextBox.Text) Then
-            If CInt(oTextBox.Text) >= MinValue And CInt(oTextBox.Text) <= MaxValue Then
-                blnReturnValue = True
-            End If
+            Try
+                If CInt(oTextBox.Text) >= MinValue And CInt(oTextBox.Text) <= MaxValue Then
+                    blnReturnValue = True
+                End If
+            Catch ex As OverflowException
+            End Try
         End If
 
         If blnReturnValue = False Then
@@ -266,10 +272,13 @@ Friend Class CheckData
         Dim blnReturnValue As Boolean = False
         Dim intTextBoxValue As Integer
         If IsNumeric(oTextBox.Text) Then
-            intTextBoxValue = CInt(oTextBox.Text)
-            If intTextBoxValue >= MinValue And intTextBoxValue <= MaxValue Then
-                blnReturnValue = True
-            End If
+            Try
+                intTextBoxValue = CInt(oTextBox.Text)
+                If intTextBoxValue >= MinValue And intTextBoxValue <= MaxValue Then
+                    blnReturnValue = True
+                End If
+            Catch ex As OverflowException
+            End Try
         End If
 
         If blnReturnValue = False Then
@@ -292,9 +301,12 @@ Friend Class CheckData
     Public Shared Function ValidateNumber(ByVal oTextBox As TextBox, ByVal MinValue As Integer, ByVal MaxValue As Integer, ByVal ValidationText As String, ByVal intOriginalValue As Integer) As Boolean
         Dim blnReturnValue As Boolean = False
         If IsNumeric(oTextBox.Text) Then
-            If CInt(oTextBox.Text) >= MinValue And CInt(oTextBox.Text) <= MaxValue Then
-                blnReturnValue = True
-            End If
+            Try
+                If CInt(oTextBox.Text) >= MinValue And CInt(oTextBox.Text) <= MaxValue Then
+                    blnReturnValue = True
+                End If
+            Catch ex As OverflowException
+            End Try
         End If
 
         If blnReturnValue = False Then
@@ -319,12 +331,15 @@ Friend Class CheckData
         Dim blnReturnValue As Boolean = False
         Dim intCheck As Integer
         If IsNumeric(oTextBox.Text) Then
-            intCheck = CInt(oTextBox.Text)
-            If intCheck >= MinValue And CInt(oTextBox.Text) <= MaxValue Then
-                If (intCheck Mod intMultiple) = 0 Then
-                    blnReturnValue = True
+            Try
+                intCheck = CInt(oTextBox.Text)
+                If intCheck >= MinValue And CInt(oTextBox.Text) <= MaxValue Then
+                    If (intCheck Mod intMultiple) = 0 Then
+                        blnReturnValue = True
+                    End If
                 End If
-            End If
+            Catch ex As OverflowException
+            End Try
         End If
 
         If blnReturnValue = False Then
@@ -439,6 +454,9 @@ Friend Class CheckData
         Dim blnIPInRange As Boolean
 
         strTextBoxValue = oTextBox.Text.Trim
+        If strTextBoxValue.Length > intLength Then
+            blnReturnValue = False
+        End If
         For i As Integer = 0 To strTextBoxValue.Length - 1
             If Not strTextBoxValue(i) Like "[0-9.:*#-]" Then
                 blnReturnValue = False
@@ -527,6 +545,9 @@ Friend Class CheckData
         Dim blnIPInRange As Boolean
 
         strTextBoxValue = oTextBox.Text.Trim
+        If strTextBoxValue.Length > intLength Then
+            blnReturnValue = False
+        End If
         For i As Integer = 0 To strTextBoxValue.Length - 1
             If Not strTextBoxValue(i) Like "[0-9.:*#-]" Then
                 blnReturnValue = False
