@@ -37,25 +37,27 @@ Public Class ComboIcon
 		Dim Pos As New Rectangle
 		Pos = e.Bounds
 
-		Try
-			' Items that are not ComboBoxIconItem fail this cast and are drawn from ToString in
-			' the Catch. Index -1 draws the control's Text.
-			ii = CType(Items(e.Index), ComboBoxIconItem)
+		Using ForeBrush As New SolidBrush(e.ForeColor)
+			Try
+				' Items that are not ComboBoxIconItem fail this cast and are drawn from ToString in
+				' the Catch. Index -1 draws the control's Text.
+				ii = CType(Items(e.Index), ComboBoxIconItem)
 
-			If ii.ImageIndex <> -1 Then
-				ItemImages.Draw(e.Graphics, Pos.Left + 1, Pos.Top + 1, ii.ImageIndex)
-				' The text starts 3 pixels past the image width.
-				e.Graphics.DrawString(ii.Text, e.Font, New SolidBrush(e.ForeColor), Pos.Left + Size.Width + 3, Pos.Top + 1)
-			Else
-				e.Graphics.DrawString(ii.Text, e.Font, New SolidBrush(e.ForeColor), Pos.Left, Pos.Top)
-			End If
-		Catch ex As Exception
-			If e.Index <> -1 Then
-				e.Graphics.DrawString(Items(e.Index).ToString, e.Font, New SolidBrush(e.ForeColor), Pos.Left, Pos.Top)
-			Else
-				e.Graphics.DrawString(Text, e.Font, New SolidBrush(e.ForeColor), Pos.Left, Pos.Top)
-			End If
-		End Try
+				If ii.ImageIndex <> -1 Then
+					ItemImages.Draw(e.Graphics, Pos.Left + 1, Pos.Top + 1, ii.ImageIndex)
+					' The text starts 3 pixels past the image width.
+					e.Graphics.DrawString(ii.Text, e.Font, ForeBrush, Pos.Left + Size.Width + 3, Pos.Top + 1)
+				Else
+					e.Graphics.DrawString(ii.Text, e.Font, ForeBrush, Pos.Left, Pos.Top)
+				End If
+			Catch ex As Exception
+				If e.Index <> -1 Then
+					e.Graphics.DrawString(Items(e.Index).ToString, e.Font, ForeBrush, Pos.Left, Pos.Top)
+				Else
+					e.Graphics.DrawString(Text, e.Font, ForeBrush, Pos.Left, Pos.Top)
+				End If
+			End Try
+		End Using
 
 		MyBase.OnDrawItem(e)
 	End Sub
