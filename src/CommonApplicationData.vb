@@ -51,7 +51,7 @@ Public Class CommonApplicationData
 
             Dim certAccessRule As FileSystemAccessRule = New FileSystemAccessRule( _
         builtinUsersSid, FileSystemRights.FullControl, InheritanceFlags.None, _
-        PropagationFlags.InheritOnly, AccessControlType.Allow)
+        PropagationFlags.None, AccessControlType.Allow)
 
             Dim status As Boolean
             fSecurity.ModifyAccessRule(
@@ -104,7 +104,7 @@ Public Class CommonApplicationData
 
 						Dim certAccessRule As FileSystemAccessRule = New FileSystemAccessRule( _
 					builtinUsersSid, FileSystemRights.FullControl, InheritanceFlags.None, _
-					PropagationFlags.InheritOnly, AccessControlType.Allow)
+					PropagationFlags.None, AccessControlType.Allow)
 
 						Dim status As Boolean
 						fSecurity.ModifyAccessRule(
