@@ -287,9 +287,9 @@ Public Class LorroTix
     '' Get Client Account Number
     Public Shared Function getClientAccountNumber(ByVal CustomerID As Integer, ByVal _
                 ProductTable As String, ByVal ClientAccountField As String) As String
-        Dim ProductClientAccount As String = clsDatabase.ReadDatabaseField(ProductTable, ClientAccountField, CustomerID.ToString).ToString
+        Dim ProductClientAccount As String = Convert.ToString(clsDatabase.ReadDatabaseField(ProductTable, ClientAccountField, CustomerID.ToString))
 
-        If ProductClientAccount Is Nothing Then ProductClientAccount = "0000"
+        If String.IsNullOrEmpty(ProductClientAccount) Then ProductClientAccount = "0000"
         Return ProductClientAccount
     End Function
 
