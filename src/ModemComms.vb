@@ -491,7 +491,7 @@ Friend Class ModemComms
                         ModemFunctionState = ModemFunctionStates.Idle
                 End Select
 
-            Case ModemFunctionStates.FaxDefeatHangUp
+            Case ModemFunctionStates.FaxDefeatHangUp, ModemFunctionStates.FaxDefeatHangUpRetry
                 Select Case ModemResponse
                     Case ModemResponseCode.Ok, ModemResponseCode.NoCarrier
                         ' The redial wait is timed from here, since setConnectionStatus zeroes the
@@ -704,10 +704,13 @@ Friend Class ModemComms
             Case ModemFunctionStates.InitialiseEscape
                 SendNewModemFunction(ModemFunctionStates.InitialiseHangUp)
 
+            Case ModemFunctionStates.SendModemString, ModemFunctionStates.Dial, ModemFunctionStates.AnswerCallBack
+                SendModemFunction()
+
             Case ModemFunctionStates.FaxDefeatDial
                 SendNewModemFunction(ModemFunctionStates.FaxDefeatHangUp)
 
-            Case ModemFunctionStates.FaxDefeatHangUp
+            Case ModemFunctionStates.FaxDefeatHangUp, ModemFunctionStates.FaxDefeatHangUpRetry
                 SendNewModemFunction(ModemFunctionStates.FaxDefeatHangUpRetry)
 
             ' After the redial wait, the second call is placed in Dial state.
@@ -782,6 +785,7 @@ Friend Class ModemComms
 
             Case ModemFunctionStates.Connected
                 setConnectionStatus(ConnectionStates.Connected)
+                setTimeOut(0)
                 RaiseEvent NewModemState(ModemStates.Connected)
 
             Case ModemFunctionStates.Complete
@@ -904,7 +908,7 @@ Friend Class ModemComms
                     setTimeOut(FaxDefeatRingTime)
                 End If
 
-            Case ModemFunctionStates.FaxDefeatHangUp
+            Case ModemFunctionStates.FaxDefeatHangUp, ModemFunctionStates.FaxDefeatHangUpRetry
                 setTimeOut(ModemTimeOut.ModemCommand)
 
             Case ModemFunctionStates.Connected
