@@ -83,11 +83,11 @@ Public Class pageEco8Main
         ' Calls made before Load do nothing; Load performs the first fill.
         If Not blnFormLoaded Then Return         'Only refresh form data if the form has been loaded
 
-        Dim reader As System.Data.OleDb.OleDbDataReader 'OleDbDataReader object
+        Dim reader As System.Data.OleDb.OleDbDataReader = Nothing 'OleDbDataReader object
         Dim theConnectString As String = clsDatabase.ConnectStringBuild 'Fetch the appropriate connect string
 
+        Dim myConnect As New System.Data.OleDb.OleDbCommand
         Try
-            Dim myConnect As New System.Data.OleDb.OleDbCommand
             myConnect.Connection = New System.Data.OleDb.OleDbConnection(theConnectString)
             myConnect.Connection.Open()
 
@@ -154,13 +154,13 @@ Public Class pageEco8Main
                 chkDaySiren.Checked = CBool(reader.Item("AlarmDaySiren"))
             End If
 
-            reader.Close()
-            myConnect.Connection.Close()
-
         Catch eSQL As OleDb.OleDbException
             MsgBox(eSQL.Message, vbCritical, "SQL Error")
         Catch e As Exception
             MsgBox(e.Message, vbCritical, "General Error")
+        Finally
+            If reader IsNot Nothing Then reader.Close()
+            If myConnect.Connection IsNot Nothing Then myConnect.Connection.Close()
         End Try
 
     End Sub
