@@ -214,11 +214,12 @@ Public Class PageR8_R16Users
         'Thus, must check for null activeControl
 
         If Not Me.ActiveControl Is Nothing Then
-            ' Focus goes to two different buttons, so whichever control is active loses focus at
-            ' least once and its Validating and Validated events run. If Validating cancels,
-            ' Validated does not run and the last accepted code in strUserCode is what gets saved.
-            btnUser2Erase.Focus()
-            btnUser3Erase.Focus()
+            ' Focus goes to two different name boxes, which are never disabled, so whichever
+            ' control is active loses focus at least once and its Validating and Validated events
+            ' run. If Validating cancels, Validated does not run and the last accepted code in
+            ' strUserCode is what gets saved.
+            txtUserName2.Focus()
+            txtUserName1.Focus()
         End If
 
     End Sub
@@ -333,6 +334,7 @@ Public Class PageR8_R16Users
                     txtUserCode(intUserNumber).Text = ""
                     txtUserCode(intUserNumber).Enabled = False
                     If intUserNumber > 1 Then
+                        cboUserOperation(intUserNumber).Items.Clear()
                         cboUserOperation(intUserNumber).Items.AddRange(oUserOperation)
                         FindComboItem(cboUserOperation(intUserNumber), bytUserOperation(intUserNumber))
                         cboUserOperation(intUserNumber).Enabled = True
@@ -353,8 +355,8 @@ Public Class PageR8_R16Users
         End If
 
         Dim sConnString As String
-        Dim oCommand As OleDbCommand
-        Dim oReader As OleDbDataReader
+        Dim oCommand As OleDbCommand = Nothing
+        Dim oReader As OleDbDataReader = Nothing
 
         sConnString = clsDatabase.ConnectStringBuild()
 
@@ -392,6 +394,9 @@ Public Class PageR8_R16Users
             MsgBox(ex.Message, MsgBoxStyle.Critical, "SQL Error")
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "General Error")
+        Finally
+            If oReader IsNot Nothing AndAlso Not oReader.IsClosed Then oReader.Close()
+            If oCommand IsNot Nothing AndAlso oCommand.Connection IsNot Nothing Then oCommand.Connection.Close()
         End Try
 
         ' Filling the controls from code raises no Validated events, but the flag is cleared here
@@ -402,7 +407,7 @@ Public Class PageR8_R16Users
 
     Private Sub UpdateDatabase()
         Dim sConnString As String
-        Dim oCommand As OleDbCommand
+        Dim oCommand As OleDbCommand = Nothing
         Dim strSQL As String
 
         sConnString = clsDatabase.ConnectStringBuild()
@@ -444,6 +449,8 @@ Public Class PageR8_R16Users
             MsgBox(ex.Message, MsgBoxStyle.Critical, "SQL Error")
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "General Error")
+        Finally
+            If oCommand IsNot Nothing AndAlso oCommand.Connection IsNot Nothing Then oCommand.Connection.Close()
         End Try
 
     End Sub

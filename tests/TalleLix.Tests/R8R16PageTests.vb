@@ -157,6 +157,25 @@ Public Class R8R16PageTests
             End Sub))
     End Sub
 
+    ''' <summary>
+    ''' A code still being typed on the users page is saved when the screen saves without the
+    ''' focus leaving the box, while the erase buttons of unprogrammed users are disabled.
+    ''' </summary>
+    <Fact>
+    Public Sub UsersPageSavesTheCodeBeingTyped()
+        TestData.UseFreshDatabase()
+        Dim id As Integer = TestData.AddClient("Client", LorroTix.ProductModels.R8, 19).CustomerID
+
+        Assert.Empty(ShowScreen(FromClientPage(LorroTix.ProductModels.R8), LorroTix.PagesToShow.FirstPage,
+            Sub(screen)
+                Dim users As PageR8_R16Users = SelectPage(Of PageR8_R16Users)(screen, "Users")
+                Type(users.txtUser5Code, "5555")
+                screen.btnCloseProductForms.PerformClick()
+            End Sub))
+
+        Assert.Equal({"5555"}, Row("SELECT UserCode FROM tblR8_R16Users WHERE CustomerID = ? AND UserNumber = 5", id))
+    End Sub
+
     ''' <summary>The product as the client page's Product details gets it: its changed marks cleared.</summary>
     Private Function FromClientPage(Model As LorroTix.ProductModels) As ILorroTix
         Dim product As ILorroTix = LorroTix.getProductClass(Model)
