@@ -353,8 +353,8 @@ Partial Public Class PageR8_R16Zones
         If blnFormLoaded = False Then Exit Sub
 
         Dim SQL As String
-        Dim cmR8_R16Zones As OleDb.OleDbCommand
-        Dim drR8_R16Zones As OleDb.OleDbDataReader
+        Dim cmR8_R16Zones As OleDb.OleDbCommand = Nothing
+        Dim drR8_R16Zones As OleDb.OleDbDataReader = Nothing
         Dim connectstring As String = clsDatabase.ConnectStringBuild()
         Dim intZoneType As Integer
 
@@ -407,6 +407,9 @@ Partial Public Class PageR8_R16Zones
             MsgBox(SQLexc.Message, MsgBoxStyle.Critical, "SQL Error")
         Catch Exc As Exception
             MsgBox(Exc.Message, MsgBoxStyle.Critical, "General Error")
+        Finally
+            If drR8_R16Zones IsNot Nothing Then drR8_R16Zones.Close()
+            If cmR8_R16Zones IsNot Nothing AndAlso cmR8_R16Zones.Connection IsNot Nothing Then cmR8_R16Zones.Connection.Close()
         End Try
 
         ' Reset the Changed data flag
@@ -416,7 +419,7 @@ Partial Public Class PageR8_R16Zones
 
 
     Private Sub UpdateDatabase()
-        Dim cmR8Zones As OleDb.OleDbCommand
+        Dim cmR8Zones As OleDb.OleDbCommand = Nothing
         Dim connectstring As String = clsDatabase.ConnectStringBuild()
         Dim dataupdate As String
 
@@ -471,6 +474,8 @@ Partial Public Class PageR8_R16Zones
             MsgBox(SQLexc.Message, MsgBoxStyle.Critical, "SQL Error")
         Catch Exc As Exception
             MsgBox(Exc.Message, MsgBoxStyle.Critical, "General Error")
+        Finally
+            If cmR8Zones IsNot Nothing AndAlso cmR8Zones.Connection IsNot Nothing Then cmR8Zones.Connection.Close()
         End Try
 
     End Sub
