@@ -140,7 +140,7 @@ Partial Friend Class clsD16xCBus
                 If drZenritroCode("AlarmAlternateFormat") Then bByteSetting = bByteSetting Or 2
                 If drZenritroCode("AlarmDayXpander") Then bByteSetting = bByteSetting Or 4
                 If drZenritroCode("AlarmExcludeXpander") Then bByteSetting = bByteSetting Or 8
-                bDataOut(Me.LATEST_VERSION) = bByteSetting
+                bDataOut(15) = bByteSetting
 
 
                 'Alarm settings 10
@@ -218,7 +218,7 @@ Partial Friend Class clsD16xCBus
             '	Users
             '----------------------------------------------------------------
 
-            sSQL = "SELECT * from tblD8_D16Users WHERE CustomerID = " & Globals.cCustomer.CustomerID.ToString
+            sSQL = "SELECT * from tblD8_D16Users WHERE CustomerID = " & sCustomerID
 
             If clsDatabase.FillDataTable(dtTable2, sSQL) = True Then
                 For i = 1 To 99
@@ -289,8 +289,7 @@ Partial Friend Class clsD16xCBus
             '---------------------------------------------------------
             '	Zone Programming
             '---------------------------------------------------------
-            sSQL = "SELECT * from tblD8_D16Zones WHERE CustomerID = " & _
-            Globals.cCustomer.CustomerID.ToString
+            sSQL = "SELECT * from tblD8_D16Zones WHERE CustomerID = " & sCustomerID
 
             If clsDatabase.FillDataTable(dtTable2, sSQL) = True Then
                 For i = 1 To 16
