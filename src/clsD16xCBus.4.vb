@@ -195,7 +195,7 @@ Partial Friend Class clsD16xCBus
 				Exit Function
 			End If
 			
-			strSql = "SELECT * from tblD8_D16Users" & " WHERE CustomerID = " & Globals.cCustomer.CustomerID.ToString
+			strSql = "SELECT * from tblD8_D16Users" & " WHERE CustomerID = " & strCustomerId
 			If clsDatabase.FillDataTable(tblDevice, strSql) = True Then
 				For bitNo = 1 To 99
 					' After user 56 the counter jumps to 99, so the loop handles users 1 to 56 and
@@ -258,7 +258,7 @@ Partial Friend Class clsD16xCBus
 				Exit Function
 			End If
 			
-			strSql = "SELECT * from tblD8_D16Zones" & " WHERE CustomerID = " & Globals.cCustomer.CustomerID.ToString
+			strSql = "SELECT * from tblD8_D16Zones" & " WHERE CustomerID = " & strCustomerId
 			If clsDatabase.FillDataTable(tblDevice, strSql) = True Then
 				For bitNo = 1 To 16
 					rowMessages = tblDevice.Select("ZoneNumber = " & bitNo.ToString)(0)
