@@ -103,7 +103,7 @@ Partial Friend Class clsD16xCBus
                 ' makes CByte throw, which ends the whole encode.
                 bits = CByte((bits) + CByte(row("AlarmSupervisoryRate")))
                 ' From here on, the "Byte n" labels count option bytes, not array indices: byte 5
-                ' goes to 12, 6 to 13, 7 to 14, 8 to LATEST_VERSION and 9 to 16.
+                ' goes to 12, 6 to 13, 7 to 14, 8 to 15 and 9 to 16.
                 theData(12) = bits
                 'Byte 6
                 bits = 0
@@ -130,9 +130,7 @@ Partial Friend Class clsD16xCBus
                 If CType(row("AlarmAlternateFormat"), Boolean) Then bits = bits Or 2
                 If CType(row("AlarmDayXpander"), Boolean) Then bits = bits Or 4
                 If CType(row("AlarmExcludeXpander"), Boolean) Then bits = bits Or 8
-                ' The index is the LATEST_VERSION constant, so changing that constant moves where
-                ' this byte is written.
-                theData(LATEST_VERSION) = bits
+                theData(15) = bits
 
                 'Byte 9 New V14 - currently defined though in the Alarm file
                 bits = 0
@@ -210,7 +208,7 @@ Partial Friend Class clsD16xCBus
                 Exit Function
             End If
 
-            mySQL = "SELECT * from tblD8_D16Users WHERE CustomerID = " & Globals.cCustomer.CustomerID.ToString
+            mySQL = "SELECT * from tblD8_D16Users WHERE CustomerID = " & X
             If clsDatabase.FillDataTable(tbl, mySQL) Then
 
                 ' Users 1 to 56 are encoded, then user 99. When i reaches 57 it is forced to 99,
@@ -262,7 +260,7 @@ Partial Friend Class clsD16xCBus
             End If
 
             'Now get all the Zone Data
-            mySQL = "SELECT * from tblD8_D16Zones WHERE CustomerID = " & Globals.cCustomer.CustomerID.ToString
+            mySQL = "SELECT * from tblD8_D16Zones WHERE CustomerID = " & X
             If clsDatabase.FillDataTable(tbl, mySQL) Then
                 For i = 1 To 16
                     ' As with users, a missing ZoneNumber row throws and the encode returns
