@@ -525,6 +525,10 @@ Partial Friend Class clsD16xCBus
             D16Dialler2.Dispose()
         End If
 
+        If D16AccessControl Is Nothing = False Then
+            D16AccessControl.Dispose()
+        End If
+
         If D16CBus Is Nothing = False Then
             D16CBus.Dispose()
         End If
@@ -550,6 +554,7 @@ Partial Friend Class clsD16xCBus
         D16Zones = Nothing
         D16Dialler = Nothing
         D16Dialler2 = Nothing
+        D16AccessControl = Nothing
         D16CBus = Nothing
         D16RealTimeClock = Nothing
         D16Events = Nothing
