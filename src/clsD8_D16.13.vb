@@ -379,7 +379,7 @@ Partial Friend Class clsD8_D16
                     SQL += setup.getNewSQLBooleanW16("ZoneOutputAuxilary2", 110, ii, 1440 + UserEEaddress, dr)
 
                     SQL += setup.getNewSQLBooleanW16("ZoneReportAlarm", 196, ii, 1456 + UserEEaddress, dr)
-                    SQL += setup.getNewSQLBooleanW16("ZoneReportRestore", 198, ii, 1472 + UserEEaddress, dr)
+                    SQL += setup.getNewSQLBooleanW16("ZoneReportRestore", 200, ii, 1472 + UserEEaddress, dr)
                     SQL += setup.getNewSQLBooleanW16("ZoneReportMultiple", 204, ii, 1488 + UserEEaddress, dr)
                     SQL += setup.getNewSQLBooleanW16("ZoneReportToClient2", 206, ii, 1504 + UserEEaddress, dr)
                     SQL += setup.getNewSQLBooleanW16("ZoneReportSupervisory", 213, ii, 1520 + UserEEaddress, dr)

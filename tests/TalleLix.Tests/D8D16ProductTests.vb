@@ -34,6 +34,27 @@ Public Class D8D16ProductTests
         Assert.True(CheckData.OptionsChanged(clsD8_D16.ProductOption.AlarmSupervisoryTime))
     End Sub
 
+    ''' <summary>
+    ''' A flag goes out in its own bit of the version's memory map and comes back into its row.
+    ''' </summary>
+    <Theory>
+    <InlineData(LorroTix.ProductModels.D16, 60, "tblD8_D16Zones", "ZoneReportRestore", "ZoneNumber = 1", 201, 1)>
+    Public Sub FlagIsEncodedAtTheVersionsBitAndDecodedBack(Model As LorroTix.ProductModels, Version As Integer, Table As String, Column As String, Row As String, Address As Integer, Mask As Integer)
+        TestData.UseFreshDatabase()
+        Dim customer As clsCustomer = TestData.AddClient("Flag", Model, Version)
+        Dim product As ILorroTix = LorroTix.getProductClass(Model)
+        Dim where As String = " WHERE CustomerID = ?" & If(Row = "", "", " AND " & Row)
+        TestData.Execute("UPDATE " & Table & " SET " & Column & " = ?" & where, True, customer.CustomerID)
+
+        Dim memory() As Byte = Nothing
+        Assert.Empty(TestData.CloseDialogs(Sub() memory = CType(product.getProductData(customer, LorroTix.ProductDataTypes.ProgramOptionsData), Byte())))
+        Assert.Equal(Mask, memory(Address) And Mask)
+
+        TestData.Execute("UPDATE " & Table & " SET " & Column & " = ?" & where, False, customer.CustomerID)
+        Assert.Empty(TestData.CloseDialogs(Sub() product.UpdateProductData(customer, LorroTix.ProductDataTypes.ProgramOptionsData, memory)))
+        Assert.True(CBool(TestData.Query("SELECT " & Column & " FROM " & Table & where, customer.CustomerID).Rows(0)(0)))
+    End Sub
+
     <Fact>
     Public Sub FactoryDefaultResetsOptionsAndUserAreasAndKeepsUsersEventsClockAndStatus()
         TestData.UseFreshDatabase()
