@@ -66,7 +66,7 @@ Partial Friend Class clsD8_D16
                 SQLStatement &= SQLEncoder.getNewSQLBoolean("AlarmSetExitWait", 0, 7, 70, DataRow) 'New in V7
 
                 SQLStatement &= SQLEncoder.getNewSQLBoolean("AlarmTamperReset", 1, 0, 123, DataRow)
-                SQLStatement &= SQLEncoder.getNewSQLBoolean("AlarmTamperStrobe", 1, 1, MAX_PACKET_DATA_LENGTH_V5, DataRow)
+                SQLStatement &= SQLEncoder.getNewSQLBoolean("AlarmTamperStrobe", 1, 1, 124, DataRow)
                 SQLStatement &= SQLEncoder.getNewSQLBoolean("AlarmTamperSonalert", 1, 2, 125, DataRow)
                 SQLStatement &= SQLEncoder.getNewSQLBoolean("AlarmTamperSiren", 1, 3, 126, DataRow)
                 SQLStatement &= SQLEncoder.getNewSQLBoolean("AlarmPanicReset", 1, 4, 127, DataRow)
@@ -136,10 +136,10 @@ Partial Friend Class clsD8_D16
 
                 SQLStatement &= SQLEncoder.getNewSQLBoolean("AlarmOutputExpansion", 15, 0, 108, DataRow)
                 SQLStatement &= SQLEncoder.getNewSQLBoolean("AlarmAlternateFormat", 15, 1, 109, DataRow)
-                SQLStatement &= SQLEncoder.getNewSQLBoolean("AlarmDayXpander", 15, 2, LATEST_VERSION, DataRow)
+                SQLStatement &= SQLEncoder.getNewSQLBoolean("AlarmDayXpander", 15, 2, 110, DataRow)
                 SQLStatement &= SQLEncoder.getNewSQLBoolean("AlarmExcludeXpander", 15, 3, 111, DataRow)
                 SQLStatement &= SQLEncoder.getNewSQLBoolean("AlarmExpanderFormat2", 15, 4, 112, DataRow)
-                SQLStatement &= SQLEncoder.getNewSQLBoolean("AlarmUserCodes13To16OutputPulse", 15, 4, 113, DataRow) 'new in V5
+                SQLStatement &= SQLEncoder.getNewSQLBoolean("AlarmUserCodes13To16OutputPulse", 15, 5, 113, DataRow) 'new in V5
 
                 SQLStatement &= SQLEncoder.getNewSQLBoolean("AlarmKeyswitchLatched", 16, 0, 136, DataRow) 'Version 7
                 SQLStatement &= SQLEncoder.getNewSQLBoolean("AlarmMonitorArmChirps", 16, 1, 137, DataRow) 'Version 7
@@ -176,7 +176,7 @@ Partial Friend Class clsD8_D16
                 ' the zone word blocks that start at 46.
                 SQLStatement &= SQLEncoder.getNewSQLByte("AlarmEntryDelayTime2", 43, 58, DataRow)
                 SQLStatement &= SQLEncoder.getNewSQLByte("AlarmAreaExitDelay", 44, 59, DataRow)
-                SQLStatement &= SQLEncoder.getNewSQLByte("AlarmResetTime", 45, MAX_PACKET_DATA_LENGTH_V8, DataRow)
+                SQLStatement &= SQLEncoder.getNewSQLByte("AlarmResetTime", 45, 60, DataRow)
                 SQLStatement &= SQLEncoder.getNewSQLByte("AlarmSupervisoryTime", 215, 61, DataRow)
                 SQLStatement &= SQLEncoder.getNewSQLByte("OptionsEOLResistor", 250, 144, DataRow)
 
@@ -485,7 +485,7 @@ Partial Friend Class clsD8_D16
                     SQLStatement &= SQLEncoder.getNewSQLBooleanW16("ZoneOutputAuxilary2", 110, (EEPROMPosition And 15), 1440 + EEPROMPosition, DataRow)
 
                     SQLStatement &= SQLEncoder.getNewSQLBooleanW16("ZoneReportAlarm", 196, (EEPROMPosition And 15), 1456 + EEPROMPosition, DataRow)
-                    SQLStatement &= SQLEncoder.getNewSQLBooleanW16("ZoneReportRestore", 198, (EEPROMPosition And 15), 1472 + EEPROMPosition, DataRow)
+                    SQLStatement &= SQLEncoder.getNewSQLBooleanW16("ZoneReportRestore", 200, (EEPROMPosition And 15), 1472 + EEPROMPosition, DataRow)
                     SQLStatement &= SQLEncoder.getNewSQLBooleanW16("ZoneReportMultiple", 204, (EEPROMPosition And 15), 1488 + EEPROMPosition, DataRow)
                     SQLStatement &= SQLEncoder.getNewSQLBooleanW16("ZoneReportToClient2", 206, (EEPROMPosition And 15), 1504 + EEPROMPosition, DataRow)
                     SQLStatement &= SQLEncoder.getNewSQLBooleanW16("ZoneReportSupervisory", 213, (EEPROMPosition And 15), 1520 + EEPROMPosition, DataRow)
