@@ -115,7 +115,7 @@ Partial Friend Class clsD8_D16
                 SQLStatement &= sqlEncode.getNewSQLBoolean("AlarmDayXpander", 15, 2, 110, rowData)
                 SQLStatement &= sqlEncode.getNewSQLBoolean("AlarmExcludeXpander", 15, 3, 111, rowData)
                 SQLStatement &= sqlEncode.getNewSQLBoolean("AlarmExpanderFormat2", 15, 4, 112, rowData)
-                SQLStatement &= sqlEncode.getNewSQLBoolean("AlarmUserCodes13To16OutputPulse", 15, 4, 113, rowData)
+                SQLStatement &= sqlEncode.getNewSQLBoolean("AlarmUserCodes13To16OutputPulse", 15, 5, 113, rowData)
                 SQLStatement &= sqlEncode.getNewSQLBoolean("AlarmKeyswitchLatched", 16, 0, 136, rowData)
                 SQLStatement &= sqlEncode.getNewSQLBoolean("AlarmMonitorArmChirps", 16, 1, 137, rowData)
                 SQLStatement &= sqlEncode.getNewSQLBoolean("AlarmMonitor4ButtonKey", 16, 2, 138, rowData)
