@@ -115,9 +115,12 @@ Partial Friend Class clsD8_D16
         End If
         If Not (D8MainPage Is Nothing) Then D8MainPage.Dispose()
         If Not (D8AuxilaryOutput Is Nothing) Then D8AuxilaryOutput.Dispose()
+        If Not (D8AuxilaryOutputV60 Is Nothing) Then D8AuxilaryOutputV60.Dispose()
         If Not (D8Users Is Nothing) Then D8Users.Dispose()
         If Not (D8Zones Is Nothing) Then D8Zones.Dispose()
         If Not (D8Dialler Is Nothing) Then D8Dialler.Dispose()
+        If Not (D8DiallerV100 Is Nothing) Then D8DiallerV100.Dispose()
+        If Not (D8RealTimeClock Is Nothing) Then D8RealTimeClock.Dispose()
         If Not (D8Dialler2 Is Nothing) Then D8Dialler2.Dispose()
         If Not (D8Events Is Nothing) Then D8Events.Dispose()
         If Not (D8AccessControl Is Nothing) Then D8AccessControl.Dispose()
@@ -129,6 +132,7 @@ Partial Friend Class clsD8_D16
         ' Fields are cleared so that later Is Nothing checks see the pages as closed.
         D8MainPage = Nothing
         D8AuxilaryOutput = Nothing
+        D8AuxilaryOutputV60 = Nothing
         D8Users = Nothing
         D8Zones = Nothing
         D8Dialler = Nothing
