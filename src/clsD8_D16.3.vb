@@ -311,7 +311,7 @@ Partial Friend Class clsD8_D16
             End If
 
             ' Get the User Details
-            cmdText = "SELECT * from " + "tblD8_D16Users" + " WHERE " + "CustomerID" + " = " + Globals.cCustomer.CustomerID.ToString
+            cmdText = "SELECT * from " + "tblD8_D16Users" + " WHERE " + "CustomerID" + " = " + MyCustomerID
             If clsDatabase.FillDataTable(datTable, cmdText) = True Then
                 ' Loop for each record
                 For i = 1 To 99
@@ -376,7 +376,7 @@ Partial Friend Class clsD8_D16
                 Return Nothing
             End If
 
-            cmdText = "SELECT * from " + "tblD8_D16Zones" + " WHERE " + "CustomerID" + " = " + Globals.cCustomer.CustomerID.ToString
+            cmdText = "SELECT * from " + "tblD8_D16Zones" + " WHERE " + "CustomerID" + " = " + MyCustomerID
             If clsDatabase.FillDataTable(datTable, cmdText) = True Then
                 ' Ok, loop for each of the 16 records
                 Dim MaxZones As Integer
@@ -404,9 +404,9 @@ Partial Friend Class clsD8_D16
                         tByte = CByte(datRow1("ZoneEntryDelayType"))
                         ' This uses the same two-byte stride per delay type. The zones 9 to 16
                         ' branch writes to 51 + 2 × type instead.
-                        tempArray(MAX_PACKET_DATA_LENGTH_V4 + (tByte * 2)) += CByte(k)
+                        tempArray(52 + (tByte * 2)) += CByte(k)
                         If CBool(datRow1("ZoneLockout")) = True Then
-                            tempArray(MAX_PACKET_DATA_LENGTH_V8) += CByte(k)
+                            tempArray(60) += CByte(k)
                         End If
                         ' From here to byte 86 each option is a byte pair: zones 9 to 16 use the
                         ' odd byte and zones 1 to 8 the even byte after it. For example, zone 2
@@ -701,7 +701,7 @@ Partial Friend Class clsD8_D16
 
                 PhoneNo = CStr(datRow1("DiallerFollowMePhoneNo"))
                 tempArray(123) = CByte(PhoneNo.Length)
-                PlacePhoneNoInMessage(tempArray, MAX_PACKET_DATA_LENGTH_V5, PhoneNo, 16)
+                PlacePhoneNoInMessage(tempArray, 124, PhoneNo, 16)
 
                 ' Each account number has a 2-byte slot, at 132 to 133 and 134 to 135, just ahead
                 ' of the zone report bytes from 136.
