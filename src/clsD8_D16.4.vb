@@ -368,7 +368,7 @@ Partial Friend Class clsD8_D16
                 Return Nothing
             End If
 
-            strSQL = "SELECT * from tblD8_D16Users WHERE CustomerID = " & Globals.cCustomer.CustomerID.ToString
+            strSQL = "SELECT * from tblD8_D16Users WHERE CustomerID = " & strCustomerID
             If clsDatabase.FillDataTable(MalTable, strSQL) Then
                 i = 1
                 Do While i <= 56
@@ -424,7 +424,7 @@ Partial Friend Class clsD8_D16
                 Return Nothing
             End If
 
-            strSQL = "SELECT * from tblD8_D16Zones WHERE CustomerID = " & Globals.cCustomer.CustomerID.ToString
+            strSQL = "SELECT * from tblD8_D16Zones WHERE CustomerID = " & strCustomerID
             If clsDatabase.FillDataTable(MalTable, strSQL) Then
                 ' c now holds the zone count, not a user bit: 16 for D16 and 8 for every other
                 ' model.
