@@ -312,11 +312,11 @@ Partial Class clsD8_D16
                         If (bytPanelData(46) And iBitMask) > 0 Then bytTmp = 1
                         If (bytPanelData(48) And iBitMask) > 0 Then bytTmp = 2
                         If (bytPanelData(50) And iBitMask) > 0 Then bytTmp = 3
-                        If (bytPanelData(MAX_PACKET_DATA_LENGTH_V4) And iBitMask) > 0 Then bytTmp = 4
+                        If (bytPanelData(52) And iBitMask) > 0 Then bytTmp = 4
                         If (bytPanelData(54) And iBitMask) > 0 Then bytTmp = 5
                         If (bytPanelData(56) And iBitMask) > 0 Then bytTmp = 6
                         If (bytPanelData(58) And iBitMask) > 0 Then bytTmp = 7
-                        If (bytPanelData(MAX_PACKET_DATA_LENGTH_V8) And iBitMask) > 0 Then bytTmp = 8
+                        If (bytPanelData(60) And iBitMask) > 0 Then bytTmp = 8
                         strSQL &= "ZoneVibrationSensitivityValue = " & CheckByte(bytTmp, drow("ZoneVibrationSensitivityValue"), 1216 + iZone - 1).ToString & ", "
                         strSQL &= "ZoneTwoTrigger = " & CheckBoolean(CBool(bytPanelData(62) And iBitMask), drow("ZoneTwoTrigger"), 1232 + iZone - 1).ToString & ", "
                         bytTmp = 0
@@ -401,7 +401,7 @@ Partial Class clsD8_D16
                 strSQL &= "DiallerEnableRemoteStatusReporting = " & CheckBoolean(CBool(bytPanelData(11) And &H20), drow("DiallerEnableRemoteStatusReporting"), 569).ToString & ", "
                 strSQL &= "DiallerEnableRemoteEventReporting = " & CheckBoolean(CBool(bytPanelData(11) And &H40), drow("DiallerEnableRemoteEventReporting"), 570).ToString & ", "
                 strSQL &= "DiallerEnableRemoteCallBack = " & CheckBoolean(CBool(bytPanelData(11) And &H80), drow("DiallerEnableRemoteCallBack"), 571).ToString & ", "
-                strSQL &= "DiallerPrimaryPhoneNo = '" & CheckString(getPhoneNoString(bytPanelData, 111, bytPanelData(LATEST_VERSION)), drow("DiallerPrimaryPhoneNo"), 472).Replace("'", "''") & "', "
+                strSQL &= "DiallerPrimaryPhoneNo = '" & CheckString(getPhoneNoString(bytPanelData, 111, bytPanelData(110)), drow("DiallerPrimaryPhoneNo"), 472).Replace("'", "''") & "', "
                 ' The third argument for each phone number is read from the byte just before its
                 ' digits: 119 before 120, 128 before 129, and so on, with each number 9 bytes
                 ' apart.

@@ -237,10 +237,7 @@ Partial Friend Class clsD8_D16
             End If
 
             'tblD8_D16Users ------------------------------------------------------------------------
-            sSQL = "SELECT * from tblD8_D16Users WHERE CustomerID = " & Globals.cCustomer.CustomerID.ToString 'Build SQL
-            ' This query and the zones query are keyed on Globals.cCustomer.CustomerID, while the
-            ' other tables use the ID from CustomerProductDetails. Both must name the same
-            ' customer for the image to hold one customer's settings.
+            sSQL = "SELECT * from tblD8_D16Users WHERE CustomerID = " & sCustomerID 'Build SQL
             If clsDatabase.FillDataTable(dt, sSQL) Then 'Check the query
                 'For each User record read............
                 For iUser = 1 To 99
@@ -290,7 +287,7 @@ Partial Friend Class clsD8_D16
             End If
 
             'tblD8_D16Zones ------------------------------------------------------------------------
-            sSQL = "SELECT * from tblD8_D16Zones WHERE CustomerID = " & Globals.cCustomer.CustomerID.ToString 'Build SQL
+            sSQL = "SELECT * from tblD8_D16Zones WHERE CustomerID = " & sCustomerID 'Build SQL
             ' A D16 reads 16 zone rows. Every other model reads zones 1 to 8 only.
             If clsDatabase.FillDataTable(dt, sSQL) Then 'Check the query
                 'For each Zone record read...........                
@@ -483,7 +480,7 @@ Partial Friend Class clsD8_D16
                 ' count, and a count above 255 overflows the byte. The column was converted to
                 ' String just above, and a DBNull value fails that conversion and ends in the
                 ' Catch.
-                bMessage(LATEST_VERSION) = sPhone.Length
+                bMessage(110) = sPhone.Length
                 DataConversion.PlacePhoneNoInMessage(bMessage, 111, sPhone, 30)
 
                 sPhone = dr.Item("DiallerSecondaryPhoneNo")
@@ -540,9 +537,9 @@ Partial Friend Class clsD8_D16
                 If dr.Item("DiallerMiscRestoreSupervisionFail") Then iByte = iByte Or 8
                 If dr.Item("DiallerMiscRestorePanelBattery") Then iByte = iByte Or 16
                 If dr.Item("DiallerMiscRestoreMainsFail") Then iByte = iByte Or 32
-                ' The first restore-reporting byte is written at index EVENT_DATA_LENGTH_V4, which
-                ' must lie within 0 to 475. Bits 64 and 128 of it are never set.
-                bMessage(EVENT_DATA_LENGTH_V4) = iByte
+                ' The first restore-reporting byte is written at index 200. Bits 64 and 128 of it
+                ' are never set.
+                bMessage(200) = iByte
 
                 'Byte 201
                 iByte = DB_FALSE
