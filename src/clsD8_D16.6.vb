@@ -219,7 +219,7 @@ Partial Class clsD8_D16
                 Value(1) = CBool(rec("Aux3Area2Armed"))        ' BIT1 AUX 3 - AREA 2 ARMED
                 Value(2) = CBool(rec("Aux3MonitorArmed"))        ' BIT2 AUX 3 - MONITOR ARMED
                 Value(3) = CBool(rec("Aux3KeypadToggle"))        ' BIT3 AUX 3 - KEYPAD TOGGLE
-                Value(5) = CBool(rec("Aux3TelephoneRemoteToggle"))        ' BIT5 AUX 3 - TELEPHONE REMOTE TOGGLE
+                Value(4) = CBool(rec("Aux3TelephoneRemoteToggle"))        ' BIT4 AUX 3 - TELEPHONE REMOTE TOGGLE
                 Value(7) = CBool(rec("Aux3PulseOutput"))        ' BIT7 AUX 3 - PULSE OUTPUT
                 D8D16_Data(&H1C) = Value.Data
                 Value = New Bits8(0)
@@ -322,14 +322,14 @@ Partial Class clsD8_D16
                     If CBool(rec("ZoneOutputAuxilary1")) Then D8D16_Data(&H6C + int2) += CByte(bValue)
                     If CBool(rec("ZoneOutputAuxilary2")) Then D8D16_Data(&H6E + int2) += CByte(bValue)
                     If CBool(rec("ZoneReportAlarm")) Then D8D16_Data(&HC4 + int2) += CByte(bValue)
-                    If CBool(rec("ZoneReportRestore")) Then D8D16_Data(EVENT_DATA_LENGTH_V4 + int2) += CByte(bValue)
+                    If CBool(rec("ZoneReportRestore")) Then D8D16_Data(&HC8 + int2) += CByte(bValue)
                     If CBool(rec("ZoneReportMultiple")) Then D8D16_Data(&HCC + int2) += CByte(bValue)
                     If CBool(rec("ZoneReportToClient2")) Then D8D16_Data(&HCE + int2) += CByte(bValue)
                     If CBool(rec("ZoneReportSupervisory")) Then D8D16_Data(&HD5 + int2) += CByte(bValue)
                     If CBool(rec("ZoneXpandFollower")) Then D8D16_Data(&HD8 + int2) += CByte(bValue)
                     If CBool(rec("ZoneXpandLatch")) Then D8D16_Data(&HDA + int2) += CByte(bValue)
                     'the following line aparently terminates something (instead of D8) for the D16 so don't run if zone > 8
-                    If int1 <= 8 AndAlso CBool(rec("ZoneNoMemoryWarning")) Then D8D16_Data(&HDC + int2) += CByte(bValue)
+                    If int1 <= 8 AndAlso CBool(rec("ZoneNoMemoryWarning")) Then D8D16_Data(&HDC) += CByte(bValue)
                     If CBool(rec("ZoneInputEnable")) Then D8D16_Data(D8_EEPROM_LENGTH_V4 + int2) += CByte(bValue)
                     If CByte(rec("ZoneType")) = LorroTix.ZoneType.Local Then D8D16_Data(&H1F3 + int2) += CByte(bValue)
                     strTemp = CStr(rec("ZoneIdCode"))
