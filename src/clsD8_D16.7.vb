@@ -263,7 +263,7 @@ Partial Class clsD8_D16
             b(1) = dr("Aux3Area2Armed")
             b(2) = dr("Aux3MonitorArmed")
             b(3) = dr("Aux3KeypadToggle")
-            b(5) = dr("Aux3TelephoneRemoteToggle")
+            b(4) = dr("Aux3TelephoneRemoteToggle")
             ' UNPROTECTED	Front-panel LED P150E1	LED is RYG LED
             'UNPROTECTED	Sonalert
             b(7) = dr("Aux3PulseOutput")
@@ -417,16 +417,16 @@ Partial Class clsD8_D16
                 If dr("ZoneOutputSonalert") Then EncodedData(104 + iByte) += iTemp
                 If dr("ZoneOutputSiren") Then EncodedData(106 + iByte) += iTemp
                 If dr("ZoneOutputAuxilary1") Then EncodedData(108 + iByte) += iTemp
-                If dr("ZoneOutputAuxilary2") Then EncodedData(LATEST_VERSION + iByte) += iTemp
+                If dr("ZoneOutputAuxilary2") Then EncodedData(110 + iByte) += iTemp
                 If dr("ZoneReportAlarm") Then EncodedData(196 + iByte) += iTemp
-                If dr("ZoneReportRestore") Then EncodedData(EVENT_DATA_LENGTH_V4 + iByte) += iTemp
+                If dr("ZoneReportRestore") Then EncodedData(200 + iByte) += iTemp
                 If dr("ZoneReportMultiple") Then EncodedData(204 + iByte) += iTemp
                 If dr("ZoneReportToClient2") Then EncodedData(206 + iByte) += iTemp
                 If dr("ZoneReportSupervisory") Then EncodedData(213 + iByte) += iTemp
                 If dr("ZoneXpandFollower") Then EncodedData(216 + iByte) += iTemp
                 If dr("ZoneXpandLatch") Then EncodedData(218 + iByte) += iTemp
                 If ii <= 8 Then
-                    If dr("ZoneNoMemoryWarning") Then EncodedData(220 + iByte) += iTemp
+                    If dr("ZoneNoMemoryWarning") Then EncodedData(220) += iTemp
                 End If
                 If dr("ZoneInputEnable") Then EncodedData(D8_EEPROM_LENGTH_V4 + iByte) += iTemp
                 ' Only zone type 2 sets a bit here. Other types leave the bit clear.
@@ -725,7 +725,7 @@ Partial Class clsD8_D16
                 b(0) = dr("AutoTimeArea1Disarm")
                 b(1) = dr("AutoTimeArea2Disarm")
                 b(2) = dr("AutoTimeMonitorDisarm")
-                b(2) = dr("AutoTimeUsesAlternateAux")
+                b(3) = dr("AutoTimeUsesAlternateAux")
                 'UNPROTECTED Bit 3	Counter P123E2
                 b(4) = dr("AutoTimeAux1Toggle")
                 b(5) = dr("AutoTimeAux1Pulse")
