@@ -298,7 +298,7 @@ Partial Friend Class clsD8_D16
                 tempBits(1) = dr("Aux3Area2Armed")
                 tempBits(2) = dr("Aux3MonitorArmed")
                 tempBits(3) = dr("Aux3KeypadToggle")
-                tempBits(5) = dr("Aux3TelephoneRemoteToggle")
+                tempBits(4) = dr("Aux3TelephoneRemoteToggle")
                 tempBits(7) = dr("Aux3PulseOutput")
                 bData(28) = tempBits.Data
 
@@ -985,7 +985,7 @@ Partial Friend Class clsD8_D16
                     tempBits(0) = dr("AutoTimeArea1Disarm")
                     tempBits(1) = dr("AutoTimeArea2Disarm")
                     tempBits(2) = dr("AutoTimeMonitorDisarm")
-                    tempBits(2) = dr("AutoTimeUsesAlternateAux")
+                    tempBits(3) = dr("AutoTimeUsesAlternateAux")
                     tempBits(4) = dr("AutoTimeAux1Toggle")
                     tempBits(5) = dr("AutoTimeAux1Pulse")
                     tempBits(6) = dr("AutoTimeAux2Toggle")

@@ -43,6 +43,7 @@ Public Class D8D16ProductTests
     <InlineData(LorroTix.ProductModels.D16, 100, "tblD8_D16", "AlarmUserCodes13To16OutputPulse", "", 15, 32)>
     <InlineData(LorroTix.ProductModels.D16, 60, "tblD8_D16Zones", "ZoneNoMemoryWarning", "ZoneNumber = 1", 220, 1)>
     <InlineData(LorroTix.ProductModels.D16, 80, "tblD8_D16AuxilaryOutputs", "Aux3TelephoneRemoteToggle", "", 28, 16)>
+    <InlineData(LorroTix.ProductModels.D16, 100, "tblD8_D16AuxilaryOutputs", "Aux3TelephoneRemoteToggle", "", 28, 16)>
     Public Sub FlagIsEncodedAtTheVersionsBitAndDecodedBack(Model As LorroTix.ProductModels, Version As Integer, Table As String, Column As String, Row As String, Address As Integer, Mask As Integer)
         TestData.UseFreshDatabase()
         Dim customer As clsCustomer = TestData.AddClient("Flag", Model, Version)
