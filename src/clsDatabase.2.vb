@@ -75,12 +75,17 @@ Class clsDatabaseCreator
 
         Catch SQL As OleDbException
             MsgBox(SQL.Message, MsgBoxStyle.Critical, "SQL Error")
+            If UpdateDatabaseForm IsNot Nothing Then UpdateDatabaseForm.Close()
             UpdateDatabaseForm = Nothing
             Return False
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "General Error")
+            If UpdateDatabaseForm IsNot Nothing Then UpdateDatabaseForm.Close()
             UpdateDatabaseForm = Nothing
             Return False
+        Finally
+            If SQLReader IsNot Nothing Then SQLReader.Close()
+            If SQLCommand IsNot Nothing AndAlso SQLCommand.Connection IsNot Nothing Then SQLCommand.Connection.Close()
         End Try
 
         ' Makes sure no progress form is left open after a successful check.
@@ -124,8 +129,7 @@ Class clsDatabaseCreator
                 If SQLReader IsNot Nothing Then SQLReader.Close()
                 .Connection.Close()
                 If boolUpdateDatabase Then
-                    UpdateDatabase(OldDatabaseName)
-                    ImportOldDatabase = True
+                    ImportOldDatabase = UpdateDatabase(OldDatabaseName)
                 Else
                     BackupDatabase()
                     File.Copy(OldDatabaseName, clsDatabase.getDatabaseFileName, True)
@@ -138,6 +142,9 @@ Class clsDatabaseCreator
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "General Error")
             ImportOldDatabase = False
+        Finally
+            If SQLReader IsNot Nothing Then SQLReader.Close()
+            If SQLCommand IsNot Nothing AndAlso SQLCommand.Connection IsNot Nothing Then SQLCommand.Connection.Close()
         End Try
 
         If UpdateDatabaseForm IsNot Nothing Then
@@ -275,6 +282,7 @@ Class clsDatabaseCreator
         Dim SQLCommand As New OleDbCommand
         SQLCommand.Connection = New OleDbConnection(strNewConn)
 
+        Try
         With SQLCommand
             .Connection.Open()
             For Each oldRow In OldDataTable.Rows
@@ -329,8 +337,9 @@ Class clsDatabaseCreator
                 CustomerIDMaps.Add(CustomerIDMap)
             Next oldRow
         End With
-
+        Finally
         SQLCommand.Connection.Close()
+        End Try
         SQLCommand = Nothing
 
     End Sub
