@@ -40,9 +40,9 @@ Friend Class clsDatabase
             & "Jet OLEDB:Database Password=DATABASE_PASSWORD_PLACEHOLDER;"
     End Function
     Public Shared Function ReadDatabaseField(ByVal Table As String, ByVal Field As String) As Object
-        Dim oConn As OleDbConnection
+        Dim oConn As OleDbConnection = Nothing
         Dim oCmd As OleDbCommand
-        Dim oRdr As OleDbDataReader
+        Dim oRdr As OleDbDataReader = Nothing
         Dim ConnectString As String
         Dim Result As Object = Nothing
 
@@ -68,6 +68,9 @@ Friend Class clsDatabase
             MsgBox(ex.Message, MsgBoxStyle.Critical, "SQL Error")
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "General Error")
+        Finally
+            If oRdr IsNot Nothing AndAlso Not oRdr.IsClosed Then oRdr.Close()
+            If oConn IsNot Nothing Then oConn.Close()
         End Try
         Return Result
     End Function
@@ -108,7 +111,7 @@ Friend Class clsDatabase
     Public Shared Sub CreateRecordIfNotExisting(ByVal Table As String, ByVal CustomerID As String)
         If RecordExists(Table, CustomerID) = False Then
             'OK create the record
-            Dim oConn As OleDbConnection
+            Dim oConn As OleDbConnection = Nothing
             Dim oCmd As OleDbCommand
             Try
                 oCmd = New OleDbCommand
@@ -124,11 +127,13 @@ Friend Class clsDatabase
                 MsgBox(ex.Message, MsgBoxStyle.Critical, "SQL Error")
             Catch ex As Exception
                 MessageBox.Show(ex.Message)
+            Finally
+                If oConn IsNot Nothing Then oConn.Close()
             End Try
         End If
     End Sub
     Public Shared Function ReadDatabaseField(ByVal Table As String, ByVal Field As String, ByVal CustomerID As String) As Object
-        Dim oConn As OleDbConnection
+        Dim oConn As OleDbConnection = Nothing
         Dim oCmd As OleDbCommand
         Dim oRdr As OleDbDataReader
         Dim ConnectString As String
@@ -158,11 +163,13 @@ Friend Class clsDatabase
             MsgBox(ex.Message, MsgBoxStyle.Critical, "SQL Error")
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "General Error")
+        Finally
+            If oConn IsNot Nothing Then oConn.Close()
         End Try
         Return Result
     End Function
     Public Shared Function UpdateDatabaseFields(ByVal Table As String, ByVal SQLNewFieldValues As String) As Boolean
-        Dim oConn As OleDbConnection
+        Dim oConn As OleDbConnection = Nothing
         Dim oCmd As OleDbCommand
         Dim SQLCmd As String
         Dim ConnectString As String
@@ -191,6 +198,8 @@ Friend Class clsDatabase
             MsgBox(ex.Message, MsgBoxStyle.Critical, "SQL Error")
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "General Error")
+        Finally
+            If oConn IsNot Nothing Then oConn.Close()
         End Try
         Return Result
     End Function
@@ -272,6 +281,8 @@ Friend Class clsDatabase
             Result = True
         Catch ex As Exception
             MessageBox.Show(ex.Message)
+        Finally
+            If oConn IsNot Nothing Then oConn.Close()
         End Try
         Return Result
     End Function
@@ -358,7 +369,7 @@ Friend Class clsDatabase
         Return Result
     End Function
     Public Shared Function ExecuteSQLStatement(ByVal SQLStatement As String) As Boolean
-        Dim oConn As OleDbConnection
+        Dim oConn As OleDbConnection = Nothing
         Dim oCmd As OleDbCommand
         Dim ConnectString As String
         Dim Result As Boolean
@@ -379,11 +390,13 @@ Friend Class clsDatabase
             MsgBox(ex.Message, MsgBoxStyle.Critical, "SQL Error")
         Catch ex As Exception
             MessageBox.Show(ex.Message)
+        Finally
+            If oConn IsNot Nothing Then oConn.Close()
         End Try
         Return (Result)
     End Function
     Public Shared Function ExecuteSQLStatements(ByVal SQLStatements As List(Of String)) As Boolean
-        Dim oConn As OleDbConnection
+        Dim oConn As OleDbConnection = Nothing
         Dim oCmd As OleDbCommand
         Dim ConnectString As String
         Dim Result As Boolean
@@ -395,11 +408,13 @@ Friend Class clsDatabase
             oConn = New OleDbConnection(ConnectString)
             oCmd.Connection = oConn
             oCmd.Connection.Open()
+            oCmd.Transaction = oCmd.Connection.BeginTransaction()
             For Each SQLStatement As String In SQLStatements
                 oCmd.CommandText = SQLStatement
                 'Ignor the return code
                 oCmd.ExecuteNonQuery()
             Next
+            oCmd.Transaction.Commit()
             oCmd.Connection.Close()
             oCmd = Nothing
             Result = True
@@ -407,6 +422,9 @@ Friend Class clsDatabase
             MsgBox(ex.Message, MsgBoxStyle.Critical, "SQL Error")
         Catch ex As Exception
             MessageBox.Show(ex.Message)
+        Finally
+            'Closing the connection rolls back any pending transaction
+            If oConn IsNot Nothing Then oConn.Close()
         End Try
         Return (Result)
     End Function
@@ -414,7 +432,7 @@ Friend Class clsDatabase
         '--------------------------------------------------------------------------
         ' Connection String is passed in
         '---------------------------------------
-        Dim oConn As OleDbConnection
+        Dim oConn As OleDbConnection = Nothing
         Dim oCmd As OleDbCommand
         Dim Result As Boolean
 
@@ -435,11 +453,13 @@ Friend Class clsDatabase
             MsgBox(ex.Message, MsgBoxStyle.Critical, "SQL Error")
         Catch ex As Exception
             MessageBox.Show(ex.Message)
+        Finally
+            If oConn IsNot Nothing Then oConn.Close()
         End Try
         Return (Result)
     End Function
     Public Shared Function ExecuteSQLUpdateStatement(ByVal SQLStatement As String) As Boolean
-        Dim oConn As OleDbConnection
+        Dim oConn As OleDbConnection = Nothing
         Dim oCmd As OleDbCommand
         Dim ConnectString As String
         Dim Result As Boolean
@@ -460,11 +480,13 @@ Friend Class clsDatabase
             MsgBox(ex.Message, MsgBoxStyle.Critical, "SQL Error")
         Catch ex As Exception
             MessageBox.Show(ex.Message)
+        Finally
+            If oConn IsNot Nothing Then oConn.Close()
         End Try
         Return (Result)
     End Function
     Public Shared Function ExecuteSQLUpdateStatement(ByVal SQLStatements As List(Of String)) As Boolean
-        Dim oConn As OleDbConnection
+        Dim oConn As OleDbConnection = Nothing
         Dim oCmd As OleDbCommand
         Dim ConnectString As String
         Dim Result As Boolean
@@ -488,6 +510,8 @@ Friend Class clsDatabase
             MsgBox(ex.Message, MsgBoxStyle.Critical, "SQL Error")
         Catch ex As Exception
             MessageBox.Show(ex.Message)
+        Finally
+            If oConn IsNot Nothing Then oConn.Close()
         End Try
         Return (Result)
     End Function
