@@ -221,7 +221,10 @@ Public Class clsDatabaseImport
             Return "'" & Value.ToString.Replace("'", "''") & "'"
         End If
         If Value Is Nothing OrElse Value Is DBNull.Value Then
-            Return String.Empty
+            Return "NULL"
+        End If
+        If ColumnType Is GetType(Date) Then
+            Return "'" & Convert.ToDateTime(Value).ToString("yyyy-MM-dd HH:mm:ss", Globalization.CultureInfo.InvariantCulture) & "'"
         End If
         Return Convert.ToString(Convert.ChangeType(Value, ColumnType))
     End Function

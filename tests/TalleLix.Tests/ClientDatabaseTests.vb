@@ -122,6 +122,7 @@ Public Class ClientDatabaseTests
         TestData.Query("DELETE FROM tblCustomer WHERE CustomerID = ?", dropped.CustomerID)
         TestData.Query("UPDATE tblD8_D16Users SET UserName = ? WHERE CustomerID = ? AND UserNumber = 1", "Ann", d16.CustomerID)
         TestData.Query("UPDATE tblD8_D16Users SET UserName = ? WHERE CustomerID = ? AND UserNumber = 1", "Bob", d8.CustomerID)
+        TestData.Query("UPDATE tblD8_D16Users SET UserRadioKey = NULL WHERE CustomerID = ? AND UserNumber = 1", d8.CustomerID)
         TestData.Query("UPDATE tblConfig SET DatabaseVersion = 20")
         IO.File.Copy(clsDatabase.getDatabaseFileName(), old)
         TestData.UseFreshDatabase()
