@@ -914,7 +914,7 @@ Public Class clsPacket
     Public ReadOnly Property EepromData() As Byte()
         Get
             Dim bytEepromData() As Byte
-            ReDim bytEepromData(EepromDataLength)
+            ReDim bytEepromData(EepromDataLength - 1)
 
             Array.Copy(bytPacket, EEPROM_DATA_START_POSITION, bytEepromData, 0,
                  EepromDataLength)
@@ -1092,7 +1092,7 @@ Public Class clsPacket
         Get
             Select Case bytPacket(COMMAND_POSITION)
                 Case 0 : Return "ACK"
-                Case 1 : Return "REQUEST ID"
+                Case 1 : Return "NAK"
                 Case 2 : Return "SEND ID"
                 Case 3 : Return "REQUEST ID"
                 Case &H10 : Return "REQUEST UPLOAD"
