@@ -86,13 +86,14 @@ Partial Friend Class clsEco8x
 	Friend Sub DefaultP97E(ByVal intCustomerID As Integer)
 		
 		Dim intUserNumber As Integer
-		Dim dbs As OleDbConnection 
+		Dim dbs As OleDbConnection = Nothing
 		Dim strConnect As String
 		
 		strConnect = clsDatabase.ConnectStringBuild
 		Try
 			Dim cmddb As New System.Data.OleDb.OleDbCommand
-			cmddb.Connection = New OleDbConnection(strConnect)
+			dbs = New OleDbConnection(strConnect)
+			cmddb.Connection = dbs
 			cmddb.Connection.Open()
 			' Rows are deleted and re-inserted, so columns not named take the table defaults.
 			cmddb.CommandText = ("DELETE from tblEco8" + (" WHERE CustomerID = " + intCustomerID.ToString()))
@@ -127,6 +128,8 @@ Partial Friend Class clsEco8x
 		Catch exError As System.Exception
 			' Errors are shown, not rethrown, so the caller still refreshes.
 			MessageBox.Show(exError.Message)
+		Finally
+			If dbs IsNot Nothing Then dbs.Dispose()
 		End Try
 		
 	End Sub
