@@ -146,7 +146,7 @@ Partial Class clsEco8x
             End If
 
             'Users data
-            strSQL = "SELECT * from tblEco8Users WHERE CustomerID = " & cCustomer.CustomerID.ToString
+            strSQL = "SELECT * from tblEco8Users WHERE CustomerID = " & CustomerIDString
             If clsDatabase.FillDataTable(table, strSQL) Then
                 ' The body runs for users 1-15 and then once for 99. At 16 the index jumps to 99,
                 ' and Next takes it to 100, which ends the loop. That is 16 passes in total.
@@ -182,7 +182,7 @@ Partial Class clsEco8x
             End If
 
             'Zone Options Data
-            strSQL = "SELECT * from tblEco8Zones WHERE CustomerID = " & cCustomer.CustomerID.ToString
+            strSQL = "SELECT * from tblEco8Zones WHERE CustomerID = " & CustomerIDString
             If clsDatabase.FillDataTable(table, strSQL) Then
                 ' Zone N uses bit N - 1 of each zone byte, so zone 8 is &H80. Zone bytes written
                 ' here are odd-numbered.
@@ -303,7 +303,7 @@ Partial Class clsEco8x
                 If CType(row("DiallerEnableRemoteUDload"), Boolean) Then DataByte = DataByte Or &H1
                 If CType(row("DiallerEnableRemoteEventReporting"), Boolean) Then DataByte = DataByte Or &H40
                 If CType(row("DiallerEnableRemoteCallBack"), Boolean) Then DataByte = DataByte Or &H80
-                proData(LATEST_VERSION) = DataByte
+                proData(11) = DataByte
 
                 'Dialler - phone numbers
                 PhoneNumber = row("DiallerPrimaryPhoneNo")

@@ -291,9 +291,9 @@ Partial Class clsEco8x
                 strSQL = strSQL & "DiallerEnableSwingerShutdown = " & CheckData.CheckBoolean((bytPanelData(10) And 8) <> 0, CBool(drRow("DiallerEnableSwingerShutdown")), 112).ToString() & ", "
                 strSQL = strSQL & "DiallerEnableLineFaultMonitor = " & CheckData.CheckBoolean((bytPanelData(10) And 16) <> 0, CBool(drRow("DiallerEnableLineFaultMonitor")), 113).ToString() & ", "
                 strSQL = strSQL & "DiallerTestReportClock = " & CheckData.CheckBoolean((bytPanelData(10) And 64) <> 0, CBool(drRow("DiallerTestReportClock")), 114).ToString() & ", "
-                strSQL = strSQL & "DiallerEnableRemoteUDload = " & CheckData.CheckBoolean((bytPanelData(LATEST_VERSION) And 1) <> 0, CBool(drRow("DiallerEnableRemoteUDload")), 99).ToString() & ", "
-                strSQL = strSQL & "DiallerEnableRemoteEventReporting = " & CheckData.CheckBoolean((bytPanelData(LATEST_VERSION) And 64) <> 0, CBool(drRow("DiallerEnableRemoteEventReporting")), 100).ToString() & ", "
-                strSQL = strSQL & "DiallerEnableRemoteCallBack = " & CheckData.CheckBoolean((bytPanelData(LATEST_VERSION) And 128) <> 0, CBool(drRow("DiallerEnableRemoteCallBack")), 101).ToString() & ", "
+                strSQL = strSQL & "DiallerEnableRemoteUDload = " & CheckData.CheckBoolean((bytPanelData(11) And 1) <> 0, CBool(drRow("DiallerEnableRemoteUDload")), 99).ToString() & ", "
+                strSQL = strSQL & "DiallerEnableRemoteEventReporting = " & CheckData.CheckBoolean((bytPanelData(11) And 64) <> 0, CBool(drRow("DiallerEnableRemoteEventReporting")), 100).ToString() & ", "
+                strSQL = strSQL & "DiallerEnableRemoteCallBack = " & CheckData.CheckBoolean((bytPanelData(11) And 128) <> 0, CBool(drRow("DiallerEnableRemoteCallBack")), 101).ToString() & ", "
                 ' Each phone number's digit count sits just before its digits: 91 for primary
                 ' digits at 92, 107 for secondary at 108, and 139 for call back at 140.
                 strSQL = strSQL & "DiallerPrimaryPhoneNo = '" & CheckData.CheckString(DataConversion.getPhoneNoString(bytPanelData, 92, bytPanelData(91)), CStr(drRow("DiallerPrimaryPhoneNo")), 60) & "', "
