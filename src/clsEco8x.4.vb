@@ -129,7 +129,7 @@ Partial Friend Class clsEco8x
                 Return Nothing
             End If
             'Users
-            SQLString = "SELECT * from tblEco8Users WHERE CustomerID = " & Globals.cCustomer.CustomerID.ToString
+            SQLString = "SELECT * from tblEco8Users WHERE CustomerID = " & sID
             If clsDatabase.FillDataTable(dt, SQLString) Then 'check if data in dt
                 ' Only users 1 to 15 and user 99 are processed. When c reaches 16 it is set to 99,
                 ' and Next then moves it to 100, which ends the loop.
@@ -167,7 +167,7 @@ Partial Friend Class clsEco8x
             End If
 
             'Zones
-            SQLString = "SELECT * from tblEco8Zones WHERE CustomerID = " & Globals.cCustomer.CustomerID.ToString
+            SQLString = "SELECT * from tblEco8Zones WHERE CustomerID = " & sID
             If clsDatabase.FillDataTable(dt, SQLString) Then 'check if data in dt
                 For c = 1 To 8
                     dr = dt.Select("ZoneNumber = " & c.ToString)(0)
@@ -239,8 +239,7 @@ Partial Friend Class clsEco8x
                 If dr.Item("DiallerEnableRemoteUDload") Then b = b Or &H1
                 If dr.Item("DiallerEnableRemoteEventReporting") Then b = b Or &H40
                 If dr.Item("DiallerEnableRemoteCallBack") Then b = b Or &H80
-                ' LATEST_VERSION is 11, so this byte goes to index 11, between bytes 10 and 12.
-                ProgDataArray(LATEST_VERSION) = b
+                ProgDataArray(11) = b
                 sData = dr.Item("DiallerPrimaryPhoneNo")
                 ' The length byte comes just before the digits it describes. A number longer than
                 ' 255 characters overflows it and ends in the Catch.
