@@ -118,7 +118,7 @@ Partial Friend Class clsEco8x
             End If
 
             ' ENCODE User table ===========================================================
-            sql = "SELECT * from tblEco8Users WHERE CustomerID = " & Globals.cCustomer.CustomerID.ToString
+            sql = "SELECT * from tblEco8Users WHERE CustomerID = " & CustomerID
             If clsDatabase.FillDataTable(dt, sql) Then
                 For UserNo As Integer = 1 To 99
                     ' The loop runs users 1 to 15 and then jumps straight to 99. After 99, Next
@@ -157,7 +157,7 @@ Partial Friend Class clsEco8x
             End If
 
             ' ENCODE Zone table ===========================================================
-            sql = "SELECT * from tblEco8Zones WHERE CustomerID = " & Globals.cCustomer.CustomerID.ToString
+            sql = "SELECT * from tblEco8Zones WHERE CustomerID = " & CustomerID
             If clsDatabase.FillDataTable(dt, sql) Then
                 For ZoneNo As Integer = 1 To 8
                     'Get associated data
@@ -238,9 +238,7 @@ Partial Friend Class clsEco8x
                 If dr("DiallerEnableRemoteUDload") Then Val = Val Or &H1
                 If dr("DiallerEnableRemoteEventReporting") Then Val = Val Or &H40
                 If dr("DiallerEnableRemoteCallBack") Then Val = Val Or &H80
-                ' LATEST_VERSION is 11, so this fills byte 11, between dialler byte 10 and alarm
-                ' byte 12. Changing the constant moves this byte.
-                Data(LATEST_VERSION) = Val
+                Data(11) = Val
                 '
                 Temp = dr("DiallerPrimaryPhoneNo")
                 ' Each phone number follows its length byte, and the digits from 92 have 15 bytes
