@@ -354,6 +354,7 @@ Partial Friend Class clsEco8x
         If Eco8Zones IsNot Nothing Then Eco8Zones.Dispose()
         If Eco8Dialler IsNot Nothing Then Eco8Dialler.Dispose()
         If Eco8Events IsNot Nothing Then Eco8Events.Dispose()
+        If Eco8RealTimeClock IsNot Nothing Then Eco8RealTimeClock.Dispose()
         If Eco8Pages IsNot Nothing Then Eco8Pages.Dispose()
 
         Eco8MainPage = Nothing
