@@ -3,9 +3,9 @@ Public Class frmAboutLorsalix
     Private Sub frmAbout_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
             Me.Text = "About " & My.Application.Info.Title
-            ' Owner is Nothing unless the form is shown with an owner; the exception then skips to
-            ' the Catch, so the labels below keep their designer text.
-            Me.Icon = Me.Owner.Icon
+            ' Owner is Nothing unless the form is shown with an owner; the icon is then
+            ' left as it is.
+            If Me.Owner IsNot Nothing Then Me.Icon = Me.Owner.Icon
             Me.lblTitle.Text = My.Application.Info.Title
             Me.lblVersion.Text = String.Format("Version {0}", My.Application.Info.Version.ToString)
             Me.lblCopyright.Text = My.Application.Info.Copyright
