@@ -29,8 +29,8 @@ Module mdlMain
 
         ' The mutex name is the per-user application data path with backslashes replaced, because
         ' Windows reads a backslash in a mutex name as a namespace separator. Only the first
-        ' instance gets createdNew True. The mutex is kept alive by the running message loop
-        ' below.
+        ' instance gets createdNew True. The mutex is kept alive until the message loop below
+        ' ends.
         Dim mutex As New Mutex(True, System.Windows.Forms.Application.UserAppDataPath.Replace("\", "_"), createdNew)
         ' Mono's named mutexes are local to one process, so a lock on a file in the same per-user
         ' folder, held while main runs, keeps a second start out there too.
@@ -98,6 +98,8 @@ Module mdlMain
             Catch ex As Exception
                 MsgBox(ex.Message, MsgBoxStyle.Critical Or MsgBoxStyle.OkOnly, "General Error")
             End Try
+            GC.KeepAlive(mutex)
+            GC.KeepAlive(instanceLock)
 
         End If
 
