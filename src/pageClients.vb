@@ -269,6 +269,8 @@ Public Class pageClients
 
 		Catch ex As Exception
 			MessageBox.Show(ex.Message)
+		Finally
+			If oConn IsNot Nothing Then oConn.Close()
 		End Try
 
 		ClientsLoad()
@@ -452,6 +454,7 @@ Public Class pageClients
 	End Sub
 
 	Private Sub setClientEdit()
+		If cboClient.SelectedIndex < 0 Then Exit Sub
 		blnEditClientName = True
 		intSelectedCustomerIndex = cboClient.SelectedIndex
 		' DropDown style makes the combo text editable. Renaming lasts until the list is opened or
