@@ -182,10 +182,10 @@ Public Class pageD16CBus
         EnsureValidate()
         ' Only save if the data has actually been validated and changed 
         If blnDataChanged Then
+            ' Now clear the changed flag 
+            blnDataChanged = False
             UpdateDatabase()
         End If
-        ' Now clear the changed flag 
-        blnDataChanged = False
     End Sub
 
 #End Region
@@ -360,8 +360,8 @@ Public Class pageD16CBus
 
     Public Sub RefreshFormData()
         Dim strConnect As String
-        Dim objCmd As OleDb.OleDbCommand
-        Dim objReader As OleDb.OleDbDataReader
+        Dim objCmd As OleDb.OleDbCommand = Nothing
+        Dim objReader As OleDb.OleDbDataReader = Nothing
         Dim i As Integer
         Dim s As String
 
@@ -418,6 +418,10 @@ Public Class pageD16CBus
                 MsgBox(SQLException.Message, MsgBoxStyle.Critical, "SQL Error")
             Catch ex As Exception
                 MsgBox(ex.Message, MsgBoxStyle.Critical, "General Error")
+            Finally
+                If objReader IsNot Nothing Then objReader.Close()
+                If objCmd IsNot Nothing AndAlso objCmd.Connection IsNot Nothing Then objCmd.Connection.Dispose()
+                If objCmd IsNot Nothing Then objCmd.Dispose()
             End Try
         End If
 
@@ -425,7 +429,7 @@ Public Class pageD16CBus
 
     Private Sub UpdateDatabase()
         Dim strConnect As String
-        Dim objCmd As OleDb.OleDbCommand
+        Dim objCmd As OleDb.OleDbCommand = Nothing
         Dim intRecords As Integer
         Dim i As Integer
         Dim s As String
@@ -484,9 +488,14 @@ Public Class pageD16CBus
             End With
 
         Catch SQLException As System.Data.OleDb.OleDbException
+            blnDataChanged = True
             MsgBox(SQLException.Message, MsgBoxStyle.Critical, "SQL Error")
         Catch ex As Exception
+            blnDataChanged = True
             MsgBox(ex.Message, MsgBoxStyle.Critical, "General Error")
+        Finally
+            If objCmd IsNot Nothing AndAlso objCmd.Connection IsNot Nothing Then objCmd.Connection.Dispose()
+            If objCmd IsNot Nothing Then objCmd.Dispose()
         End Try
     End Sub
 
@@ -657,7 +666,7 @@ Public Class pageD16CBus
                                             ' need to check the Value field is present
                                             If txt.Text.Length = 11 Then
                                                 ' Check the MiniMessage values
-                                                If intValue >= 0 AndAlso intValue <= 255 Then
+                                                If intValue >= 0 AndAlso intValue <= 100 Then
                                                     blnValid = True
                                                 Else
                                                     StrMsgboxText = "Argument must be between 000 and 100 for Lighting Ramp."
