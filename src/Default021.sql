@@ -676,7 +676,7 @@ CREATE TABLE tblD24ContactIDMapping (
     SystemAccessCodeAlarmNumber INT DEFAULT 137,
     SystemBusFailNumber INT DEFAULT 333,
     SystemDuressAlarmNumber INT DEFAULT 121,
-    SystemKeyswitchNumber INT DEFAULT 400,
+    SystemKeyswitchNumber INT DEFAULT 402,
     SystemLineFailNumber INT DEFAULT 351,
     SystemMedicalAlarmNumber INT DEFAULT 100,
     SystemPanelFaultNumber INT DEFAULT 300,

@@ -293,7 +293,7 @@ Public Class pageD24ContactIDMapping
         lstOptions(86) = New ListItemNumeric("382 Loss of super. - RPM", 382)
         lstOptions(87) = New ListItemNumeric("383 Sensor tamper", 383)
         lstOptions(88) = New ListItemNumeric("384 RF xmtr low battery", 384)
-        lstOptions(89) = New ListItemNumeric("402 Group O / C", 400)
+        lstOptions(89) = New ListItemNumeric("402 Group O / C", 402)
         lstOptions(90) = New ListItemNumeric("406 Cancel", 406)
         lstOptions(91) = New ListItemNumeric("500 System Disables", 500)
         lstOptions(92) = New ListItemNumeric("501 Access Reader Disable", 501)
@@ -369,8 +369,8 @@ Public Class pageD24ContactIDMapping
 
         'Fill data into form from DB
         Dim myConnectString As String       'Database connection string
-        Dim mySQLCmd As OleDbCommand        'SQL Command
-        Dim mySQLReader As OleDbDataReader  'Data returned from SQL
+        Dim mySQLCmd As OleDbCommand = Nothing        'SQL Command
+        Dim mySQLReader As OleDbDataReader = Nothing  'Data returned from SQL
 
         ' Calls made before Load return at once, without touching the database or the controls.
         If blnFormLoaded = True Then    'Only load once form has loaded
@@ -458,10 +458,21 @@ Public Class pageD24ContactIDMapping
                 MsgBox(ex.Message, MsgBoxStyle.Critical, "SQL Error")
             Catch ex As Exception
                 MsgBox(ex.Message, MsgBoxStyle.Critical, "General Error")
+            Finally
+                If mySQLReader IsNot Nothing Then mySQLReader.Close()
+                If mySQLCmd IsNot Nothing AndAlso mySQLCmd.Connection IsNot Nothing Then mySQLCmd.Connection.Close()
             End Try
 
         End If
 
+    End Sub
+    ''' <summary>
+    ''' A stored 400 (the stored default, and what this page saved for "402 Group O / C" before)
+    ''' selects the 402 item.
+    ''' </summary>
+    Private Sub FindComboItem(ByVal cboCombo As ComboBox, ByVal intID As Integer)
+        If intID = 400 Then intID = 402
+        mdlMain.FindComboItem(cboCombo, intID)
     End Sub
     ''' <summary>
     ''' Overwrites all 44 mapping columns for the current customer with the current combo
@@ -472,14 +483,16 @@ Public Class pageD24ContactIDMapping
         'Purpose : Update customer changes into database
 
         Dim myConnectString As String       'Database connection string
-        ' Each combo must have a selected item. The SQL string is built before the Try, so an
-        ' empty combo makes the CType(...).Value call throw out of this method, where the Catch
-        ' blocks below cannot handle it.
+        ' Each combo must have a selected item. The SQL string is built inside the Try, so an
+        ' empty combo makes the CType(...).Value call throw, and the Catch blocks below report
+        ' it.
         Dim strSQL As String    'used for SQL statement
 
         'Build connection string
         myConnectString = clsDatabase.ConnectStringBuild()
+        Dim mySQLCommand As New OleDbCommand
 
+        Try
         'Create strings to avoid VB line splitter errors
         strSQL = "UPDATE tblD24ContactIDMapping SET " & _
                 "Zone1Number = " & CType(cboZone1.SelectedItem, ListItemNumeric).Value.ToString & ", " & _
@@ -530,8 +543,6 @@ Public Class pageD24ContactIDMapping
 
         ' Errors are reported in a message box and not passed back to the caller. SaveFormData
         ' therefore cannot tell whether the write succeeded.
-        Try
-            Dim mySQLCommand As New OleDbCommand
             mySQLCommand.Connection = New OleDbConnection(myConnectString)
             mySQLCommand.Connection.Open()
 
@@ -552,6 +563,8 @@ Public Class pageD24ContactIDMapping
             MsgBox(exSQL.Message, MsgBoxStyle.Critical, "SQL Error")
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "General Error")
+        Finally
+            If mySQLCommand.Connection IsNot Nothing Then mySQLCommand.Connection.Close()
         End Try
 
     End Sub

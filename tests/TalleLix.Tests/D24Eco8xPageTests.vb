@@ -14,6 +14,7 @@ Public Class D24Eco8xPageTests
     <InlineData(LorroTix.ProductModels.D24, "OutputGroups", "chkFire1", "", "SELECT Output1 FROM tblD24Outputs", "32768")>
     <InlineData(LorroTix.ProductModels.D24, "Dialler", "txtDiallerPhone1", "5551234", "SELECT DiallerPhone1 FROM tblD24Dialler", "5551234")>
     <InlineData(LorroTix.ProductModels.D24, "ContactIDMapping", "cboZone1", "131", "SELECT Zone1Number FROM tblD24ContactIDMapping", "131")>
+    <InlineData(LorroTix.ProductModels.D24, "ContactIDMapping", "cboSystemKeyswitch", "402", "SELECT SystemKeyswitchNumber FROM tblD24ContactIDMapping", "402")>
     <InlineData(LorroTix.ProductModels.Eco8x, "Main", "chkAlarmChime", "", "SELECT AlarmChime FROM tblEco8", "True")>
     <InlineData(LorroTix.ProductModels.Eco8x, "Options2", "chkAlarmQuietChirps", "", "SELECT AlarmQuietChirps FROM tblEco8", "True")>
     <InlineData(LorroTix.ProductModels.Eco8x, "Zones", "chkZone3OperateDay", "", "SELECT ZoneOperateDay FROM tblEco8Zones WHERE ZoneNumber = 3", "True")>
