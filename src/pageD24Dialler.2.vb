@@ -108,9 +108,9 @@ Partial Public Class pageD24Dialler
         ' Calls made before the page has loaded do nothing; the controls are filled on Load
         ' instead.
         If blnFormLoaded Then
-            Dim cn As System.Data.OleDb.OleDbConnection
+            Dim cn As System.Data.OleDb.OleDbConnection = Nothing
             Dim cm As System.Data.OleDb.OleDbCommand
-            Dim rs As System.Data.OleDb.OleDbDataReader
+            Dim rs As System.Data.OleDb.OleDbDataReader = Nothing
             Dim strConnect As String = clsDatabase.ConnectStringBuild()
             Try
                 cm = New System.Data.OleDb.OleDbCommand
@@ -191,6 +191,9 @@ Partial Public Class pageD24Dialler
                 MsgBox(myException.Message, MsgBoxStyle.Critical, "SQL Error")
             Catch myException As Exception
                 MsgBox(myException.Message, MsgBoxStyle.Critical, "General Error")
+            Finally
+                If rs IsNot Nothing Then rs.Close()
+                If cn IsNot Nothing Then cn.Close()
             End Try
         End If
     End Sub
@@ -199,7 +202,7 @@ Partial Public Class pageD24Dialler
     ''' </summary>
     Private Sub UpdateDatabase()
         Dim SQLString As String
-        Dim cn As System.Data.OleDb.OleDbConnection
+        Dim cn As System.Data.OleDb.OleDbConnection = Nothing
         Dim cm As System.Data.OleDb.OleDbCommand
         Dim ans As Integer
         Dim strConnect As String = clsDatabase.ConnectStringBuild()
@@ -341,6 +344,8 @@ Partial Public Class pageD24Dialler
             MsgBox(myException.Message, MsgBoxStyle.Critical, "SQL Error")
         Catch myException As Exception
             MsgBox(myException.Message, MsgBoxStyle.Critical, "General Error")
+        Finally
+            If cn IsNot Nothing Then cn.Close()
         End Try
     End Sub
     ''' <summary>
