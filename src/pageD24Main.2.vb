@@ -130,9 +130,10 @@ Partial Public Class pageD24Main
         ' The connection string is built fresh on every refresh, so any change made in clsDatabase
         ' takes effect on the next load.
         Dim strConnect As String = clsDatabase.ConnectStringBuild
+        Dim oleData As OleDbDataReader = Nothing
+        Dim oleConnect As OleDbConnection = Nothing
         Try
-            Dim oleData As OleDbDataReader
-            Dim oleConnect As New OleDbConnection(strConnect)
+            oleConnect = New OleDbConnection(strConnect)
             Dim oleCommand As New OleDbCommand With {
                 .Connection = oleConnect
             }
@@ -261,6 +262,9 @@ Partial Public Class pageD24Main
             ' Anything else that is not a database error, including a failed Boolean conversion,
             ' is reported here. The page is left partly refreshed.
             MsgBox(excep.Message, MsgBoxStyle.Critical, "General Error")
+        Finally
+            If oleData IsNot Nothing Then oleData.Close()
+            If oleConnect IsNot Nothing Then oleConnect.Close()
         End Try
     End Sub
 
