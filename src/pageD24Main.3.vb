@@ -29,8 +29,9 @@ Partial Public Class pageD24Main
         Try
 
             '   Creates the database connection
-            Dim myUpdateConnection As New OleDbCommand
-            myUpdateConnection.Connection = New OleDbConnection(strConn)
+            Using myUpdateConnection As New OleDbCommand
+            Using myConnection As New OleDbConnection(strConn)
+            myUpdateConnection.Connection = myConnection
 
             '   Opens the connection
             myUpdateConnection.Connection.Open()
@@ -55,6 +56,8 @@ Partial Public Class pageD24Main
 
             '   Closes the connection
             myUpdateConnection.Connection.Close()
+            End Using
+            End Using
 
         Catch oExcep As OleDbException
 
