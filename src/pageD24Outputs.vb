@@ -353,8 +353,8 @@ Public Class pageD24Outputs
     ''' </summary>
     Friend Sub RefreshFormData()
 
-        Dim sqlCmd As OleDbCommand
-        Dim sqlDR As OleDbDataReader
+        Dim sqlCmd As OleDbCommand = Nothing
+        Dim sqlDR As OleDbDataReader = Nothing
         Dim strConnection As String
 
         Dim N As Integer
@@ -377,7 +377,7 @@ Public Class pageD24Outputs
             sqlCmd.Parameters.AddWithValue("CustomerID", cCustomer.CustomerID)
 
             sqlDR = sqlCmd.ExecuteReader
-            ' With no row for the customer, the checkboxes keep whatever state they already had.
+            ' With no row for the customer, every checkbox is cleared.
             ' blnDataChanged is still cleared.
             If sqlDR.Read Then
                 For N = 1 To 15
@@ -409,6 +409,12 @@ Public Class pageD24Outputs
                     chkSirenTone2(N).Checked = (Output And 128) <> 0
 
                 Next
+            Else
+                For Each chkRow As CheckBox() In New CheckBox()() {chkSirenA, chkSirenB, chkReset, chkLatch, chkAux1, chkAux2, chkSonalert, chkFire, chkSirenABurst, chkResetBurst, chkSonalertPreAlarm, chkDialler, chkTimer, chkAlarmState, chkSirenTone1, chkSirenTone2}
+                    For N = 1 To 15
+                        chkRow(N).Checked = False
+                    Next
+                Next
             End If
 
             blnDataChanged = False
@@ -419,13 +425,16 @@ Public Class pageD24Outputs
             MsgBox(ex.Message, MsgBoxStyle.Critical, "SQL Error")
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "General Error")
+        Finally
+            If sqlDR IsNot Nothing Then sqlDR.Close()
+            If sqlCmd IsNot Nothing AndAlso sqlCmd.Connection IsNot Nothing Then sqlCmd.Connection.Close()
         End Try
 
     End Sub
 
     Private Sub UpdateDatabase()
 
-        Dim sqlCmd As OleDbCommand
+        Dim sqlCmd As OleDbCommand = Nothing
 
         Dim strConnection As String
         Dim strSQL As String
@@ -487,6 +496,8 @@ Public Class pageD24Outputs
             MsgBox(ex.Message, MsgBoxStyle.Critical, "SQL Error")
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "General Error")
+        Finally
+            If sqlCmd IsNot Nothing AndAlso sqlCmd.Connection IsNot Nothing Then sqlCmd.Connection.Close()
         End Try
 
         ' The flag is cleared even when the update failed or threw, so the same edits are not
