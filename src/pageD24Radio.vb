@@ -129,6 +129,13 @@ Partial Public Class pageD24Radio
                 MsgBox(dbEx.Message, MsgBoxStyle.Critical, "SQL Error")
             Catch ex As Exception
                 MsgBox(ex.Message, MsgBoxStyle.Critical, "General Error")
+            Finally
+                If dbReader IsNot Nothing Then
+                    dbReader.Close()
+                End If
+                If dbCommand IsNot Nothing AndAlso dbCommand.Connection IsNot Nothing Then
+                    dbCommand.Connection.Close()
+                End If
             End Try
         End If
     End Sub
@@ -193,13 +200,17 @@ Partial Public Class pageD24Radio
                 End If
                 .Connection.Close()
             End With
+
+            blnDataChanged = False
         Catch dbEx As OleDbException
             MsgBox(dbEx.Message, MsgBoxStyle.Critical, "SQL Error")
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "General Error")
+        Finally
+            If dbCommand IsNot Nothing AndAlso dbCommand.Connection IsNot Nothing Then
+                dbCommand.Connection.Close()
+            End If
         End Try
-
-        blnDataChanged = False
     End Sub
     Private Sub CheckChanges()
         'see if any details have been changed for this page
@@ -287,9 +298,10 @@ Partial Public Class pageD24Radio
         EnsureValidate()
         If blnDataChanged Then
             UpdateDatabase()
+        Else
+            ' UpdateDatabase clears the flag only when the write does not raise an error.
+            blnDataChanged = False
         End If
-        ' The flag is cleared whether or not anything was written.
-        blnDataChanged = False
     End Sub
     Private Sub EnsureValidate()
         If Not Me.ActiveControl Is Nothing Then
