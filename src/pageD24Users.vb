@@ -233,6 +233,9 @@ Public Class pageD24Users
                 MsgBox(excError.Message, MsgBoxStyle.Critical, "SQL Error")
             Catch excError As Exception
                 MsgBox(excError.Message, MsgBoxStyle.Critical, "General Error")
+            Finally
+                If rsUsers IsNot Nothing AndAlso Not rsUsers.IsClosed Then rsUsers.Close()
+                If dbConn IsNot Nothing AndAlso dbConn.Connection IsNot Nothing Then dbConn.Connection.Close()
             End Try
         End If
     End Sub
@@ -277,10 +280,13 @@ Public Class pageD24Users
             End If
 
             dbConn.Connection.Close()
+            blnDataChanged = False
         Catch excError As OleDbException
             MsgBox(excError.Message, MsgBoxStyle.Critical, "SQL Error")
         Catch excError As Exception
             MsgBox(excError.Message, MsgBoxStyle.Critical, "General Error")
+        Finally
+            If dbConn IsNot Nothing AndAlso dbConn.Connection IsNot Nothing Then dbConn.Connection.Close()
         End Try
     End Sub
 
@@ -310,7 +316,6 @@ Public Class pageD24Users
         If blnDataChanged Then
             UpdateDatabase()
         End If
-        blnDataChanged = False
     End Sub
 
     Private Sub EnsureValidate()
@@ -428,8 +433,8 @@ Public Class pageD24Users
 
     Private Sub btnDefaultUserCodes_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnDefaultUserCodes.Click
         Dim strProv As String = clsDatabase.ConnectStringBuild()
+        Dim objDB As OleDbCommand = Nothing
         Try
-            Dim objDB As OleDbCommand
             objDB = New OleDbCommand
             objDB.Connection = New OleDbConnection(strProv) 'Open a database connection
             objDB.Connection.Open()
@@ -451,6 +456,8 @@ Public Class pageD24Users
 
         Catch excError As Exception
             MessageBox.Show(excError.Message)
+        Finally
+            If objDB IsNot Nothing AndAlso objDB.Connection IsNot Nothing Then objDB.Connection.Close()
         End Try
         ' The reload runs whether or not the reset succeeded.
         RefreshFormData()
