@@ -385,8 +385,8 @@ Public Class pageD24Zones
         ' Refresh form from the database
 
         If Me.blnFormLoaded = True Then
-            Dim clsCommand As OleDbCommand
-            Dim clsReader As OleDbDataReader
+            Dim clsCommand As OleDbCommand = Nothing
+            Dim clsReader As OleDbDataReader = Nothing
 
             ' Connect to the database
             Dim strDatabaseString As String = clsDatabase.ConnectStringBuild()
@@ -441,12 +441,15 @@ Public Class pageD24Zones
                 MsgBox(clsError.Message, MsgBoxStyle.Critical, "SQL Error")
             Catch clsError As Exception
                 MsgBox(clsError.Message, MsgBoxStyle.Critical, "General Error")
+            Finally
+                If clsReader IsNot Nothing Then clsReader.Close()
+                If clsCommand IsNot Nothing AndAlso clsCommand.Connection IsNot Nothing Then clsCommand.Connection.Close()
             End Try
         End If
     End Sub
 
     Private Sub UpdateDatabase()
-        Dim clsCommand As OleDbCommand
+        Dim clsCommand As OleDbCommand = Nothing
         Dim strSQLString As String
 
         ' Connect to the database
@@ -509,6 +512,8 @@ Public Class pageD24Zones
             MsgBox(clsError.Message, MsgBoxStyle.Critical, "SQL Error")
         Catch clsError As Exception
             MsgBox(clsError.Message, MsgBoxStyle.Critical, "General Error")
+        Finally
+            If clsCommand IsNot Nothing AndAlso clsCommand.Connection IsNot Nothing Then clsCommand.Connection.Close()
         End Try
     End Sub
 
