@@ -10,7 +10,7 @@ Partial Public Class pageD8_D16AutoTime
         ' This is set before RefreshFormData and CheckChanges run, so anything they read of it
         ' already sees the page as loaded.
         blnFormLoaded = True
-        ' Only the label text depends on the version; both branches enable every UsesAux checkbox.
+        ' The label text depends on the version, and the UsesAux checkboxes are enabled only from 80.
         ' Each timer's prefix is 5 above the previous one, from 354 for timer 1 to 389 for timer
         ' 8. Timers 1 to 4 pair with AUX5 and AUX6, and timers 5 to 8 pair with AUX7 and AUX8.
         If (cCustomer.Version >= 80) Then
@@ -68,51 +68,51 @@ Partial Public Class pageD8_D16AutoTime
 
         Else
             ' Below version 80 the UsesAux checkboxes keep only their bare prefix with no text
-            ' after the colon, yet they are still enabled.
+            ' after the colon, and they are disabled.
             chkAutoTime1UsesAux56.Text = "P354E4E:"
-            chkAutoTime1UsesAux56.Enabled = True
+            chkAutoTime1UsesAux56.Enabled = False
             chkAutoTime1Aux1Toggle.Text = "P354E5E: Aux 1 Toggle"
             chkAutoTime1Aux1Pulse.Text = "P354E6E: Aux 1 Pulse"
             chkAutoTime1Aux2Toggle.Text = "P354E7E: Aux 2 Toggle"
             chkAutoTime1Aux2Pulse.Text = "P354E8E: Aux 2 Pulse"
             chkAutoTime2UsesAux56.Text = "P359E4E:"
-            chkAutoTime2UsesAux56.Enabled = True
+            chkAutoTime2UsesAux56.Enabled = False
             chkAutoTime2Aux1Toggle.Text = "P359E5E: Aux 1 Toggle"
             chkAutoTime2Aux1Pulse.Text = "P359E6E: Aux 1 Pulse"
             chkAutoTime2Aux2Toggle.Text = "P359E7E: Aux 2 Toggle"
             chkAutoTime2Aux2Pulse.Text = "P359E8E: Aux 2 Pulse"
             chkAutoTime3UsesAux56.Text = "P364E4E:"
-            chkAutoTime3UsesAux56.Enabled = True
+            chkAutoTime3UsesAux56.Enabled = False
             chkAutoTime3Aux1Toggle.Text = "P364E5E: Aux 1 Toggle"
             chkAutoTime3Aux1Pulse.Text = "P364E6E: Aux 1 Pulse"
             chkAutoTime3Aux2Toggle.Text = "P364E7E: Aux 2 Toggle"
             chkAutoTime3Aux2Pulse.Text = "P364E8E: Aux 2 Pulse"
             chkAutoTime4UsesAux56.Text = "P369E4E:"
-            chkAutoTime4UsesAux56.Enabled = True
+            chkAutoTime4UsesAux56.Enabled = False
             chkAutoTime4Aux1Toggle.Text = "P369E5E: Aux 1 Toggle"
             chkAutoTime4Aux1Pulse.Text = "P369E6E: Aux 1 Pulse"
             chkAutoTime4Aux2Toggle.Text = "P369E7E: Aux 2 Toggle"
             chkAutoTime4Aux2Pulse.Text = "P369E8E: Aux 2 Pulse"
             chkAutoTime5UsesAux78.Text = "P374E4E:"
-            chkAutoTime5UsesAux78.Enabled = True
+            chkAutoTime5UsesAux78.Enabled = False
             chkAutoTime5Aux1Toggle.Text = "P374E5E: Aux 3 Toggle"
             chkAutoTime5Aux1Pulse.Text = "P374E6E: Aux 3 Pulse"
             chkAutoTime5Aux2Toggle.Text = "P374E7E: Aux 4 Toggle"
             chkAutoTime5Aux2Pulse.Text = "P374E8E: Aux 4 Pulse"
             chkAutoTime6UsesAux78.Text = "P379E4E:"
-            chkAutoTime6UsesAux78.Enabled = True
+            chkAutoTime6UsesAux78.Enabled = False
             chkAutoTime6Aux1Toggle.Text = "P379E5E: Aux 3 Toggle"
             chkAutoTime6Aux1Pulse.Text = "P379E6E: Aux 3 Pulse"
             chkAutoTime6Aux2Toggle.Text = "P379E7E: Aux 4 Toggle"
             chkAutoTime6Aux2Pulse.Text = "P379E8E: Aux 4 Pulse"
             chkAutoTime7UsesAux78.Text = "P384E4E:"
-            chkAutoTime7UsesAux78.Enabled = True
+            chkAutoTime7UsesAux78.Enabled = False
             chkAutoTime7Aux1Toggle.Text = "P384E5E: Aux 3 Toggle"
             chkAutoTime7Aux1Pulse.Text = "P384E6E: Aux 3 Pulse"
             chkAutoTime7Aux2Toggle.Text = "P384E7E: Aux 4 Toggle"
             chkAutoTime7Aux2Pulse.Text = "P384E8E: Aux 4 Pulse"
             chkAutoTime8UsesAux78.Text = "P389E4E:"
-            chkAutoTime8UsesAux78.Enabled = True
+            chkAutoTime8UsesAux78.Enabled = False
             chkAutoTime8Aux1Toggle.Text = "P389E5E: Aux 3 Toggle"
             chkAutoTime8Aux1Pulse.Text = "P389E6E: Aux 3 Pulse"
             chkAutoTime8Aux2Toggle.Text = "P389E7E: Aux 4 Toggle"
