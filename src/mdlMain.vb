@@ -156,6 +156,12 @@ Module mdlMain
         End If
     End Sub
 
+    '' The column's SET fragment for a combo's selection; a combo with no selection leaves its column as stored
+    Friend Function ComboFragment(strColumn As String, cbo As ComboBox) As String
+        If cbo.SelectedItem Is Nothing Then Return ""
+        Return strColumn & " = " & DirectCast(cbo.SelectedItem, ListItemNumeric).Value.ToString & ", "
+    End Function
+
     '' Find a particular object in a ComboBox and assigns it to SelectedIndex
     Friend Sub FindComboItem(ByVal cboCombo As ComboBox, ByVal intID As Integer, ByVal DefaultValue As Integer)
 

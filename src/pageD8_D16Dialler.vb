@@ -215,9 +215,8 @@ Public Class pageD8_D16Dialler
     Private Sub UpdateDatabase()
         Dim strSQL As String
 
-        ' Boolean.ToString writes the literals True and False into the SQL. DirectCast on
-        ' SelectedItem needs every combo box to have a selection, which RefreshFormData sets
-        ' through FindComboItem.
+        ' Boolean.ToString writes the literals True and False into the SQL. A combo box with no
+        ' selection leaves its column as stored.
         strSQL = "UPDATE tblD8_D16Dialler SET " & _
         "DiallerFollowMePhoneNo = '" & txtDiallerFollowMePhoneNo.Text.Replace("'", "''") & "', " & _
         "DiallerPrimaryPhoneNo = '" & txtDiallerPrimaryPhoneNo.Text.Replace("'", "''") & "', " & _
@@ -229,9 +228,9 @@ Public Class pageD8_D16Dialler
         "DiallerRequiredRings = " & txtDiallerRequiredRings.Text & ", " & _
         "DiallerTestCallInterval = " & txtDiallerTestCallInterval.Text & ", " & _
         "DiallerTimeBeforeNextTestCall = " & txtDiallerTimeBeforeNextTestCall.Text & ", " & _
-        "DiallerZoneRestoral = " & DirectCast(cboDiallerZoneRestoral.SelectedItem, ListItemNumeric).Value.ToString & ", " & _
-        "DiallerDiallingMethod = " & DirectCast(cboDiallerDiallingMethod.SelectedItem, ListItemNumeric).Value.ToString & ", " & _
-        "DiallerReportingFormat = " & DirectCast(cboDiallerReportingFormat.SelectedItem, ListItemNumeric).Value.ToString & ", " & _
+        ComboFragment("DiallerZoneRestoral", cboDiallerZoneRestoral) & _
+        ComboFragment("DiallerDiallingMethod", cboDiallerDiallingMethod) & _
+        ComboFragment("DiallerReportingFormat", cboDiallerReportingFormat) & _
         "DiallerTestCallEnabled = " & chkDiallerTestCallEnabled.Checked.ToString & ", " & _
         "DiallerEnableRemoteUDload = " & chkDiallerEnableRemoteUDload.Checked.ToString & ", " & _
         "DiallerEnableAnswer1stCall = " & chkDiallerEnableAnswer1stCall.Checked.ToString & ", " & _

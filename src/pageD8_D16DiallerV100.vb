@@ -265,9 +265,8 @@ Public Class pageD8_D16DiallerV100
 
         ' Text fields are quoted and have each ' doubled. Numeric boxes, combo values and check
         ' boxes are added unquoted. So the two test call boxes must hold digits when this runs,
-        ' which the KeyPress filter and the 0 to 99 check keep true. Each combo needs a selected
-        ' ListItemNumeric for the DirectCast to yield a value. Check boxes are written as True or
-        ' False from Boolean.ToString.
+        ' which the KeyPress filter and the 0 to 99 check keep true. A combo with no selection leaves
+        ' its column as stored. Check boxes are written as True or False from Boolean.ToString.
         SQL = "UPDATE tblD8_D16Dialler SET " &
         "DiallerAccountNumber1 = '" & txtDiallerAccountNumber1.Text.Replace("'", "''") & "', " &
         "DiallerAccountNumber2 = '" & txtDiallerAccountNumber2.Text.Replace("'", "''") & "', " &
@@ -286,9 +285,9 @@ Public Class pageD8_D16DiallerV100
         "DiallerSMSPhoneNumber10 = '" & txtDiallerSMSPhoneNumber10.Text.Replace("'", "''") & "', " &
         "DiallerTestCallInterval = " & txtDiallerTestCallInterval.Text & ", " &
         "DiallerTimeBeforeNextTestCall = " & txtDiallerTimeBeforeNextTestCall.Text & ", " &
-        "DiallerZoneRestoral = " & DirectCast(cboDiallerZoneRestoral.SelectedItem, ListItemNumeric).Value.ToString & ", " &
-        "DiallerReportingFormat = " & DirectCast(cboDiallerReportingFormat.SelectedItem, ListItemNumeric).Value.ToString & ", " &
-        "DiallerIPPollTimeInterval = " & DirectCast(cboDiallerIPPollTimeInterval.SelectedItem, ListItemNumeric).Value.ToString & ", " &
+        ComboFragment("DiallerZoneRestoral", cboDiallerZoneRestoral) &
+        ComboFragment("DiallerReportingFormat", cboDiallerReportingFormat) &
+        ComboFragment("DiallerIPPollTimeInterval", cboDiallerIPPollTimeInterval) &
         "DiallerDialAlternativeNumber = " & chkDiallerDialAlternativeNumber.Checked.ToString & ", " &
         "DiallerEnableReportingSMS = " & chkDiallerEnableReportingSMS.Checked.ToString & ", " &
         "DiallerDial4Attempts = " & chkDiallerDial4Attempts.Checked.ToString & ", " &

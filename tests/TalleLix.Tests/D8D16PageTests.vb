@@ -15,13 +15,15 @@ Public Class D8D16PageTests
     <InlineData(LorroTix.ProductModels.D16, 80, "AutoTimers", "chkAutoTime2Sunday", "tblD8_D16AutoTimers", "AutoTimeSunday", 2, "True")>
     <InlineData(LorroTix.ProductModels.D16, 80, "Users", "txtUserName5", "tblD8_D16Users", "UserName", 5, "Ann")>
     <InlineData(LorroTix.ProductModels.D8Version4, 40, "Dialler", "txtDiallerAccountNumber1", "tblD8_D16Dialler", "DiallerAccountNumber1", 0, "1234")>
+    <InlineData(LorroTix.ProductModels.D16, 80, "Dialler", "txtDiallerAccountNumber1", "tblD8_D16Dialler", "DiallerAccountNumber1", 0, "1234", "DiallerReportingFormat = 0")>
     <InlineData(LorroTix.ProductModels.D16, 100, "Dialler", "chkDiallerTestCallEnabled", "tblD8_D16Dialler", "DiallerTestCallEnabled", 0, "True")>
     <InlineData(LorroTix.ProductModels.D16xCBus, 14, "Zones", "chkZone3Lockout", "tblD8_D16Zones", "ZoneLockout", 3, "True")>
     <InlineData(LorroTix.ProductModels.D16xCBus, 14, "C-Bus", "chkCBusEnable", "tblD16CBus", "CBusEnable", 0, "True")>
     Public Sub PageEditIsSavedOnCloseAndShownAgain(Model As LorroTix.ProductModels, Version As Integer, Node As String, ControlName As String,
-                                                   Table As String, Column As String, Number As Integer, Value As String)
+                                                   Table As String, Column As String, Number As Integer, Value As String, Optional Before As String = Nothing)
         TestData.UseFreshDatabase()
         Dim customer As clsCustomer = TestData.AddClient("Client", Model, Version)
+        If Before IsNot Nothing Then TestData.Execute("UPDATE " & Table & " SET " & Before & " WHERE CustomerID = ?", customer.CustomerID)
         Dim product As ILorroTix = LorroTix.getProductClass(Model)
         product.ResetProductOptionsChanged()
         Dim shown As String = Nothing
