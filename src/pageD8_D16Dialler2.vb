@@ -77,9 +77,9 @@ Public Class pageD8_D16Dialler2
         ' not been applied yet. Load sets blnFormLoaded before calling this.
         If blnFormLoaded = True Then
             Dim strConnect As String
-            Dim dbConnect As OleDbConnection
+            Dim dbConnect As OleDbConnection = Nothing
             Dim dbCommand As OleDbCommand
-            Dim dbReader As OleDbDataReader
+            Dim dbReader As OleDbDataReader = Nothing
 
             strConnect = clsDatabase.ConnectStringBuild
 
@@ -172,6 +172,9 @@ Public Class pageD8_D16Dialler2
                 MsgBox(ex.Message, MsgBoxStyle.Critical, "SQL Error")
             Catch ex As Exception
                 MsgBox(ex.Message, MsgBoxStyle.Critical, "General Error")
+            Finally
+                If dbReader IsNot Nothing Then dbReader.Close()
+                If dbConnect IsNot Nothing Then dbConnect.Close()
             End Try
         End If
     End Sub
@@ -182,7 +185,7 @@ Public Class pageD8_D16Dialler2
     ''' </summary>
     Private Sub UpdateDatabase()
         Dim strConnect, strSQL As String
-        Dim dbConnect As OleDbConnection
+        Dim dbConnect As OleDbConnection = Nothing
         Dim dbCommand As OleDbCommand
 
         strConnect = clsDatabase.ConnectStringBuild
@@ -283,6 +286,8 @@ Public Class pageD8_D16Dialler2
             MsgBox(ex.Message, MsgBoxStyle.Critical, "SQL Error")
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "General Error")
+        Finally
+            If dbConnect IsNot Nothing Then dbConnect.Dispose()
         End Try
     End Sub
 
