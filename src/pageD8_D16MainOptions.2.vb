@@ -503,7 +503,7 @@ Partial Public Class pageD8_D16MainOptions
             '**********************
             ' V5.6 Changes
             '**********************
-            If currentCustomerVersion >= 1.5 Then
+            If currentCustomerVersion >= 15 Then
                 chkAlarmRadioP68E3E.Text = My.Resources.pageD8_D16MainOptionsText.P68E3ERadioBitCheck
                 chkAlarmRadioP68E3E.Enabled = True
 
