@@ -222,8 +222,9 @@ Partial Public Class pageD8_D16MainOptions
         ' Check boxes go in unquoted as the words True and False, so the columns must accept those
         ' literals. AlarmSupervisoryTime goes through Val, which reads leading digits and gives 0
         ' for empty text: "12x" becomes 12 and "" becomes 0. It is formatted with the invariant
-        ' culture so any decimal separator is a dot. Both combo boxes need a selected value,
-        ' because SelectedValue.ToString throws on Nothing and the exception leaves this method.
+        ' culture so any decimal separator is a dot. The supervisory rate box needs a selected
+        ' value, because SelectedValue.ToString throws on Nothing and the exception leaves this
+        ' method. An EOL resistor box with no selection leaves its column as stored.
         strSQL = "UPDATE tblD8_D16 SET AlarmEntryDelayTime1 = '" & txtAlarmEntryDelayTime1.Text.Replace("'", "''") & "', " _
                  & "AlarmEntryDelayTime2 = '" & txtAlarmEntryDelayTime2.Text.Replace("'", "''") & "', " _
                  & "AlarmAreaExitDelay = '" & txtAlarmAreaExitDelay.Text.Replace("'", "''") & "', " _
@@ -289,7 +290,7 @@ Partial Public Class pageD8_D16MainOptions
                  & "AlarmExcludeXpander = " & chkAlarmExcludeXpander.Checked.ToString & ", " _
                  & "AlarmExpanderFormat2 = " & chkExpanderFormat2.Checked.ToString & ", " _
                  & "AlarmUserCodes13To16OutputPulse = " & chkUserCodes13To15OutputPulse.Checked.ToString & ", " _
-                 & "OptionsEOLResistor = " & cboOptionsEOLResistor.SelectedValue.ToString & ", " _
+                 & If(cboOptionsEOLResistor.SelectedValue Is Nothing, "", "OptionsEOLResistor = " & cboOptionsEOLResistor.SelectedValue.ToString & ", ") _
                  & "VoiceLocation = '" & txtVoiceLocation.Text.Replace("'", "''") & "', "
 
         ' Uses the same split as the load of chkP69E1E. Versions 60 to 73, and D16xCBus from 60,
@@ -315,9 +316,8 @@ Partial Public Class pageD8_D16MainOptions
         End If
 
 
-        ' This test also excludes D16xCBus. So D16xCBus at 60 or above writes chkP68E1E and
-        ' chkP68E2E to AlarmZoneSplit and Alarm3k3Resistor in the branch below.
-        If cCustomer.Version >= 60 AndAlso cCustomer.ProductModel <> LorroTix.ProductModels.D16xCBus Then
+        ' Like the load of these boxes, this test looks only at the version, not the model.
+        If cCustomer.Version >= 60 Then
             strSQL &= "AlarmReadyDisplayOption = " & chkP68E4E.Checked.ToString & ", " _
                         & "KeypadDoubleKeyPanic = " & chkKeypadDoubleKeyPanic.Checked.ToString & ", " _
                         & "KeypadDoubleKeyFire = " & chkKeypadDoubleKeyFire.Checked.ToString & ", " _
@@ -340,8 +340,10 @@ Partial Public Class pageD8_D16MainOptions
         ' version-dependent column has to be appended above this block, with its own trailing ",
         ' ".
         If cCustomer.Version >= 50 OrElse cCustomer.ProductModel = LorroTix.ProductModels.D16xCBus Then
-            strSQL &= "AlarmSupervisionWiredZoneInputs = " & chkAlarmSupervisionP66E5E.Checked.ToString & ", " _
-                        & "AlarmSlowEntryTimer1 = " & chkAlarmSlowEntryTimer1.Checked.ToString & ", " _
+            If cCustomer.Version >= 52 OrElse cCustomer.ProductModel = LorroTix.ProductModels.D16xCBus Then
+                strSQL &= "AlarmSupervisionWiredZoneInputs = " & chkAlarmSupervisionP66E5E.Checked.ToString & ", "
+            End If
+            strSQL &= "AlarmSlowEntryTimer1 = " & chkAlarmSlowEntryTimer1.Checked.ToString & ", " _
                         & "AlarmKeyswitchArea2DisarmAllowed = " & chkAlarmKeyswitchArea2DisarmAllowed.Checked.ToString & ", " _
                         & "AlarmRadioBitCheck = " & chkAlarmRadioP68E3E.Checked.ToString & ", " _
                         & "AlarmKeyswitchLatched = " & chkAlarmKeyswitchLatched.Checked.ToString & ", " _

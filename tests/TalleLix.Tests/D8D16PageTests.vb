@@ -7,10 +7,12 @@ Public Class D8D16PageTests
     ''' <summary>
     ''' A value changed on a page the way a user changes it (focus, edit, move on) is in its table
     ''' after the screen's Close button, and the page shows it when the screen is opened again.
-    ''' Zone 1's boxes on the D8/D16 zones page must not lie under the row headings.
+    ''' Zone 1's boxes on the D8/D16 zones page must not lie under the row headings. A stored value
+    ''' set Before the page opens and not edited there stays as stored.
     ''' </summary>
     <Theory>
     <InlineData(LorroTix.ProductModels.D16, 80, "AsciiBus", "chkAsciiBusIncludeAlarms", "tblD8_D16", "AsciiBusIncludeAlarms", 0, "True")>
+    <InlineData(LorroTix.ProductModels.D8Version5, 50, "Main", "chkAlarmEntryBeeps", "tblD8_D16", "AlarmEntryBeeps", 0, "True", "AlarmSupervisionWiredZoneInputs = 1")>
     <InlineData(LorroTix.ProductModels.D16, 80, "Zones", "chkZone1Lockout", "tblD8_D16Zones", "ZoneLockout", 1, "True")>
     <InlineData(LorroTix.ProductModels.D16, 80, "AutoTimers", "chkAutoTime2Sunday", "tblD8_D16AutoTimers", "AutoTimeSunday", 2, "True")>
     <InlineData(LorroTix.ProductModels.D16, 80, "Users", "txtUserName5", "tblD8_D16Users", "UserName", 5, "Ann")>
@@ -47,6 +49,7 @@ Public Class D8D16PageTests
         Dim stored As Object = TestData.Query("SELECT " & Column & " FROM " & Table & " WHERE CustomerID = ?" & row, customer.CustomerID, Number).Rows(0)(0)
         Assert.Equal(Value, If(TypeOf stored Is String, CStr(stored), CBool(stored).ToString()))
         Assert.Equal(Value, shown)
+        If Before IsNot Nothing Then Assert.Equal(1, TestData.Query("SELECT * FROM " & Table & " WHERE CustomerID = ? AND " & Before, customer.CustomerID).Rows.Count)
     End Sub
 
     ''' <summary>
