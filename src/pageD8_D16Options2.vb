@@ -292,9 +292,9 @@ Public Class pageD8_D16Options2
                         chkP69E8E.Checked = myRow.Item("AlarmBeepsDuringMonitorExitDelay")
 
                     End If
-                    ' Before version 52, on models other than D16xCBus, this box reads
-                    ' Aux1Supervision instead (or nothing from 50 to 51).
-                    If GLOBALS.cCustomer.Version >= 52 OrElse GLOBALS.cCustomer.ProductModel = LorroTix.ProductModels.D16xCBus Then
+                    ' Before version 50, on models other than D16xCBus, this box reads
+                    ' Aux1Supervision instead.
+                    If GLOBALS.cCustomer.Version >= 50 OrElse GLOBALS.cCustomer.ProductModel = LorroTix.ProductModels.D16xCBus Then
                         chkAlarmSupervisionP66E5E.Checked = myRow.Item("AlarmSupervisionWiredZoneInputs")
                     End If
 
