@@ -74,8 +74,8 @@ Public Class pageD8_D16RealTimeClock
     If Not blnFormLoaded Then Exit Sub
 
     Dim strConnect As String                        'Holds our connection string
-    Dim objCmd As OleDbCommand                      'As above
-    Dim objRead As OleDbDataReader                  'Holds our SQL data
+    Dim objCmd As OleDbCommand = Nothing            'As above
+    Dim objRead As OleDbDataReader = Nothing        'Holds our SQL data
 
     Dim intRTCMinute As Integer                     'Holds first item from database
     Dim intRTCHour As Integer                       'Holds second item from database
@@ -128,6 +128,11 @@ Public Class pageD8_D16RealTimeClock
 
       MsgBox(objError.Message, MsgBoxStyle.Critical, "General Error")
 
+    Finally
+
+      If objRead IsNot Nothing Then objRead.Close()
+      If objCmd IsNot Nothing AndAlso objCmd.Connection IsNot Nothing Then objCmd.Connection.Close()
+
     End Try
 
   End Sub
@@ -135,7 +140,7 @@ Public Class pageD8_D16RealTimeClock
   Private Sub UpdateDatabase()
 
     Dim strConnect As String                'Holds our connection string
-    Dim objCmd As OleDbCommand              'As above
+    Dim objCmd As OleDbCommand = Nothing    'As above
 
     Dim strSQLNoWhere As String             'Holds our first SQL string with the correct data
     Dim strSQL As String                    'Holds our final SQL command
@@ -185,6 +190,10 @@ Public Class pageD8_D16RealTimeClock
 
       MsgBox(objError.Message, MsgBoxStyle.Critical, "General Error")
 
+    Finally
+
+      If objCmd IsNot Nothing AndAlso objCmd.Connection IsNot Nothing Then objCmd.Connection.Close()
+
     End Try
 
   End Sub
@@ -221,6 +230,7 @@ Public Class pageD8_D16RealTimeClock
     ' echoes don't call back in here.
     If blnChangingSelectedDateTime Then Exit Sub
     blnChangingSelectedDateTime = True
+    Try
 
     'Adjust as necessary
     If intDay = 0 Then intDay = 1 : blnDataChanged = True
@@ -255,7 +265,9 @@ Public Class pageD8_D16RealTimeClock
     lblSelectedDateTime.Text = LocRM.GetString("SelectedDateAndTime:") & " " & dateSelectedDate.ToString("f")
 
 
-    blnChangingSelectedDateTime = False
+    Finally
+      blnChangingSelectedDateTime = False
+    End Try
 
   End Sub
 
