@@ -335,8 +335,8 @@ Public Class pageD8_D16RemoteControl
     ''' </summary>
     Public Sub RefreshFormData()
 
-        Dim OleDBcmd As OleDb.OleDbCommand
-        Dim OleDBDAReader As OleDb.OleDbDataReader
+        Dim OleDBcmd As OleDb.OleDbCommand = Nothing
+        Dim OleDBDAReader As OleDb.OleDbDataReader = Nothing
         Dim strConnect As String
 
         If blnFormLoaded Then
@@ -445,17 +445,23 @@ Public Class pageD8_D16RemoteControl
             Catch ex As Exception
                 MsgBox(ex.Message, CType(MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, MsgBoxStyle), "General Error")
 
+            Finally
+                If OleDBDAReader IsNot Nothing Then OleDBDAReader.Close()
+                If OleDBcmd IsNot Nothing AndAlso OleDBcmd.Connection IsNot Nothing Then OleDBcmd.Connection.Close()
             End Try
         End If
     End Sub
     ''' <summary>
-    ''' An on flag gets red text and a border; an off flag only disables the label.
+    ''' An on flag gets red text and a border; an off flag clears both and disables the label.
     ''' </summary>
     Private Sub SetStatus(ByVal StatusLabel As Label, ByVal StatusValue As Boolean)
         If StatusValue Then
             StatusLabel.ForeColor = System.Drawing.Color.Red
             StatusLabel.BorderStyle = BorderStyle.FixedSingle
+            StatusLabel.Enabled = True
         Else
+            StatusLabel.ResetForeColor()
+            StatusLabel.BorderStyle = BorderStyle.None
             StatusLabel.Enabled = False
         End If
     End Sub
@@ -474,6 +480,7 @@ Public Class pageD8_D16RemoteControl
     Private Sub SetStatusGraphic(ByVal StatusLabel As Label, ByVal StatusValue As Boolean)
         If StatusValue Then
             StatusLabel.Image = My.Resources.DotRedLight16
+            StatusLabel.Enabled = True
         Else
             StatusLabel.Image = My.Resources.DotGrey16
             StatusLabel.Enabled = False
