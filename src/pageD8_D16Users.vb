@@ -563,9 +563,9 @@ Public Class pageD8_D16Users
                                         OriginalUserType(counter1) = UserTypes.WiegandReader
                                     End If
                                 End If
-                                'Automatic Arming Enable (D16 2.2 UK)
-                                chkUserAutoTimeEnable(counter1).Checked = CBool(dr1.Item("UserAutoTimeEnable"))
                             End If
+                            'Automatic Arming Enable (D16 2.2 UK)
+                            chkUserAutoTimeEnable(counter1).Checked = CBool(dr1.Item("UserAutoTimeEnable"))
 
                             ' Resets all three type caches so a type not loaded from the row
                             ' shows blank when chosen later.
@@ -763,6 +763,8 @@ Public Class pageD8_D16Users
 
         If clsDatabase.ExecuteSQLUpdateStatement(ra_strSQL) = False Then
             MsgBox("Update Failed.", MsgBoxStyle.Critical Or MsgBoxStyle.OkOnly, "Update")
+        Else
+            blnDataChanged = False
         End If
     End Sub
 
@@ -925,7 +927,7 @@ Public Class pageD8_D16Users
         If strCode.Length = 0 Then
             strWiegandCode(intUser) = strCode
         Else
-            If strCode.Length <> WiegandCodeLength Then
+            If strCode.Length <> WiegandCodeLength OrElse Not strCode Like "########" Then
                 e.Cancel = True
                 MessageBox.Show(LocRM.GetString("AccessCardCodeMustBe8Digits"), LocRM.GetString("WiegandCodeError"), MessageBoxButtons.OK, MessageBoxIcon.Error)
                 DirectCast(sender, TextBox).Text = strOriginalCode
@@ -976,7 +978,6 @@ Public Class pageD8_D16Users
         If blnDataChanged = True Then
             Call UpdateDatabase()
         End If
-        blnDataChanged = False
     End Sub
 
     ''' <summary>

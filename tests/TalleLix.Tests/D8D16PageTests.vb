@@ -16,6 +16,7 @@ Public Class D8D16PageTests
     <InlineData(LorroTix.ProductModels.D16, 80, "Zones", "chkZone1Lockout", "tblD8_D16Zones", "ZoneLockout", 1, "True")>
     <InlineData(LorroTix.ProductModels.D16, 80, "AutoTimers", "chkAutoTime2Sunday", "tblD8_D16AutoTimers", "AutoTimeSunday", 2, "True")>
     <InlineData(LorroTix.ProductModels.D16, 80, "Users", "txtUserName5", "tblD8_D16Users", "UserName", 5, "Ann")>
+    <InlineData(LorroTix.ProductModels.D16, 80, "Users", "chkUser1AutoTime", "tblD8_D16Users", "UserAutoTimeEnable", 1, "True")>
     <InlineData(LorroTix.ProductModels.D8Version4, 40, "Dialler", "txtDiallerAccountNumber1", "tblD8_D16Dialler", "DiallerAccountNumber1", 0, "1234")>
     <InlineData(LorroTix.ProductModels.D16, 80, "Dialler", "txtDiallerAccountNumber1", "tblD8_D16Dialler", "DiallerAccountNumber1", 0, "1234", "DiallerReportingFormat = 0")>
     <InlineData(LorroTix.ProductModels.D16, 100, "Dialler", "chkDiallerTestCallEnabled", "tblD8_D16Dialler", "DiallerTestCallEnabled", 0, "True")>
