@@ -697,7 +697,7 @@ Public Class pageD8_D16Zones
             ' only. They are wired to SharedControlValidated, not ControlValidated, so they never
             ' set blnDataChanged and UpdateDatabase does not write them. A change made here leaves
             ' the page only through SharedOptionChanged.
-            If cCustomer.Version >= 50 OrElse intNumberOfZones = 16 Then
+            If cCustomer.Version >= 50 OrElse cCustomer.ProductModel = LorroTix.ProductModels.D16xCBus Then
 
                 '============================================
                 '##  cBus Section (and options above zone 8   
@@ -782,7 +782,7 @@ Public Class pageD8_D16Zones
                     intXOffset = intXOffset + 20
 
                 End If
-            Else
+            ElseIf intNumberOfZones = 8 Then
                 ' Rows on 8-zone panels below version 50 end 20 pixels after the expander section
                 ' label E.
                 intXOffset = lblZonesE(intZone).Left + lblZonesE(intZone).Width + 20
