@@ -71,13 +71,13 @@ Public Class pageEco8Dialler
         If blnFormLoaded Then
             Dim sQuery As String
             Dim sConnect As String
-            Dim rSqlDataReader As OleDb.OleDbDataReader
+            Dim rSqlDataReader As OleDb.OleDbDataReader = Nothing
 
             sConnect = clsDatabase.ConnectStringBuild()
+            Dim sqlCommand As New OleDb.OleDbCommand()
 
             Try
 
-                Dim sqlCommand As New OleDb.OleDbCommand()
                 sqlCommand.Connection = New OleDb.OleDbConnection(sConnect)
                 sqlCommand.Connection.Open()
                 With sqlCommand
@@ -167,6 +167,9 @@ Public Class pageEco8Dialler
                 MsgBox(sqlException.Message, vbCritical + vbOKOnly, "SQL Error")
             Catch ex As Exception
                 MsgBox(ex.Message, vbCritical + vbOKOnly, "General Error")
+            Finally
+                If rSqlDataReader IsNot Nothing Then rSqlDataReader.Close()
+                If sqlCommand.Connection IsNot Nothing Then sqlCommand.Connection.Dispose()
             End Try
 
         End If
@@ -176,10 +179,12 @@ Public Class pageEco8Dialler
         Dim sQuery As String
         Dim sConnect As String
         sConnect = clsDatabase.ConnectStringBuild()
+        Dim sqlCommand As New OleDb.OleDbCommand()
 
+        Try
         ' Every combo must have a selection. A combo with no selection gives Nothing, and reading
-        ' .Value throws here, outside the Try, so the exception reaches the caller of
-        ' SaveFormData. Boolean.ToString writes the words True and False into the SQL text.
+        ' .Value throws here, inside the Try, so the handlers below report it and nothing is
+        ' saved. Boolean.ToString writes the words True and False into the SQL text.
         sQuery = "UPDATE tblEco8Dialler" _
                 & " SET DiallerPrimaryPhoneNo = ?" _
                 & ", DiallerSecondaryPhoneNo = ?" _
@@ -238,9 +243,6 @@ Public Class pageEco8Dialler
                 & ", DiallerTestReportClock = " & chkDiallerTestReportClock.Checked.ToString() _
                 & " WHERE CustomerID = " & cCustomer.CustomerID.ToString()
 
-        Try
-
-            Dim sqlCommand As New OleDb.OleDbCommand()
             sqlCommand.Connection = New OleDb.OleDbConnection(sConnect)
             sqlCommand.Connection.Open()
 
@@ -267,6 +269,8 @@ Public Class pageEco8Dialler
             MsgBox(sqlException.Message, vbCritical + vbOKOnly, "SQL Error")
         Catch ex As Exception
             MsgBox(ex.Message, vbCritical + vbOKOnly, "General Error")
+        Finally
+            If sqlCommand.Connection IsNot Nothing Then sqlCommand.Connection.Dispose()
         End Try
 
     End Sub
