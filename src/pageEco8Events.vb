@@ -136,10 +136,10 @@ Public Class pageEco8Events
         ' Retrieves events from database, and displays them.
 
         Dim strSQL As String
-        Dim rsData As OleDbDataReader
+        Dim rsData As OleDbDataReader = Nothing
         Dim strLocalConnection As String
 
-        Dim CN As OleDbCommand
+        Dim CN As OleDbCommand = Nothing
         Dim strEvent As String
         Dim bytEventNumber As Byte
         Dim bytEventID As Byte
@@ -178,8 +178,7 @@ Public Class pageEco8Events
                 CN.Parameters.AddWithValue("@EventNumber", i)
                 rsData = CN.ExecuteReader()
 
-                ' When no row exists for this event number, both labels keep whatever text they
-                ' already had.
+                ' When no row exists for this event number, both labels are cleared.
                 If rsData.Read() Then
 
                     ' Date/Time
@@ -189,10 +188,9 @@ Public Class pageEco8Events
                     intMonth = CInt(rsData("EventTimeMonth"))
                     intYear = CInt(rsData("EventTimeYear"))
 
-                    ' This check only covers ranges. A day past the end of its month, or a year
-                    ' outside 1 to 9999, still makes the DateTime constructor throw. The General
-                    ' Error handler then catches it, and the remaining events are not read.
-                    If (intMonth > 0 And intMonth <= 12) And (intDay > 0) And intMinute < 60 And intHour < 24 Then
+                    ' This check covers the year, month, day within its month, hour and minute, so
+                    ' the DateTime constructor below is only reached with a valid date.
+                    If intYear >= 1 AndAlso intYear <= 9999 AndAlso intMonth > 0 AndAlso intMonth <= 12 AndAlso intDay > 0 AndAlso intDay <= DateTime.DaysInMonth(intYear, intMonth) AndAlso intMinute >= 0 AndAlso intMinute < 60 AndAlso intHour >= 0 AndAlso intHour < 24 Then
 
                         dtEvent = New DateTime(intYear, intMonth, intDay, intHour, intMinute, 0)
 
@@ -222,6 +220,11 @@ Public Class pageEco8Events
                         lblEventText(i).Text = ""
 
                     End If
+
+                Else
+
+                    lblEventTime(i).Text = ""
+                    lblEventText(i).Text = ""
 
                 End If
 
@@ -257,6 +260,8 @@ Public Class pageEco8Events
                     lblEventText(0).Text = "No Events Uploaded"
                 End If
 
+            Else
+                lblEventText(0).Text = "No Events Uploaded"
             End If
 
             rsData.Close()
@@ -267,6 +272,13 @@ Public Class pageEco8Events
 
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "General Error")
+
+        Finally
+            If rsData IsNot Nothing Then rsData.Close()
+            If CN IsNot Nothing Then
+                If CN.Connection IsNot Nothing Then CN.Connection.Dispose()
+                CN.Dispose()
+            End If
 
         End Try
 
