@@ -105,8 +105,8 @@ Public Class pageEco8Options2
         'Retrieve the data from the database and enter it into the fields
 
         Dim strConn As String = clsDatabase.ConnectStringBuild()
+        Dim comGeneral As New OleDb.OleDbCommand
         Try
-            Dim comGeneral As New OleDb.OleDbCommand
             comGeneral.Connection = New OleDb.OleDbConnection(strConn)
             comGeneral.Connection.Open()
             With comGeneral
@@ -155,13 +155,15 @@ Public Class pageEco8Options2
             MsgBox(ex.Message, MsgBoxStyle.Critical, "SQL Error")
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "General Error")
+        Finally
+            If comGeneral.Connection IsNot Nothing Then comGeneral.Connection.Close()
         End Try
 
 
     End Sub
 
     Private Sub UpdateDatabase()
-        Dim comGeneral As OleDb.OleDbCommand
+        Dim comGeneral As OleDb.OleDbCommand = Nothing
         Dim strConn As String = clsDatabase.ConnectStringBuild()
         Dim strSQL As String
 
@@ -230,6 +232,8 @@ Public Class pageEco8Options2
             MsgBox(ex.Message, MsgBoxStyle.Critical, "SQL Error")
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "General Error")
+        Finally
+            If comGeneral IsNot Nothing AndAlso comGeneral.Connection IsNot Nothing Then comGeneral.Connection.Close()
         End Try
     End Sub
 
@@ -256,14 +260,14 @@ Public Class pageEco8Options2
     End Sub
 
     ''' <summary>
-    ''' Moving focus to one radio button and then another makes the focused control lose focus and
+    ''' Moving focus to one check box and then another makes the focused control lose focus and
     ''' raise Validated, so its pending edit sets blnDataChanged before SaveFormData checks it. Two
     ''' targets are used so focus still moves when the first target already had it.
     ''' </summary>
     Private Sub EnsureValidate()
         If Me.ActiveControl IsNot Nothing Then
-            radAux1Area1Armed.Focus()
-            radAux1SmokeDetectorOutput.Focus()
+            chkAlarmQuietChirps.Focus()
+            chkAlarmPulseArea1Output.Focus()
         End If
     End Sub
 #End Region
