@@ -57,8 +57,8 @@ Public Class pageEco8RealTimeClock
     Public Sub RefreshFormData()
 
         Dim strSQL As String
-        Dim oleComm As OleDb.OleDbCommand
-        Dim oleDR As OleDb.OleDbDataReader
+        Dim oleComm As OleDb.OleDbCommand = Nothing
+        Dim oleDR As OleDb.OleDbDataReader = Nothing
         Dim strConnect As String
 
         Dim intRTCMin As Integer
@@ -107,6 +107,9 @@ Public Class pageEco8RealTimeClock
                 MsgBox(SQLexc.Message, MsgBoxStyle.Critical, "SQL Error")
             Catch generalexc As Exception
                 MsgBox(generalexc.Message, MsgBoxStyle.Critical, "General Error")
+            Finally
+                If oleDR IsNot Nothing Then oleDR.Close()
+                If oleComm IsNot Nothing Then oleComm.Connection.Close()
             End Try
 
 
@@ -118,7 +121,7 @@ Public Class pageEco8RealTimeClock
 
         Dim strSQL As String
         Dim strConnect As String
-        Dim oleComm As OleDb.OleDbCommand
+        Dim oleComm As OleDb.OleDbCommand = Nothing
 
 
         strConnect = clsDatabase.ConnectStringBuild()
@@ -152,13 +155,18 @@ Public Class pageEco8RealTimeClock
                 ' failure here.
                 If .ExecuteNonQuery <> 1 Then
                     MsgBox("Update Failed.", MsgBoxStyle.Critical, "Update")
+                    blnDataChanged = True
                 End If
                 .Connection.Close()
             End With
         Catch SQLexc As OleDb.OleDbException
             MsgBox(SQLexc.Message, MsgBoxStyle.Critical, "SQL Error")
+            blnDataChanged = True
         Catch generalexc As Exception
             MsgBox(generalexc.Message, MsgBoxStyle.Critical, "General Error")
+            blnDataChanged = True
+        Finally
+            If oleComm IsNot Nothing Then oleComm.Connection.Close()
         End Try
 
     End Sub
@@ -202,6 +210,7 @@ Public Class pageEco8RealTimeClock
 
             blnChangingSelectedDateTime = True
 
+            Try
 
             ' A stored day of 0 becomes 1 and is flagged, so the corrected date is written back on
             ' the next save.
@@ -251,7 +260,9 @@ Public Class pageEco8RealTimeClock
 
             lblSelectedDateTime.Text = "Selected Date and Time: " & dateSelectedDate.ToString("f")
 
-            blnChangingSelectedDateTime = False
+            Finally
+                blnChangingSelectedDateTime = False
+            End Try
 
         End If
 
@@ -385,10 +396,10 @@ Public Class pageEco8RealTimeClock
         'leverage validation off of all the controls.
         'if data has not been changed, thefore control has not been validated - call it here
         If blnDataChanged Then
+            ' The flag is cleared before the update, which sets it again if the update fails.
+            blnDataChanged = False
             UpdateDatabase()
         End If
-        ' The flag is cleared even when the update reported a failure.
-        blnDataChanged = False
 
     End Sub
 
