@@ -472,14 +472,14 @@ Public Class pageEco8Zones
     ' Connect to database
     Dim strConnect As String = clsDatabase.ConnectStringBuild
 
+    Dim oleConnectCustomer As New OleDbCommand
+    Dim dataMain As OleDbDataReader = Nothing
     Try
 
       ' Build and open connection to database
-      Dim oleConnectCustomer As New OleDbCommand
       oleConnectCustomer.Connection = New OleDbConnection(strConnect)
       oleConnectCustomer.Connection.Open()
 
-      Dim dataMain As OleDbDataReader
       Dim intType As Integer
 
       For i As Integer = 1 To intNumberOfZones
@@ -542,16 +542,19 @@ Public Class pageEco8Zones
       MsgBox(OleSqlEX.Message, MsgBoxStyle.Critical, "SQL Error")
     Catch EX As Exception
       MsgBox(EX.Message, MsgBoxStyle.Critical, "General Error")
+    Finally
+      If dataMain IsNot Nothing AndAlso Not dataMain.IsClosed Then dataMain.Close()
+      If oleConnectCustomer.Connection IsNot Nothing Then oleConnectCustomer.Connection.Close()
     End Try
   End Sub
 
   Private Sub UpdateDatabase()
     ' Connect to database
     Dim strConnect As String = clsDatabase.ConnectStringBuild
+    Dim oleConnectCustomer As New OleDbCommand
     Try
 
       ' Build and open connection to database
-      Dim oleConnectCustomer As New OleDbCommand
       oleConnectCustomer.Connection = New OleDbConnection(strConnect)
       oleConnectCustomer.Connection.Open()
 
@@ -631,6 +634,8 @@ Public Class pageEco8Zones
       MsgBox(OleSqlEX.Message, MsgBoxStyle.Critical, "SQL Error")
     Catch EX As Exception
       MsgBox(EX.Message, MsgBoxStyle.Critical, "General Error")
+    Finally
+      If oleConnectCustomer.Connection IsNot Nothing Then oleConnectCustomer.Connection.Close()
     End Try
   End Sub
 
