@@ -44,7 +44,7 @@ Public Class pageProductDetails
             Return btnUploadEvents.Visible
         End Get
         Set(ByVal value As Boolean)
-            btnUploadEvents.Visible = False
+            btnUploadEvents.Visible = value
         End Set
     End Property
 
