@@ -38,7 +38,7 @@ Public Class pageProductDetails2
             Return btnUploadEvents.Visible
         End Get
         Set(ByVal value As Boolean)
-            btnUploadEvents.Visible = False
+            btnUploadEvents.Visible = value
         End Set
     End Property
 
