@@ -358,8 +358,8 @@ Public Class pageR8_R16CBus
 
 
         Dim strConnect As String                         'Database connect data
-        Dim oCmd As OleDbCommand
-        Dim oDR As OleDbDataReader
+        Dim oCmd As OleDbCommand = Nothing
+        Dim oDR As OleDbDataReader = Nothing
 
         strConnect = clsDatabase.ConnectStringBuild()
 
@@ -393,13 +393,13 @@ Public Class pageR8_R16CBus
                 chkCBusEnable.Checked = CBool(oDR("CBusEnable"))
             End If
 
-            oDR.Close()
-            oCmd.Connection.Close()
-
         Catch oExcept As OleDbException
             MsgBox(oExcept.Message, MsgBoxStyle.Critical, "SQL Error")
         Catch oExcept As Exception
             MsgBox(oExcept.Message, MsgBoxStyle.Critical, "General Error")
+        Finally
+            If oDR IsNot Nothing Then oDR.Close()
+            If oCmd IsNot Nothing AndAlso oCmd.Connection IsNot Nothing Then oCmd.Connection.Close()
         End Try
 
     End Sub
@@ -426,8 +426,9 @@ Public Class pageR8_R16CBus
         strSQL &= "CBusEnable = " & chkCBusEnable.Checked.ToString
         strSQL &= " WHERE CustomerID = " & Globals.cCustomer.CustomerID.ToString
 
+        Dim oCmd As OleDbCommand = Nothing
         Try
-            Dim oCmd As New OleDbCommand
+            oCmd = New OleDbCommand
             oCmd.Connection = New OleDbConnection(strConnect)
             With oCmd
                 .Connection.Open()
@@ -445,12 +446,13 @@ Public Class pageR8_R16CBus
                 If .ExecuteNonQuery <> 1 Then
                     MsgBox("Update Failed.", MsgBoxStyle.Critical, "Update")
                 End If
-                .Connection.Close()
             End With
         Catch oExcept As OleDbException
             MsgBox(oExcept.Message, MsgBoxStyle.Critical, "SQL Error")
         Catch oExcept As Exception
             MsgBox(oExcept.Message, MsgBoxStyle.Critical, "General Error")
+        Finally
+            If oCmd IsNot Nothing AndAlso oCmd.Connection IsNot Nothing Then oCmd.Connection.Close()
         End Try
 
     End Sub
@@ -590,7 +592,7 @@ Public Class pageR8_R16CBus
                                             End If
                                         Case 20 To 35
                                             If tbSelected.Text.Length = 11 Then
-                                                If intCBusArgument >= 0 AndAlso intCBusArgument <= 255 Then
+                                                If intCBusArgument >= 0 AndAlso intCBusArgument <= 100 Then
                                                     blnValid = True
                                                 Else
                                                     strErrorMessage = "Argument must be between 000 and 100 for Lighting Ramp."
