@@ -25,9 +25,9 @@ Public Class pageR8_R16Dialler
     Friend Sub SaveFormData()
         EnsureValidate()
         If blnDataChanged Then
+            blnDataChanged = False
             UpdateDatabase()
         End If
-        blnDataChanged = False
     End Sub
 
     ''' <summary>
@@ -118,6 +118,9 @@ Public Class pageR8_R16Dialler
                 MsgBox(myError.Message, MsgBoxStyle.Critical, "SQL Error")
             Catch myError As Exception
                 MsgBox(myError.Message, MsgBoxStyle.Critical, "General Error")
+            Finally
+                If objMyDataReader IsNot Nothing Then objMyDataReader.Close()
+                If objMyCommand IsNot Nothing AndAlso objMyCommand.Connection IsNot Nothing Then objMyCommand.Connection.Dispose()
             End Try
             ' A fresh load clears the flag, so edits made before a refresh are not saved.
             blnDataChanged = False
@@ -130,9 +133,10 @@ Public Class pageR8_R16Dialler
         Dim intReturnCode As Integer
 
         strConnect = clsDatabase.ConnectStringBuild
-        ' Both combo boxes must have a selection. The SelectedItem cast runs here, outside the
-        ' Try, so a Nothing selection throws to the caller with no message box. Checkbox states
+        ' Both combo boxes must have a selection. The SelectedItem cast runs inside the Try, so
+        ' a Nothing selection is reported by the General Error handler. Checkbox states
         ' are written into the statement as the literals True or False.
+        Try
         strSQL = "UPDATE tblR8_R16Dialler SET" & _
            " DiallerAudibleFormatPhoneNumber1 = ?" & _
            ", DiallerAudibleFormatPhoneNumber2 = ?" & _
@@ -169,7 +173,6 @@ Public Class pageR8_R16Dialler
            ", DiallerEnableRemoteDisarming = " & chkDiallerEnableRemoteDisarming.Checked.ToString & _
            " WHERE CustomerID = " & cCustomer.CustomerID.ToString
 
-        Try
             objMyCommand = New OleDbCommand
             objMyCommand.Connection = New OleDbConnection(strConnect)
             objMyCommand.Connection.Open()
@@ -195,8 +198,12 @@ Public Class pageR8_R16Dialler
             objMyCommand.Connection.Close()
         Catch myError As System.Data.OleDb.OleDbException
             MsgBox(myError.Message, MsgBoxStyle.Critical, "SQL Error")
+            blnDataChanged = True
         Catch myError As Exception
             MsgBox(myError.Message, MsgBoxStyle.Critical, "General Error")
+            blnDataChanged = True
+        Finally
+            If objMyCommand IsNot Nothing AndAlso objMyCommand.Connection IsNot Nothing Then objMyCommand.Connection.Dispose()
         End Try
     End Sub
 
