@@ -67,8 +67,8 @@ Public Class pageR8_R16Events
     '--------------------------------------------------------------------------------
     Public Sub RefreshFormData()
         Dim strConnect As String = clsDatabase.ConnectStringBuild()
-        Dim cmdData As OleDbCommand
-        Dim rsData As OleDbDataReader
+        Dim cmdData As OleDbCommand = Nothing
+        Dim rsData As OleDbDataReader = Nothing
         Dim intEventIndex As Integer
         Dim lngEventTime As Long
         Dim dtmDate, dtmTime As Date
@@ -117,6 +117,9 @@ Public Class pageR8_R16Events
             MsgBox(ex.Message, MsgBoxStyle.Critical, "SQL Error")
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "General Error")
+        Finally
+            If rsData IsNot Nothing AndAlso Not rsData.IsClosed Then rsData.Close()
+            If cmdData IsNot Nothing AndAlso cmdData.Connection IsNot Nothing Then cmdData.Connection.Close()
         End Try
     End Sub
     Private Function CreateEventsDataString(ByVal intEventData As Integer) As String
