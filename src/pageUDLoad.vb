@@ -140,6 +140,10 @@ Public Class pageUDLoad
     '----------------------------------------------------------------
     Public Sub StartUpDownload(ByVal CommsSerialPort As SerialPort, ByVal UpDownloadFunction As clsCustomer.TalleLixFunctions)
         Application.DoEvents()
+        If swDebugFile.BaseStream Is Nothing Then
+            swDebugFile = New StreamWriter(DebugFileName, True) 'reopen debug file closed at end of previous session
+            If oModem IsNot Nothing Then oModem.DebugFile = swDebugFile
+        End If
         cCustomer.UDLFunction = UpDownloadFunction 'determine what function is required 
         ' A modem session stays Connected after a function completes, so a second function reuses
         ' the open call instead of redialling.
@@ -591,9 +595,10 @@ Public Class pageUDLoad
                 End If
             Catch ex As Exception
                 ' Exceptions from packet parsing or StoreData, such as an Array.Copy past the end
-                ' of bytProductData, are only shown. The retry timer still governs what happens
-                ' next.
+                ' of bytProductData, are shown. The retry timer is restarted if it was stopped,
+                ' so it still governs what happens next.
                 MessageBox.Show(ex.Message)
+                setTimeOutIfDisabled(intReceiveTransmitGap)
             End Try
         Else
             oModem.ReceiveData(ReceiveBuffer)
