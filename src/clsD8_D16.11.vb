@@ -45,7 +45,7 @@ Partial Class clsD8_D16
                 strSQL &= "AlarmDisableDisplay = " & CheckBoolean(CBool(bytPanelData(0) And &H40), drow("AlarmDisableDisplay"), 69).ToString & ", "
                 strSQL &= "AlarmSetExitWait = " & CheckBoolean(CBool(bytPanelData(0) And &H80), drow("AlarmSetExitWait"), 70).ToString & ", "
                 strSQL &= "AlarmTamperReset = " & CheckBoolean(CBool(bytPanelData(1) And &H1), drow("AlarmTamperReset"), 123).ToString & ", "
-                strSQL &= "AlarmTamperStrobe = " & CheckBoolean(CBool(bytPanelData(1) And &H2), drow("AlarmTamperStrobe"), MAX_PACKET_DATA_LENGTH_V5).ToString & ", "
+                strSQL &= "AlarmTamperStrobe = " & CheckBoolean(CBool(bytPanelData(1) And &H2), drow("AlarmTamperStrobe"), 124).ToString & ", "
                 strSQL &= "AlarmTamperSonalert = " & CheckBoolean(CBool(bytPanelData(1) And &H4), drow("AlarmTamperSonalert"), 125).ToString & ", "
                 strSQL &= "AlarmTamperSiren = " & CheckBoolean(CBool(bytPanelData(1) And &H8), drow("AlarmTamperSiren"), 126).ToString & ", "
                 strSQL &= "AlarmPanicReset = " & CheckBoolean(CBool(bytPanelData(1) And &H10), drow("AlarmPanicReset"), 127).ToString & ", "
@@ -98,7 +98,7 @@ Partial Class clsD8_D16
                 strSQL &= "AlarmDisableMainsFail = " & CheckBoolean(CBool(bytPanelData(14) And &H20), drow("AlarmDisableMainsFail"), 89).ToString & ", "
                 strSQL &= "AlarmOutputExpansion = " & CheckBoolean(CBool(bytPanelData(15) And &H1), drow("AlarmOutputExpansion"), 108).ToString & ", "
                 strSQL &= "AlarmAlternateFormat = " & CheckBoolean(CBool(bytPanelData(15) And &H2), drow("AlarmAlternateFormat"), 109).ToString & ", "
-                strSQL &= "AlarmDayXpander = " & CheckBoolean(CBool(bytPanelData(15) And &H4), drow("AlarmDayXpander"), LATEST_VERSION).ToString & ", "
+                strSQL &= "AlarmDayXpander = " & CheckBoolean(CBool(bytPanelData(15) And &H4), drow("AlarmDayXpander"), 110).ToString & ", "
                 strSQL &= "AlarmExcludeXpander = " & CheckBoolean(CBool(bytPanelData(15) And &H8), drow("AlarmExcludeXpander"), 111).ToString & ", "
                 strSQL &= "AlarmKeyswitchLatched = " & CheckBoolean(CBool(bytPanelData(16) And &H1), drow("AlarmKeyswitchLatched"), 136).ToString & ", "
                 strSQL &= "AlarmMonitorArmChirps = " & CheckBoolean(CBool(bytPanelData(16) And &H2), drow("AlarmMonitorArmChirps"), 137).ToString & ", "
@@ -111,7 +111,7 @@ Partial Class clsD8_D16
                 strSQL &= "AlarmEntryDelayTime1 = " & CheckByte(bytPanelData(40), drow("AlarmEntryDelayTime1"), 57).ToString & ", "
                 strSQL &= "AlarmEntryDelayTime2 = " & CheckInteger(bytPanelData(41), drow("AlarmEntryDelayTime2"), 58).ToString & ", "
                 strSQL &= "AlarmAreaExitDelay = " & CheckByte(bytPanelData(42), drow("AlarmAreaExitDelay"), 59).ToString & ", "
-                strSQL &= "AlarmResetTime = " & CheckByte(bytPanelData(43), drow("AlarmResetTime"), MAX_PACKET_DATA_LENGTH_V8).ToString & ", "
+                strSQL &= "AlarmResetTime = " & CheckByte(bytPanelData(43), drow("AlarmResetTime"), 60).ToString & ", "
                 ' This is the last SET field, so it has no separator before the WHERE clause.
                 strSQL &= "AlarmSupervisoryTime = " & CheckByte(bytPanelData(178), drow("AlarmSupervisoryTime"), 61).ToString
                 strSQL &= " WHERE CustomerID = " & strCustomerID
@@ -192,7 +192,7 @@ Partial Class clsD8_D16
                         If blnData Then iButton = 2
                         strSQL &= "UserReader2Enable = " & CheckBoolean(blnData, drow("UserReader2Enable"), 1048 + i - 1).ToString & ", "
 
-                        blnData = CBool(bytPanelData(EVENT_DATA_LENGTH_V4 + ((i - 1) \ 8)) And iBitMask)
+                        blnData = CBool(bytPanelData(200 + ((i - 1) \ 8)) And iBitMask)
                         If blnData Then iButton = 2
                         strSQL &= "UserReader3Enable = " & CheckBoolean(blnData, drow("UserReader3Enable"), 1104 + i - 1).ToString & ", "
 
@@ -407,7 +407,7 @@ Partial Class clsD8_D16
                 ' apart.
                 strSQL &= "DiallerSecondaryPhoneNo = '" & CheckString(getPhoneNoString(bytPanelData, 120, bytPanelData(119)), drow("DiallerSecondaryPhoneNo"), 473).Replace("'", "''") & "', "
                 strSQL &= "DiallerTestCallsPhoneNo = '" & CheckString(getPhoneNoString(bytPanelData, 129, bytPanelData(128)), drow("DiallerTestCallsPhoneNo"), 474).Replace("'", "''") & "', "
-                strSQL &= "DiallerCallBackPhoneNo = '" & CheckString(getPhoneNoString(bytPanelData, 138, bytPanelData(137)), drow("DiallerCallBackPhoneNo"), D8_EEPROM_LENGTH_V55).Replace("'", "''") & "', "
+                strSQL &= "DiallerCallBackPhoneNo = '" & CheckString(getPhoneNoString(bytPanelData, 138, bytPanelData(137)), drow("DiallerCallBackPhoneNo"), 475).Replace("'", "''") & "', "
                 strSQL &= "DiallerFollowMePhoneNo = '" & CheckString(getPhoneNoString(bytPanelData, 147, bytPanelData(146)), drow("DiallerFollowMePhoneNo"), 471).Replace("'", "''") & "', "
                 ' Each account number is two bytes read as four hex characters, from 155 and 157.
                 strSQL &= "DiallerAccountNumber1 = '" & CheckString(getHexString(bytPanelData, 155, 4), drow("DiallerAccountNumber1"), 495).Replace("'", "''") & "', "
@@ -485,7 +485,7 @@ Partial Class clsD8_D16
                 ' The timers at 191 and 199 are the bytes right after the 7-byte user reader
                 ' arrays at 184..190 and 192..198.
                 strSQL &= "AccessReader1OutputTimer = " & CheckByte(bytPanelData(191), drow("AccessReader1OutputTimer"), 51).ToString & ", "
-                strSQL &= "AccessReader2OutputTimer = " & CheckByte(bytPanelData(199), drow("AccessReader2OutputTimer"), MAX_PACKET_DATA_LENGTH_V4).ToString & ", "
+                strSQL &= "AccessReader2OutputTimer = " & CheckByte(bytPanelData(199), drow("AccessReader2OutputTimer"), 52).ToString & ", "
                 strSQL &= "AccessReader3OutputTimer = " & CheckByte(bytPanelData(207), drow("AccessReader3OutputTimer"), 53).ToString & ", "
                 ' The door flags for zones 9-16 come from byte 208 and are written only for a D16.
                 ' On a D8 those columns keep their stored values. Each field here ends in ", ", so

@@ -290,7 +290,7 @@ Partial Friend Class clsD8_D16
                 SQLStatement &= SQLEncoder.getNewSQLBoolean("Aux6PulseOutput", 300, 7, 437, DataRow)
 
                 'Aux7 a - d outputs
-                SQLStatement &= SQLEncoder.getNewSQLBoolean("Aux7KeypadToggle", 301, 3, D8_EEPROM_LENGTH_V5, DataRow)
+                SQLStatement &= SQLEncoder.getNewSQLBoolean("Aux7KeypadToggle", 301, 3, 439, DataRow)
                 SQLStatement &= SQLEncoder.getNewSQLBoolean("Aux7TelephoneRemoteToggle", 301, 4, 440, DataRow)
                 SQLStatement &= SQLEncoder.getNewSQLBoolean("Aux7Reader", 301, 6, 441, DataRow)
                 SQLStatement &= SQLEncoder.getNewSQLBoolean("Aux7PulseOutput", 301, 7, 442, DataRow)
@@ -587,7 +587,7 @@ Partial Friend Class clsD8_D16
                 SQLStatement &= SQLEncoder.getNewSQLPhoneNumberString("DiallerPrimaryPhoneNo", 113, bytPanelData(112), 472, DataRow)
                 SQLStatement &= SQLEncoder.getNewSQLPhoneNumberString("DiallerSecondaryPhoneNo", 129, bytPanelData(128), 473, DataRow)
                 SQLStatement &= SQLEncoder.getNewSQLPhoneNumberString("DiallerTestCallsPhoneNo", 145, bytPanelData(144), 474, DataRow)
-                SQLStatement &= SQLEncoder.getNewSQLPhoneNumberString("DiallerCallBackPhoneNo", 161, bytPanelData(160), D8_EEPROM_LENGTH_V55, DataRow)
+                SQLStatement &= SQLEncoder.getNewSQLPhoneNumberString("DiallerCallBackPhoneNo", 161, bytPanelData(160), 475, DataRow)
                 SQLStatement &= SQLEncoder.getNewSQLPhoneNumberString("DiallerFollowMePhoneNo", 177, bytPanelData(176), 471, DataRow)
 
                 ' Each account number is 2 bytes read as 4 hex characters, at 192 and 194.

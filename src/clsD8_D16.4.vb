@@ -182,7 +182,7 @@ Partial Friend Class clsD8_D16
                 If CBool(Rows.Item("AlarmSupervisionSiren")) Then
                     bMessageType = CByte(bMessageType Or &H8)
                 End If
-                If Globals.cCustomer.Version >= MAX_PACKET_DATA_LENGTH_V4 Then
+                If Globals.cCustomer.Version >= 52 Then
                     If CBool(Rows.Item("AlarmSupervisionWiredZoneInputs")) Then
                         bMessageType = CByte(bMessageType Or &H10)
                     End If

@@ -107,7 +107,7 @@ Partial Friend Class clsD8_D16
                 If dr.Item("AlarmSupervisionStrobe") Then iByte = iByte Or 2
                 If dr.Item("AlarmSupervisionSonalert") Then iByte = iByte Or 4
                 If dr.Item("AlarmSupervisionSiren") Then iByte = iByte Or 8
-                If Globals.cCustomer.Version >= MAX_PACKET_DATA_LENGTH_V4 Then
+                If Globals.cCustomer.Version >= 52 Then
                     If dr.Item("AlarmSupervisionWiredZoneInputs") Then iByte = iByte Or 16
                 End If
                 ' The supervisory rate is added to the flag bits already set. For example, Reset
@@ -176,9 +176,9 @@ Partial Friend Class clsD8_D16
                 If dr.Item("AsciiBusIncludeAlarms") Then iByte = iByte Or 4
                 If dr.Item("AsciiBusIncludeWarnings") Then iByte = iByte Or 8
                 If dr.Item("AsciiBusIncludeAccessEvents") Then iByte = iByte Or 16
-                ' The ASCII output format byte is written at index D8_EEPROM_LENGTH_V4, which must
+                ' The ASCII output format byte is written at index 248, which must
                 ' lie within 0 to 475.
-                bMessage(D8_EEPROM_LENGTH_V4) = iByte
+                bMessage(248) = iByte
 
             Else
                 Return Nothing

@@ -330,7 +330,7 @@ Partial Class clsD8_D16
                     If CBool(rec("ZoneXpandLatch")) Then D8D16_Data(&HDA + int2) += CByte(bValue)
                     'the following line aparently terminates something (instead of D8) for the D16 so don't run if zone > 8
                     If int1 <= 8 AndAlso CBool(rec("ZoneNoMemoryWarning")) Then D8D16_Data(&HDC) += CByte(bValue)
-                    If CBool(rec("ZoneInputEnable")) Then D8D16_Data(D8_EEPROM_LENGTH_V4 + int2) += CByte(bValue)
+                    If CBool(rec("ZoneInputEnable")) Then D8D16_Data(&HF8 + int2) += CByte(bValue)
                     If CByte(rec("ZoneType")) = LorroTix.ZoneType.Local Then D8D16_Data(&H1F3 + int2) += CByte(bValue)
                     strTemp = CStr(rec("ZoneIdCode"))
                     If CustomerProductDetails.ProductModel = LorroTix.ProductModels.D8Version4 Then

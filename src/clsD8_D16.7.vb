@@ -428,7 +428,7 @@ Partial Class clsD8_D16
                 If ii <= 8 Then
                     If dr("ZoneNoMemoryWarning") Then EncodedData(220) += iTemp
                 End If
-                If dr("ZoneInputEnable") Then EncodedData(D8_EEPROM_LENGTH_V4 + iByte) += iTemp
+                If dr("ZoneInputEnable") Then EncodedData(248 + iByte) += iTemp
                 ' Only zone type 2 sets a bit here. Other types leave the bit clear.
                 If CByte(dr("ZoneType")) = 2 Then EncodedData(515 + iByte) += iTemp
 

@@ -645,8 +645,8 @@ Partial Friend Class clsD8_D16
                 ' D8_EEPROM_DIALLER_FORMAT
                 bData(7) = dr("DiallerReportingFormat")
 
-                ' Byte 31 is written only at LATEST_VERSION or above and stays 0 otherwise.
-                If CustomerProductDetails.Version >= LATEST_VERSION Then
+                ' Byte 31 is written only at version 110 or above and stays 0 otherwise.
+                If CustomerProductDetails.Version >= 110 Then
                     ' D8_EEPROM_DIALLER_IP_POLL_TIME_INTERVAL
                     bData(31) = dr("DiallerIPPollTimeInterval")
                 End If
@@ -690,7 +690,7 @@ Partial Friend Class clsD8_D16
                 ' D8_EEPROM_DIALLER_SECONDARY_PHONE_NO
                 StringValue = dr("DiallerSecondaryPhoneNo")
                 bData(474) = StringValue.Length
-                PlacePhoneNoOrIPAddressInMessage(bData, D8_EEPROM_LENGTH_V55, StringValue, 30)
+                PlacePhoneNoOrIPAddressInMessage(bData, 475, StringValue, 30)
 
                 ' D8_EEPROM_DIALLER_TEST_CALLS_PHONE_NO
                 StringValue = dr("DiallerTestCallsPhoneNo")

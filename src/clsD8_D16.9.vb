@@ -38,7 +38,7 @@ Partial Friend Class clsD8_D16
                     intEventTimeOffset = 792
                 ElseIf CustomerProductDetails.Version >= 80 Then
                     intEventTimeOffset = 542
-                ElseIf CustomerProductDetails.Version >= MAX_PACKET_DATA_LENGTH_V8 Then
+                ElseIf CustomerProductDetails.Version >= 60 Then
                     intEventTimeOffset = 526
                 ElseIf CustomerProductDetails.Version >= 55 Then
                     intEventTimeOffset = 468
@@ -101,7 +101,7 @@ Partial Friend Class clsD8_D16
             DecodeProgramDataV100(CustomerProductDetails, ProductData)
         ElseIf CustomerProductDetails.Version >= 80 Then
             DecodeProgramDataV80(CustomerProductDetails, ProductData)
-        ElseIf CustomerProductDetails.Version >= MAX_PACKET_DATA_LENGTH_V8 Then
+        ElseIf CustomerProductDetails.Version >= 60 Then
             DecodeProgramDataV60(CustomerProductDetails, ProductData)
         ElseIf CustomerProductDetails.Version >= 55 Then
             DecodeProgramDataV55(CustomerProductDetails, ProductData)

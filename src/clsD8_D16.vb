@@ -95,7 +95,7 @@ Partial Friend Class clsD8_D16
                 Return 797
             ElseIf cCustomer.Version >= 80 Then
                 Return 547
-            ElseIf cCustomer.Version >= MAX_PACKET_DATA_LENGTH_V8 Then
+            ElseIf cCustomer.Version >= 60 Then
                 Return 531
             ElseIf cCustomer.Version >= 55 Then
                 Return D8_EEPROM_LENGTH_V55
@@ -214,7 +214,7 @@ Partial Friend Class clsD8_D16
                 Case LorroTix.TransmissionTypes.DownloadKeypadString
                     AddressBlocks.Add(New AddressRange(0, bytKeypadData.GetLength(0) - 1))
             End Select
-        ElseIf CustomerProductDetails.Version >= MAX_PACKET_DATA_LENGTH_V8 Then
+        ElseIf CustomerProductDetails.Version >= 60 Then
             Select Case TransmissionType
                 Case LorroTix.TransmissionTypes.Download
                     AddressBlocks.Add(New AddressRange(0, 30))
