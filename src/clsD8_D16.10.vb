@@ -479,11 +479,11 @@ Partial Friend Class clsD8_D16
                     ' Each zone's device ID is 2 bytes (4 hex characters) starting at 161. Zone 1
                     ' reads 161-162 and zone 16 reads 191-192, ending just before the user codes
                     ' at 193.
-                    Dim deviceysnid = DataConversion.getHexString(bytPanelData, 161 + ((LoopCounter2 - 1) * 2), 4)
+                    Dim idCode = DataConversion.getHexString(bytPanelData, 161 + ((LoopCounter2 - 1) * 2), 4)
 
                     ' Both letter cases are compared, so the check does not rely on the case
                     ' getHexString produces.
-                    If deviceysnid = "FFFF" OrElse deviceysnid = "ffff" Then
+                    If idCode = "FFFF" OrElse idCode = "ffff" Then
                         ' A zone whose ID is all FFFF is stored with ZoneType 0, overriding the
                         ' reed or PIR choice above. This check has to stay after that choice for
                         ' the override to hold. The FFFF ID itself is still saved in ZoneIdCode.
@@ -494,7 +494,7 @@ Partial Friend Class clsD8_D16
                     sql &= "ZoneType = " & CheckData.CheckByte(CByte(ZoneType),
                       rowPanelRow.Item("ZoneType"), 1624 + LoopCounter2 - 1).ToString & ", "
 
-                    sql &= "ZoneIdCode = '" & Replace(CheckData.CheckString(deviceysnid,
+                    sql &= "ZoneIdCode = '" & Replace(CheckData.CheckString(idCode,
                       rowPanelRow.Item("ZoneIdCode"), 1640 + LoopCounter2 - 1), "'", "''") & "'"
                     sql &= " WHERE CustomerID = " & custId & " AND ZoneNumber = " & LoopCounter2.ToString
                     sqlStatements.Add(sql)

@@ -22,7 +22,7 @@ Partial Friend Class clsD8_D16
         Dim SQLStatement As String
         Dim CustomerIDString As String
         Dim UpdateList As New List(Of String)
-        Dim UsersTableData As New DataTable
+        Dim TableData As New DataTable
         Dim DataBaseTable As String
         Dim DataRow As DataRow
         Dim I As Integer
@@ -47,10 +47,10 @@ Partial Friend Class clsD8_D16
             'Panel Options
             DataBaseTable = "tblD8_D16"
             SQLStatement = "SELECT * from " & DataBaseTable & " WHERE CustomerID = " & CustomerIDString
-            If clsDatabase.FillDataTable(UsersTableData, SQLStatement) Then
+            If clsDatabase.FillDataTable(TableData, SQLStatement) Then
                 ' If the table has no row for this customer, Rows(0) throws and the Catch reports
                 ' it. Because updates run only at the end, no section is written in that case.
-                DataRow = UsersTableData.Rows(0)
+                DataRow = TableData.Rows(0)
 
                 'Create update SQL statement
                 SQLStatement = "UPDATE " & DataBaseTable & " SET "
@@ -204,8 +204,8 @@ Partial Friend Class clsD8_D16
             ' Aux Outputs
             DataBaseTable = "tblD8_D16AuxilaryOutputs"
             SQLStatement = "SELECT * from " & DataBaseTable & " WHERE CustomerID = " & CustomerIDString
-            If clsDatabase.FillDataTable(UsersTableData, SQLStatement) Then
-                DataRow = UsersTableData.Rows(0)
+            If clsDatabase.FillDataTable(TableData, SQLStatement) Then
+                DataRow = TableData.Rows(0)
 
                 'Create update SQL statement
                 SQLStatement = "UPDATE " & DataBaseTable & " SET "
@@ -329,7 +329,7 @@ Partial Friend Class clsD8_D16
             'Users
             DataBaseTable = "tblD8_D16Users"
             SQLStatement = "SELECT * from " & DataBaseTable & " WHERE CustomerID = " & CustomerIDString
-            If clsDatabase.FillDataTable(UsersTableData, SQLStatement) Then
+            If clsDatabase.FillDataTable(TableData, SQLStatement) Then
                 ' Users 1 to 56 come from the panel image. When the counter passes 56 it is set to
                 ' 99, the supervisor row, so the body runs 57 times and the loop ends after user
                 ' 99. The select above loads every user row for the customer, and each pass picks
@@ -343,7 +343,7 @@ Partial Friend Class clsD8_D16
 
                     ' Select returns an empty array when the user row is missing, so (0) throws
                     ' and the whole decode ends in the Catch without writing.
-                    DataRow = UsersTableData.Select("UserNumber = " & UserNumber.ToString)(0)
+                    DataRow = TableData.Select("UserNumber = " & UserNumber.ToString)(0)
 
 
                     'Create update SQL statement
@@ -425,7 +425,7 @@ Partial Friend Class clsD8_D16
             ' Zones
             DataBaseTable = "tblD8_D16Zones"
             SQLStatement = "SELECT * from " & DataBaseTable & " WHERE CustomerID = " & CustomerIDString
-            If clsDatabase.FillDataTable(UsersTableData, SQLStatement) Then
+            If clsDatabase.FillDataTable(TableData, SQLStatement) Then
                 ' A D16 updates 16 zone rows and any other model updates 8. Stored rows for zones
                 ' 9 to 16 on a D8 are never touched. IIf returns Object, which Option Strict Off
                 ' converts to Integer.
@@ -439,7 +439,7 @@ Partial Friend Class clsD8_D16
 
                     ' As with users, a missing zone row makes (0) throw, which ends the decode
                     ' before anything is written.
-                    DataRow = UsersTableData.Select("ZoneNumber = " & ZoneNumber.ToString)(0)
+                    DataRow = TableData.Select("ZoneNumber = " & ZoneNumber.ToString)(0)
 
 
                     'Create update SQL statement
@@ -534,9 +534,9 @@ Partial Friend Class clsD8_D16
             ' Dialler
             DataBaseTable = "tblD8_D16Dialler"
             SQLStatement = "SELECT * from " & DataBaseTable & " WHERE CustomerID = " & CustomerIDString
-            If clsDatabase.FillDataTable(UsersTableData, SQLStatement) Then
+            If clsDatabase.FillDataTable(TableData, SQLStatement) Then
                 'Data from table
-                DataRow = UsersTableData.Rows(0)
+                DataRow = TableData.Rows(0)
 
                 'Create update SQL statement
                 SQLStatement = "UPDATE " & DataBaseTable & " SET "
@@ -648,8 +648,8 @@ Partial Friend Class clsD8_D16
             ' Access
             DataBaseTable = "tblD8_D16AccessControl"
             SQLStatement = "SELECT * from " & DataBaseTable & " WHERE CustomerID = " & CustomerIDString
-            If clsDatabase.FillDataTable(UsersTableData, SQLStatement) Then
-                DataRow = UsersTableData.Rows(0)
+            If clsDatabase.FillDataTable(TableData, SQLStatement) Then
+                DataRow = TableData.Rows(0)
 
                 'Create update SQL statement
                 SQLStatement = "UPDATE " & DataBaseTable & " SET "
@@ -746,7 +746,7 @@ Partial Friend Class clsD8_D16
             ' Auto Timers
             DataBaseTable = "tblD8_D16AutoTimers"
             SQLStatement = "SELECT * from " & DataBaseTable & " WHERE CustomerID = " & CustomerIDString
-            If clsDatabase.FillDataTable(UsersTableData, SQLStatement) Then
+            If clsDatabase.FillDataTable(TableData, SQLStatement) Then
                 For TimerNumber As Integer = 1 To 8
                     ' Each timer uses 25 consecutive following-index values, 161 to 185 for timer
                     ' 1. Timer 3 therefore starts at 211.
@@ -754,7 +754,7 @@ Partial Friend Class clsD8_D16
 
                     ' A missing timer row makes (0) throw, which ends the decode before anything
                     ' is written.
-                    DataRow = UsersTableData.Select("AutoTimeNumber = " & TimerNumber.ToString)(0)
+                    DataRow = TableData.Select("AutoTimeNumber = " & TimerNumber.ToString)(0)
 
                     'Create update SQL statement
                     SQLStatement = "UPDATE " & DataBaseTable & " SET "
@@ -818,9 +818,9 @@ Partial Friend Class clsD8_D16
             ' Real Time Clock
             DataBaseTable = "tblD8_D16RealTimeClock"
             SQLStatement = "SELECT * from " & DataBaseTable & " WHERE CustomerID = " & CustomerIDString
-            If clsDatabase.FillDataTable(UsersTableData, SQLStatement) Then
+            If clsDatabase.FillDataTable(TableData, SQLStatement) Then
                 'Data from table
-                DataRow = UsersTableData.Rows(0)
+                DataRow = TableData.Rows(0)
 
                 'Create update SQL statement
                 SQLStatement = "UPDATE " & DataBaseTable & " SET "

@@ -15,7 +15,7 @@ Partial Friend Class clsD8_D16
         Dim SQLStatement As String
         Dim LoopCounter As Integer
         Dim UserOffsetPosition As Integer
-        Dim BitMask As Byte
+        Dim BitIndex As Byte
         Dim TempValue As Byte
         Dim SQLBoolean As Boolean
         Dim tempString As String
@@ -23,7 +23,7 @@ Partial Friend Class clsD8_D16
         Dim rowData As DataRow
         Dim strSQLList As New List(Of String)
         Dim dtblTableData As New DataTable
-        Dim XD As Integer
+        Dim ItemNumber As Integer
         Dim UpdateFailed As Boolean
         ' Every offset passed to sqlEncode indexes into bytPanelData. Offsets in this method reach
         ' byte 796.
@@ -273,59 +273,59 @@ Partial Friend Class clsD8_D16
             ' One row per user number is expected: 1 to 56 and 99.
             If clsDatabase.FillDataTable(dtblTableData, SQLStatement) Then
 
-                For XD = 1 To 99
+                For ItemNumber = 1 To 99
                     ' Users 1 to 56 are read in turn. When the counter reaches 57 it jumps to 99,
                     ' so that pass handles user 99 and the loop then ends. Users 57 to 98 are
                     ' never read or written.
-                    If XD > 56 Then XD = 99
-                    LoopCounter = XD - 1
+                    If ItemNumber > 56 Then ItemNumber = 99
+                    LoopCounter = ItemNumber - 1
                     ' DataTable.Select returns an array, so indexing (0) throws when a user row is
                     ' missing. The exception skips the final execute, so no table at all is
                     ' updated.
-                    rowData = dtblTableData.Select("UserNumber = " & XD.ToString)(0)
+                    rowData = dtblTableData.Select("UserNumber = " & ItemNumber.ToString)(0)
                     SQLStatement = "UPDATE " & strTableName & " SET "
                     ' User flags are packed 8 users per byte: the byte is base + LoopCounter \ 8
                     ' and the bit is LoopCounter Mod 8. User 10 has LoopCounter 9, so
                     ' UserReader1Enable comes from byte 141, bit 1. 56 users fill 7 bytes per flag
                     ' group.
-                    BitMask = LoopCounter Mod 8
+                    BitIndex = LoopCounter Mod 8
 
-                    If XD <= 56 Then
+                    If ItemNumber <= 56 Then
                         Dim UnitType As UserTypes = UserTypes.KeypadCode
                         ' Each reader group is 7 bytes (140-146, 148-154, 156-162). The byte after
                         ' each group (147, 155, 163) is that reader's output timer, read in the
                         ' access control table.
-                        SQLStatement &= sqlEncode.getNewSQLBooleanValue("UserReader1Enable", 140 + LoopCounter \ 8, BitMask, 992 + LoopCounter, rowData, SQLBoolean)
+                        SQLStatement &= sqlEncode.getNewSQLBooleanValue("UserReader1Enable", 140 + LoopCounter \ 8, BitIndex, 992 + LoopCounter, rowData, SQLBoolean)
                         If SQLBoolean Then UnitType = UserTypes.WiegandReader
 
-                        SQLStatement &= sqlEncode.getNewSQLBooleanValue("UserReader2Enable", 148 + LoopCounter \ 8, BitMask, 1048 + LoopCounter, rowData, SQLBoolean)
+                        SQLStatement &= sqlEncode.getNewSQLBooleanValue("UserReader2Enable", 148 + LoopCounter \ 8, BitIndex, 1048 + LoopCounter, rowData, SQLBoolean)
                         If SQLBoolean Then UnitType = UserTypes.WiegandReader
 
-                        SQLStatement &= sqlEncode.getNewSQLBooleanValue("UserReader3Enable", 156 + LoopCounter \ 8, BitMask, 1104 + LoopCounter, rowData, SQLBoolean)
+                        SQLStatement &= sqlEncode.getNewSQLBooleanValue("UserReader3Enable", 156 + LoopCounter \ 8, BitIndex, 1104 + LoopCounter, rowData, SQLBoolean)
                         If SQLBoolean Then UnitType = UserTypes.WiegandReader
 
                         ' The type checks run in order and a later set flag wins: a radio key
                         ' overrides any reader, and any reader overrides the keypad default.
-                        SQLStatement &= sqlEncode.getNewSQLBooleanValue("UserRadioKey", 32 + LoopCounter \ 8, BitMask, 936 + LoopCounter, rowData, SQLBoolean)
+                        SQLStatement &= sqlEncode.getNewSQLBooleanValue("UserRadioKey", 32 + LoopCounter \ 8, BitIndex, 936 + LoopCounter, rowData, SQLBoolean)
                         If SQLBoolean Then UnitType = UserTypes.RadioKey
 
-                        SQLStatement &= sqlEncode.getNewSQLBoolean("UserArea1", 79 + LoopCounter \ 8, BitMask, 712 + LoopCounter, rowData)
-                        SQLStatement &= sqlEncode.getNewSQLBoolean("UserArea2", 86 + LoopCounter \ 8, BitMask, 768 + LoopCounter, rowData)
-                        SQLStatement &= sqlEncode.getNewSQLBoolean("UserArmOnly", 436 + LoopCounter \ 8, BitMask, 824 + LoopCounter, rowData)
-                        SQLStatement &= sqlEncode.getNewSQLBoolean("UserCodeOnlyArm", 443 + LoopCounter \ 8, BitMask, 880 + LoopCounter, rowData)
-                        SQLStatement &= sqlEncode.getNewSQLBoolean("UserAutoTimeEnable", 450 + LoopCounter \ 8, BitMask, 1160 + LoopCounter, rowData)
+                        SQLStatement &= sqlEncode.getNewSQLBoolean("UserArea1", 79 + LoopCounter \ 8, BitIndex, 712 + LoopCounter, rowData)
+                        SQLStatement &= sqlEncode.getNewSQLBoolean("UserArea2", 86 + LoopCounter \ 8, BitIndex, 768 + LoopCounter, rowData)
+                        SQLStatement &= sqlEncode.getNewSQLBoolean("UserArmOnly", 436 + LoopCounter \ 8, BitIndex, 824 + LoopCounter, rowData)
+                        SQLStatement &= sqlEncode.getNewSQLBoolean("UserCodeOnlyArm", 443 + LoopCounter \ 8, BitIndex, 880 + LoopCounter, rowData)
+                        SQLStatement &= sqlEncode.getNewSQLBoolean("UserAutoTimeEnable", 450 + LoopCounter \ 8, BitIndex, 1160 + LoopCounter, rowData)
 
                         ' User 1 is always decoded as a keypad code in BCD, whatever its reader or
                         ' radio key flags say. Those flags are still stored as read.
-                        If XD = 1 Then UnitType = UserTypes.KeypadCode
+                        If ItemNumber = 1 Then UnitType = UserTypes.KeypadCode
                         Dim strTemp As String
                         If UnitType = UserTypes.KeypadCode Then
                             ' Codes take 3 bytes per user from offset 266 and are read as six
                             ' characters: BCD for keypad codes, hex for readers and radio keys.
                             ' User 56 occupies 431-433, just before the radio type word at 434.
-                            strTemp = getBCDString(bytPanelData, 266 + ((XD - 1) * 3), 6)
+                            strTemp = getBCDString(bytPanelData, 266 + ((ItemNumber - 1) * 3), 6)
                         Else
-                            strTemp = getHexString(bytPanelData, 266 + ((XD - 1) * 3), 6)
+                            strTemp = getHexString(bytPanelData, 266 + ((ItemNumber - 1) * 3), 6)
                         End If
                         ' UserCode is appended last and has no trailing separator, so this
                         ' statement is not trimmed. The helper fragments before it end in a
@@ -338,7 +338,7 @@ Partial Friend Class clsD8_D16
                         SQLStatement &= "UserCode = '" & CheckString(getBCDString(bytPanelData, 129, 6), rowData("UserCode"), 655) & "'"
                     End If
                     ' UserNumber in the WHERE clause limits each statement to one user row.
-                    SQLStatement &= " WHERE CustomerID = " & strCustomerID & " AND UserNumber = " & XD.ToString
+                    SQLStatement &= " WHERE CustomerID = " & strCustomerID & " AND UserNumber = " & ItemNumber.ToString
                     strSQLList.Add(SQLStatement)
                 Next
             Else
@@ -354,34 +354,34 @@ Partial Friend Class clsD8_D16
 
                 ' The For upper bound is evaluated once on entry. Reusing LoopCounter below as the
                 ' zero-based zone index does not change how many zones are read.
-                For XD = 1 To LoopCounter
-                    LoopCounter = XD - 1
+                For ItemNumber = 1 To LoopCounter
+                    LoopCounter = ItemNumber - 1
                     ' Rows for every zone up to the model's count must exist, or Select(...)(0)
                     ' throws and nothing is saved.
-                    rowData = dtblTableData.Select("ZoneNumber = " & XD.ToString)(0)
+                    rowData = dtblTableData.Select("ZoneNumber = " & ItemNumber.ToString)(0)
 
                     ' Zone flags are bits of 16-bit words, one bit per zone: zone 5 uses bit 4,
                     ' mask 16. The W16 reads cover two bytes, which is why the zone offsets step
                     ' by two (73, 75, 77 ...).
-                    BitMask = LoopCounter Mod 16
+                    BitIndex = LoopCounter Mod 16
                     SQLStatement = "UPDATE " & strTableName & " SET "
 
                     ''look for the device type - track back from the most recently used sensor (which turns on its type flag when programmed
                     ''this is the only way to see which sensor was last set for a zone we can test.
-                    Dim m_mask As Integer = 2 ^ BitMask
+                    Dim ZoneMask As Integer = 2 ^ BitIndex
                     TempValue = 0
                     ' Nine words from offset 45 (bytes 45-62) are scanned. The highest-numbered
                     ' word with this zone's bit set gives a value of 0 to 8. If no word has the
                     ' bit, or only the first does, the value is 0.
                     For UserOffsetPosition = 0 To 8
-                        If (getBigIndianValue16(bytPanelData, 45 + (UserOffsetPosition * 2)) And m_mask) > 0 Then TempValue = UserOffsetPosition
+                        If (getBigIndianValue16(bytPanelData, 45 + (UserOffsetPosition * 2)) And ZoneMask) > 0 Then TempValue = UserOffsetPosition
                     Next
 
                     'ZoneVibrationSensitivityValue
                     SQLStatement &= sqlEncode.getNewSQLByteV("ZoneVibrationSensitivityValue", TempValue, 1216 + LoopCounter, rowData)
 
                     'ZoneTwoTrigger
-                    SQLStatement &= sqlEncode.getNewSQLBooleanW16("ZoneTwoTrigger", 63, BitMask, 1232 + LoopCounter, rowData)
+                    SQLStatement &= sqlEncode.getNewSQLBooleanW16("ZoneTwoTrigger", 63, BitIndex, 1232 + LoopCounter, rowData)
 
                     'ZoneEntryDelayType
                     TempValue = 0
@@ -389,44 +389,44 @@ Partial Friend Class clsD8_D16
                     ' delay type of 0 to 3.
                     For UserOffsetPosition = 0 To 3
                         Dim TempByte As Integer = getBigIndianValue16(bytPanelData, 65 + (UserOffsetPosition * 2))
-                        If (getBigIndianValue16(bytPanelData, 65 + (UserOffsetPosition * 2)) And m_mask) > 0 Then TempValue = UserOffsetPosition
+                        If (getBigIndianValue16(bytPanelData, 65 + (UserOffsetPosition * 2)) And ZoneMask) > 0 Then TempValue = UserOffsetPosition
                     Next
                     SQLStatement &= sqlEncode.getNewSQLByteV("ZoneEntryDelayType", TempValue, 1248 + LoopCounter, rowData)
 
-                    SQLStatement &= sqlEncode.getNewSQLBooleanW16("ZoneLockout", 73, BitMask, 1264 + LoopCounter, rowData)
-                    SQLStatement &= sqlEncode.getNewSQLBooleanW16("ZoneOperateArea1", 75, BitMask, 1280 + LoopCounter, rowData)
-                    SQLStatement &= sqlEncode.getNewSQLBooleanW16("ZoneOperateArea2", 77, BitMask, 1296 + LoopCounter, rowData)
-                    SQLStatement &= sqlEncode.getNewSQLBooleanW16("ZoneOperateMonitor", 93, BitMask, 1312 + LoopCounter, rowData)
-                    SQLStatement &= sqlEncode.getNewSQLBooleanW16("ZoneOperate24Hours", 95, BitMask, 1328 + LoopCounter, rowData)
-                    SQLStatement &= sqlEncode.getNewSQLBooleanW16("ZoneOperateDay", 97, BitMask, 1344 + LoopCounter, rowData)
+                    SQLStatement &= sqlEncode.getNewSQLBooleanW16("ZoneLockout", 73, BitIndex, 1264 + LoopCounter, rowData)
+                    SQLStatement &= sqlEncode.getNewSQLBooleanW16("ZoneOperateArea1", 75, BitIndex, 1280 + LoopCounter, rowData)
+                    SQLStatement &= sqlEncode.getNewSQLBooleanW16("ZoneOperateArea2", 77, BitIndex, 1296 + LoopCounter, rowData)
+                    SQLStatement &= sqlEncode.getNewSQLBooleanW16("ZoneOperateMonitor", 93, BitIndex, 1312 + LoopCounter, rowData)
+                    SQLStatement &= sqlEncode.getNewSQLBooleanW16("ZoneOperate24Hours", 95, BitIndex, 1328 + LoopCounter, rowData)
+                    SQLStatement &= sqlEncode.getNewSQLBooleanW16("ZoneOperateDay", 97, BitIndex, 1344 + LoopCounter, rowData)
 
-                    SQLStatement &= sqlEncode.getNewSQLBooleanW16("ZoneOutputReset", 99, BitMask, 1360 + LoopCounter, rowData)
-                    SQLStatement &= sqlEncode.getNewSQLBooleanW16("ZoneOutputStrobe", 101, BitMask, 1376 + LoopCounter, rowData)
-                    SQLStatement &= sqlEncode.getNewSQLBooleanW16("ZoneOutputSonalert", 103, BitMask, 1392 + LoopCounter, rowData)
-                    SQLStatement &= sqlEncode.getNewSQLBooleanW16("ZoneOutputSiren", 105, BitMask, 1408 + LoopCounter, rowData)
-                    SQLStatement &= sqlEncode.getNewSQLBooleanW16("ZoneOutputAuxilary1", 107, BitMask, 1424 + LoopCounter, rowData)
-                    SQLStatement &= sqlEncode.getNewSQLBooleanW16("ZoneOutputAuxilary2", 109, BitMask, 1440 + LoopCounter, rowData)
+                    SQLStatement &= sqlEncode.getNewSQLBooleanW16("ZoneOutputReset", 99, BitIndex, 1360 + LoopCounter, rowData)
+                    SQLStatement &= sqlEncode.getNewSQLBooleanW16("ZoneOutputStrobe", 101, BitIndex, 1376 + LoopCounter, rowData)
+                    SQLStatement &= sqlEncode.getNewSQLBooleanW16("ZoneOutputSonalert", 103, BitIndex, 1392 + LoopCounter, rowData)
+                    SQLStatement &= sqlEncode.getNewSQLBooleanW16("ZoneOutputSiren", 105, BitIndex, 1408 + LoopCounter, rowData)
+                    SQLStatement &= sqlEncode.getNewSQLBooleanW16("ZoneOutputAuxilary1", 107, BitIndex, 1424 + LoopCounter, rowData)
+                    SQLStatement &= sqlEncode.getNewSQLBooleanW16("ZoneOutputAuxilary2", 109, BitIndex, 1440 + LoopCounter, rowData)
 
-                    SQLStatement &= sqlEncode.getNewSQLBooleanW16("ZoneReportAlarm", 115, BitMask, 1456 + LoopCounter, rowData)
-                    SQLStatement &= sqlEncode.getNewSQLBooleanW16("ZoneReportRestore", 119, BitMask, 1472 + LoopCounter, rowData)
-                    SQLStatement &= sqlEncode.getNewSQLBooleanW16("ZoneReportAlarmSMS", 778, BitMask, 1536 + LoopCounter, rowData)
-                    SQLStatement &= sqlEncode.getNewSQLBooleanW16("ZoneReportRestoreSMS", 782, BitMask, 1552 + LoopCounter, rowData)
-                    SQLStatement &= sqlEncode.getNewSQLBooleanW16("ZoneReportMultiple", 123, BitMask, 1488 + LoopCounter, rowData)
-                    SQLStatement &= sqlEncode.getNewSQLBooleanW16("ZoneReportToClient2", 125, BitMask, 1504 + LoopCounter, rowData)
-                    SQLStatement &= sqlEncode.getNewSQLBooleanW16("ZoneReportSupervisory", 132, BitMask, 1520 + LoopCounter, rowData)
+                    SQLStatement &= sqlEncode.getNewSQLBooleanW16("ZoneReportAlarm", 115, BitIndex, 1456 + LoopCounter, rowData)
+                    SQLStatement &= sqlEncode.getNewSQLBooleanW16("ZoneReportRestore", 119, BitIndex, 1472 + LoopCounter, rowData)
+                    SQLStatement &= sqlEncode.getNewSQLBooleanW16("ZoneReportAlarmSMS", 778, BitIndex, 1536 + LoopCounter, rowData)
+                    SQLStatement &= sqlEncode.getNewSQLBooleanW16("ZoneReportRestoreSMS", 782, BitIndex, 1552 + LoopCounter, rowData)
+                    SQLStatement &= sqlEncode.getNewSQLBooleanW16("ZoneReportMultiple", 123, BitIndex, 1488 + LoopCounter, rowData)
+                    SQLStatement &= sqlEncode.getNewSQLBooleanW16("ZoneReportToClient2", 125, BitIndex, 1504 + LoopCounter, rowData)
+                    SQLStatement &= sqlEncode.getNewSQLBooleanW16("ZoneReportSupervisory", 132, BitIndex, 1520 + LoopCounter, rowData)
 
-                    SQLStatement &= sqlEncode.getNewSQLBooleanW16("ZoneXpandFollower", 135, BitMask, 1568 + LoopCounter, rowData)
-                    SQLStatement &= sqlEncode.getNewSQLBooleanW16("ZoneXpandLatch", 137, BitMask, 1584 + LoopCounter, rowData)
+                    SQLStatement &= sqlEncode.getNewSQLBooleanW16("ZoneXpandFollower", 135, BitIndex, 1568 + LoopCounter, rowData)
+                    SQLStatement &= sqlEncode.getNewSQLBooleanW16("ZoneXpandLatch", 137, BitIndex, 1584 + LoopCounter, rowData)
 
                     ' Only zones 1 to 8 have this flag. It is held in the single byte 139 rather
                     ' than a word, so bits 0 to 7 cover them.
-                    If XD <= 8 Then
-                        SQLStatement &= sqlEncode.getNewSQLBoolean("ZoneNoMemoryWarning", 139, BitMask, 1616 + LoopCounter, rowData)
+                    If ItemNumber <= 8 Then
+                        SQLStatement &= sqlEncode.getNewSQLBoolean("ZoneNoMemoryWarning", 139, BitIndex, 1616 + LoopCounter, rowData)
                     End If
-                    SQLStatement &= sqlEncode.getNewSQLBooleanW16("ZoneInputEnable", 167, BitMask, 1600 + LoopCounter, rowData)
+                    SQLStatement &= sqlEncode.getNewSQLBooleanW16("ZoneInputEnable", 167, BitIndex, 1600 + LoopCounter, rowData)
 
                     'ZoneType
-                    Dim TempShortType As Integer = IIf((getBigIndianValue16(bytPanelData, 434) And m_mask) > 0, ZoneTypes.RadioReedSwitch, ZoneTypes.RadioPIR)
+                    Dim TempShortType As Integer = IIf((getBigIndianValue16(bytPanelData, 434) And ZoneMask) > 0, ZoneTypes.RadioReedSwitch, ZoneTypes.RadioPIR)
                     ' Each zone ID is 2 bytes from offset 234, read as four hex characters. Zone
                     ' 16 reads 264-265, ending just before the user codes at 266.
                     tempString = getHexString(bytPanelData, 234 + (LoopCounter * 2), 4)
@@ -439,7 +439,7 @@ Partial Friend Class clsD8_D16
                     ' trimmed. This is the same rule as for UserCode.
                     SQLStatement &= "ZoneIdCode = '" & CheckString(tempString, rowData("ZoneIdCode"), 1640 + LoopCounter) & "'"
 
-                    SQLStatement &= " WHERE CustomerID = " & strCustomerID & " AND ZoneNumber = " & XD.ToString
+                    SQLStatement &= " WHERE CustomerID = " & strCustomerID & " AND ZoneNumber = " & ItemNumber.ToString
                     strSQLList.Add(SQLStatement)
                 Next
             Else
@@ -682,53 +682,53 @@ Partial Friend Class clsD8_D16
             'Build  base SQL statement to retrieve the data row
             SQLStatement = "SELECT * from " & strTableName & " WHERE CustomerID = " & strCustomerID
             If clsDatabase.FillDataTable(dtblTableData, SQLStatement) Then
-                For XD = 1 To 8
+                For ItemNumber = 1 To 8
                     ' Each timer has 5 panel bytes from 174 (minutes, hours, days, action flags,
                     ' disarm and aux flags) and 25 indices from 161. Timer 8 uses bytes 209-213
                     ' and indices 336-360.
-                    UserOffsetPosition = (XD - 1) * 25
+                    UserOffsetPosition = (ItemNumber - 1) * 25
                     ' Rows for auto timers 1 to 8 must all exist, or Select(...)(0) throws and
                     ' nothing is saved.
-                    rowData = dtblTableData.Select("AutoTimeNumber = " & XD.ToString)(0)
+                    rowData = dtblTableData.Select("AutoTimeNumber = " & ItemNumber.ToString)(0)
                     SQLStatement = "UPDATE " & strTableName & " SET "
                     'Generic warning period
-                    If XD = 1 Then SQLStatement &= sqlEncode.getNewSQLByte("AutoTimeWarningMinutes", 214, 361, rowData)
+                    If ItemNumber = 1 Then SQLStatement &= sqlEncode.getNewSQLByte("AutoTimeWarningMinutes", 214, 361, rowData)
 
-                    SQLStatement &= sqlEncode.getNewSQLByte("AutoTimeMinutes", 174 + ((XD - 1) * 5), 161 + UserOffsetPosition, rowData)
-                    SQLStatement &= sqlEncode.getNewSQLByte("AutoTimeHours", 175 + ((XD - 1) * 5), 162 + UserOffsetPosition, rowData)
+                    SQLStatement &= sqlEncode.getNewSQLByte("AutoTimeMinutes", 174 + ((ItemNumber - 1) * 5), 161 + UserOffsetPosition, rowData)
+                    SQLStatement &= sqlEncode.getNewSQLByte("AutoTimeHours", 175 + ((ItemNumber - 1) * 5), 162 + UserOffsetPosition, rowData)
                     ' Day bits run from bit 0 for Sunday to bit 6 for Saturday. Bit 7 is not read.
-                    SQLStatement &= sqlEncode.getNewSQLBoolean("AutoTimeSunday", 176 + ((XD - 1) * 5), 0, 163 + UserOffsetPosition, rowData)
-                    SQLStatement &= sqlEncode.getNewSQLBoolean("AutoTimeMonday", 176 + ((XD - 1) * 5), 1, 164 + UserOffsetPosition, rowData)
-                    SQLStatement &= sqlEncode.getNewSQLBoolean("AutoTimeTuesday", 176 + ((XD - 1) * 5), 2, 165 + UserOffsetPosition, rowData)
-                    SQLStatement &= sqlEncode.getNewSQLBoolean("AutoTimeWednesday", 176 + ((XD - 1) * 5), 3, 166 + UserOffsetPosition, rowData)
-                    SQLStatement &= sqlEncode.getNewSQLBoolean("AutoTimeThursday", 176 + ((XD - 1) * 5), 4, 167 + UserOffsetPosition, rowData)
-                    SQLStatement &= sqlEncode.getNewSQLBoolean("AutoTimeFriday", 176 + ((XD - 1) * 5), 5, 168 + UserOffsetPosition, rowData)
-                    SQLStatement &= sqlEncode.getNewSQLBoolean("AutoTimeSaturday", 176 + ((XD - 1) * 5), 6, 169 + UserOffsetPosition, rowData)
+                    SQLStatement &= sqlEncode.getNewSQLBoolean("AutoTimeSunday", 176 + ((ItemNumber - 1) * 5), 0, 163 + UserOffsetPosition, rowData)
+                    SQLStatement &= sqlEncode.getNewSQLBoolean("AutoTimeMonday", 176 + ((ItemNumber - 1) * 5), 1, 164 + UserOffsetPosition, rowData)
+                    SQLStatement &= sqlEncode.getNewSQLBoolean("AutoTimeTuesday", 176 + ((ItemNumber - 1) * 5), 2, 165 + UserOffsetPosition, rowData)
+                    SQLStatement &= sqlEncode.getNewSQLBoolean("AutoTimeWednesday", 176 + ((ItemNumber - 1) * 5), 3, 166 + UserOffsetPosition, rowData)
+                    SQLStatement &= sqlEncode.getNewSQLBoolean("AutoTimeThursday", 176 + ((ItemNumber - 1) * 5), 4, 167 + UserOffsetPosition, rowData)
+                    SQLStatement &= sqlEncode.getNewSQLBoolean("AutoTimeFriday", 176 + ((ItemNumber - 1) * 5), 5, 168 + UserOffsetPosition, rowData)
+                    SQLStatement &= sqlEncode.getNewSQLBoolean("AutoTimeSaturday", 176 + ((ItemNumber - 1) * 5), 6, 169 + UserOffsetPosition, rowData)
 
-                    SQLStatement &= sqlEncode.getNewSQLBoolean("AutoTimeArea1Arm", 177 + ((XD - 1) * 5), 0, 170 + UserOffsetPosition, rowData)
-                    SQLStatement &= sqlEncode.getNewSQLBoolean("AutoTimeArea2Arm", 177 + ((XD - 1) * 5), 1, 171 + UserOffsetPosition, rowData)
-                    SQLStatement &= sqlEncode.getNewSQLBoolean("AutoTimeMonitorArm", 177 + ((XD - 1) * 5), 2, 172 + UserOffsetPosition, rowData)
-                    SQLStatement &= sqlEncode.getNewSQLBoolean("AutoTimeCodeEnable", 177 + ((XD - 1) * 5), 3, 173 + UserOffsetPosition, rowData)
-                    SQLStatement &= sqlEncode.getNewSQLBoolean("AutoTimeCodeDisable", 177 + ((XD - 1) * 5), 4, 174 + UserOffsetPosition, rowData)
-                    SQLStatement &= sqlEncode.getNewSQLBoolean("AutoTimeKeypadBeeps", 177 + ((XD - 1) * 5), 5, 175 + UserOffsetPosition, rowData)
-                    SQLStatement &= sqlEncode.getNewSQLBoolean("AutoTimeResetOutputBeeps", 177 + ((XD - 1) * 5), 6, 176 + UserOffsetPosition, rowData)
-                    SQLStatement &= sqlEncode.getNewSQLBoolean("AutoTimeExtendAutoTime", 177 + ((XD - 1) * 5), 7, 177 + UserOffsetPosition, rowData)
+                    SQLStatement &= sqlEncode.getNewSQLBoolean("AutoTimeArea1Arm", 177 + ((ItemNumber - 1) * 5), 0, 170 + UserOffsetPosition, rowData)
+                    SQLStatement &= sqlEncode.getNewSQLBoolean("AutoTimeArea2Arm", 177 + ((ItemNumber - 1) * 5), 1, 171 + UserOffsetPosition, rowData)
+                    SQLStatement &= sqlEncode.getNewSQLBoolean("AutoTimeMonitorArm", 177 + ((ItemNumber - 1) * 5), 2, 172 + UserOffsetPosition, rowData)
+                    SQLStatement &= sqlEncode.getNewSQLBoolean("AutoTimeCodeEnable", 177 + ((ItemNumber - 1) * 5), 3, 173 + UserOffsetPosition, rowData)
+                    SQLStatement &= sqlEncode.getNewSQLBoolean("AutoTimeCodeDisable", 177 + ((ItemNumber - 1) * 5), 4, 174 + UserOffsetPosition, rowData)
+                    SQLStatement &= sqlEncode.getNewSQLBoolean("AutoTimeKeypadBeeps", 177 + ((ItemNumber - 1) * 5), 5, 175 + UserOffsetPosition, rowData)
+                    SQLStatement &= sqlEncode.getNewSQLBoolean("AutoTimeResetOutputBeeps", 177 + ((ItemNumber - 1) * 5), 6, 176 + UserOffsetPosition, rowData)
+                    SQLStatement &= sqlEncode.getNewSQLBoolean("AutoTimeExtendAutoTime", 177 + ((ItemNumber - 1) * 5), 7, 177 + UserOffsetPosition, rowData)
 
-                    SQLStatement &= sqlEncode.getNewSQLBoolean("AutoTimeArea1Disarm", 178 + ((XD - 1) * 5), 0, 178 + UserOffsetPosition, rowData)
-                    SQLStatement &= sqlEncode.getNewSQLBoolean("AutoTimeArea2Disarm", 178 + ((XD - 1) * 5), 1, 179 + UserOffsetPosition, rowData)
-                    SQLStatement &= sqlEncode.getNewSQLBoolean("AutoTimeMonitorDisarm", 178 + ((XD - 1) * 5), 2, 180 + UserOffsetPosition, rowData)
-                    SQLStatement &= sqlEncode.getNewSQLBoolean("AutoTimeUsesAlternateAux", 178 + ((XD - 1) * 5), 3, 181 + UserOffsetPosition, rowData)
+                    SQLStatement &= sqlEncode.getNewSQLBoolean("AutoTimeArea1Disarm", 178 + ((ItemNumber - 1) * 5), 0, 178 + UserOffsetPosition, rowData)
+                    SQLStatement &= sqlEncode.getNewSQLBoolean("AutoTimeArea2Disarm", 178 + ((ItemNumber - 1) * 5), 1, 179 + UserOffsetPosition, rowData)
+                    SQLStatement &= sqlEncode.getNewSQLBoolean("AutoTimeMonitorDisarm", 178 + ((ItemNumber - 1) * 5), 2, 180 + UserOffsetPosition, rowData)
+                    SQLStatement &= sqlEncode.getNewSQLBoolean("AutoTimeUsesAlternateAux", 178 + ((ItemNumber - 1) * 5), 3, 181 + UserOffsetPosition, rowData)
 
-                    SQLStatement &= sqlEncode.getNewSQLBoolean("AutoTimeAux1Toggle", 178 + ((XD - 1) * 5), 4, 182 + UserOffsetPosition, rowData)
-                    SQLStatement &= sqlEncode.getNewSQLBoolean("AutoTimeAux1Pulse", 178 + ((XD - 1) * 5), 5, 183 + UserOffsetPosition, rowData)
-                    SQLStatement &= sqlEncode.getNewSQLBoolean("AutoTimeAux2Toggle", 178 + ((XD - 1) * 5), 6, 184 + UserOffsetPosition, rowData)
-                    SQLStatement &= sqlEncode.getNewSQLBoolean("AutoTimeAux2Pulse", 178 + ((XD - 1) * 5), 7, 185 + UserOffsetPosition, rowData)
+                    SQLStatement &= sqlEncode.getNewSQLBoolean("AutoTimeAux1Toggle", 178 + ((ItemNumber - 1) * 5), 4, 182 + UserOffsetPosition, rowData)
+                    SQLStatement &= sqlEncode.getNewSQLBoolean("AutoTimeAux1Pulse", 178 + ((ItemNumber - 1) * 5), 5, 183 + UserOffsetPosition, rowData)
+                    SQLStatement &= sqlEncode.getNewSQLBoolean("AutoTimeAux2Toggle", 178 + ((ItemNumber - 1) * 5), 6, 184 + UserOffsetPosition, rowData)
+                    SQLStatement &= sqlEncode.getNewSQLBoolean("AutoTimeAux2Pulse", 178 + ((ItemNumber - 1) * 5), 7, 185 + UserOffsetPosition, rowData)
 
                     'Finalise SQL Statement
                     SQLStatement = SQLStatement.Remove(SQLStatement.Length - 2)
                     ' Each timer's statement is trimmed like the single-row tables, since it ends
                     ' with a helper fragment.
-                    SQLStatement &= " WHERE CustomerID = " & strCustomerID & " AND AutoTimeNumber = " & XD.ToString
+                    SQLStatement &= " WHERE CustomerID = " & strCustomerID & " AND AutoTimeNumber = " & ItemNumber.ToString
                     strSQLList.Add(SQLStatement)
                 Next
             Else

@@ -8,7 +8,7 @@ Partial Friend Class clsD8_D16
     Private Function EncodeProgramDataV5(CustomerProductDetails As TalleLix.clsCustomer) As Byte()
 
         Dim Rows As DataRow
-        Dim MalTable As New DataTable
+        Dim datTable As New DataTable
         Dim strSQL As String
         Dim i, c As Integer
         Dim bMessageType As Byte
@@ -25,10 +25,10 @@ Partial Friend Class clsD8_D16
         ' or a missing user or zone row.
         Try
             strSQL = "SELECT * from tblD8_D16 WHERE CustomerID = " & strCustomerID
-            If clsDatabase.FillDataTable(MalTable, strSQL) Then
+            If clsDatabase.FillDataTable(datTable, strSQL) Then
                 ' A result with no rows makes Rows(0) throw, and the catch returns Nothing. Only
                 ' the first row is used.
-                Rows = MalTable.Rows(0)
+                Rows = datTable.Rows(0)
                 ' Now select Flags
                 bMessageType = 0
                 ' Each flag byte starts from 0 and Ors in one fixed mask per set option. Bit
@@ -285,8 +285,8 @@ Partial Friend Class clsD8_D16
             End If
 
             strSQL = "SELECT * from tblD8_D16AuxilaryOutputs WHERE CustomerID = " & strCustomerID
-            If clsDatabase.FillDataTable(MalTable, strSQL) Then
-                Rows = MalTable.Rows(0)
+            If clsDatabase.FillDataTable(datTable, strSQL) Then
+                Rows = datTable.Rows(0)
                 bMessageType = 0
                 If CBool(Rows.Item("Aux1ZoneAlarm")) Then
                     bMessageType = CByte(bMessageType Or &H1)
@@ -369,12 +369,12 @@ Partial Friend Class clsD8_D16
             End If
 
             strSQL = "SELECT * from tblD8_D16Users WHERE CustomerID = " & strCustomerID
-            If clsDatabase.FillDataTable(MalTable, strSQL) Then
+            If clsDatabase.FillDataTable(datTable, strSQL) Then
                 i = 1
                 Do While i <= 56
                     ' Select(...)(0) throws when a user row is missing. All of users 1 to 56 must
                     ' exist, whatever the model, or the encode returns Nothing.
-                    Rows = MalTable.Select("UserNumber = " & i.ToString)(0)
+                    Rows = datTable.Select("UserNumber = " & i.ToString)(0)
                     ' c is the user's bit within its byte. Users 1, 9, 17 and so on get 1; users
                     ' 8, 16 and so on get 128.
                     c = CInt(2 ^ ((i - 1) And &H7))
@@ -416,7 +416,7 @@ Partial Friend Class clsD8_D16
                 ' i is reused for the fixed user number 99, outside the 1-56 loop.
                 i = 99
                 ' User 99 must also have a row, or the same throw ends the encode with Nothing.
-                Rows = MalTable.Select("UserNumber = " & i.ToString)(0)
+                Rows = datTable.Select("UserNumber = " & i.ToString)(0)
                 ' User 99's code has its own slot at &HAD..&HAF, apart from the numbered user
                 ' codes.
                 PlaceUserCodeInMessage(sMessage, &HAD, CStr(Rows.Item("UserCode")), 6)
@@ -425,7 +425,7 @@ Partial Friend Class clsD8_D16
             End If
 
             strSQL = "SELECT * from tblD8_D16Zones WHERE CustomerID = " & strCustomerID
-            If clsDatabase.FillDataTable(MalTable, strSQL) Then
+            If clsDatabase.FillDataTable(datTable, strSQL) Then
                 ' c now holds the zone count, not a user bit: 16 for D16 and 8 for every other
                 ' model.
                 c = CInt(IIf(CustomerProductDetails.ProductModel = LorroTix.ProductModels.D16, 16, 8))
@@ -434,7 +434,7 @@ Partial Friend Class clsD8_D16
                 Do While i <= c
                     ' Select(...)(0) throws when a zone row is missing, and the catch returns
                     ' Nothing. The table therefore needs a row for every zone from 1 to c.
-                    Rows = MalTable.Select("ZoneNumber = " & i.ToString)(0)
+                    Rows = datTable.Select("ZoneNumber = " & i.ToString)(0)
                     bMessageType = CByte(2 ^ ((i - 1) And &H7))
                     ' Each zone setting is a pair of bytes. The odd offset holds zones 1-8 and the
                     ' even offset one below holds zones 9-16. The bit repeats every eight zones,
@@ -638,8 +638,8 @@ Partial Friend Class clsD8_D16
             ' From here on bytes are assigned with =, not added. These offsets must stay apart
             ' from the user and zone bitmaps filled above, or those bits are overwritten.
             strSQL = "SELECT * from tblD8_D16Dialler WHERE CustomerID = " & strCustomerID
-            If clsDatabase.FillDataTable(MalTable, strSQL) Then
-                Rows = MalTable.Rows(0)
+            If clsDatabase.FillDataTable(datTable, strSQL) Then
+                Rows = datTable.Rows(0)
                 sMessage(&H5) = CByte(Rows.Item("DiallerZoneRestoral"))
                 sMessage(&H6) = CByte(Rows.Item("DiallerDiallingMethod"))
                 sMessage(&H7) = CByte(Rows.Item("DiallerReportingFormat"))
@@ -859,8 +859,8 @@ Partial Friend Class clsD8_D16
             End If
 
             strSQL = "SELECT * from tblD8_D16AccessControl WHERE CustomerID = " & strCustomerID
-            If clsDatabase.FillDataTable(MalTable, strSQL) Then
-                Rows = MalTable.Rows(0)
+            If clsDatabase.FillDataTable(datTable, strSQL) Then
+                Rows = datTable.Rows(0)
                 ' Now select Flags
                 bMessageType = 0
                 If CBool(Rows.Item("AccessUseReaderAddresses")) Then
