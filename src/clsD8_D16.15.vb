@@ -388,7 +388,6 @@ Partial Friend Class clsD8_D16
                     ' The same scan runs over four words from 65 (bytes 65-72) and gives an entry
                     ' delay type of 0 to 3.
                     For UserOffsetPosition = 0 To 3
-                        Dim TempByte As Integer = getBigIndianValue16(bytPanelData, 65 + (UserOffsetPosition * 2))
                         If (getBigIndianValue16(bytPanelData, 65 + (UserOffsetPosition * 2)) And ZoneMask) > 0 Then TempValue = UserOffsetPosition
                     Next
                     SQLStatement &= sqlEncode.getNewSQLByteV("ZoneEntryDelayType", TempValue, 1248 + LoopCounter, rowData)
