@@ -26,7 +26,7 @@ Partial Friend Class clsD16xCBus
         'Get the pointer to the current event. This has to be in the range 0 to 79;
         'if it isn't then it must be 255 so we set it to 79.
         'In addition, this is the last event in a list running from 79 down to 0.
-        intEventPointer = bytPanelData(EVENT_DATA_LENGTH)
+        intEventPointer = bytPanelData(480)
 
         ' Any value above 79, not only 255, is treated as 79.
         If intEventPointer > 79 Then intEventPointer = 79

@@ -32,7 +32,7 @@ Partial Friend Class clsEco8x
 
         ' The byte just past the 80 records (80 x 6 = 480) holds the index of the record stored as
         ' EventNumber 1, so the array must hold at least 481 bytes.
-        intCurrentIndex = bytPanelData(EVENT_DATA_LENGTH_V1) 'Eco8Events
+        intCurrentIndex = bytPanelData(480) 'Eco8Events
 
         ' Values above 79 are clamped so reads stay within the record area; the highest byte read
         ' is 79 * 6 + 5 = 479.
