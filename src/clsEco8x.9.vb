@@ -52,7 +52,7 @@ Partial Class clsEco8x
                 strSQL = strSQL & "AlarmShortcutViewMemory = " & CheckData.CheckBoolean((bytPanelData(2) And 1) <> 0, CBool(drRow("AlarmShortcutViewMemory")), 8).ToString() & ", "
                 strSQL = strSQL & "AlarmShortcutZoneExclude = " & CheckData.CheckBoolean((bytPanelData(2) And 2) <> 0, CBool(drRow("AlarmShortcutZoneExclude")), 9).ToString() & ", "
                 strSQL = strSQL & "AlarmShortcutMonitor = " & CheckData.CheckBoolean((bytPanelData(2) And 4) <> 0, CBool(drRow("AlarmShortcutMonitor")), 10).ToString() & ", "
-                strSQL = strSQL & "AlarmSmokeOutputResetOnAux1 = " & CheckData.CheckBoolean((bytPanelData(2) And 8) <> 0, CBool(drRow("AlarmSmokeOutputResetOnAux1")), LATEST_VERSION).ToString() & ", "
+                strSQL = strSQL & "AlarmSmokeOutputResetOnAux1 = " & CheckData.CheckBoolean((bytPanelData(2) And 8) <> 0, CBool(drRow("AlarmSmokeOutputResetOnAux1")), 11).ToString() & ", "
                 strSQL = strSQL & "AlarmShortcutArea1Arm = " & CheckData.CheckBoolean((bytPanelData(2) And 16) <> 0, CBool(drRow("AlarmShortcutArea1Arm")), 12).ToString() & ", "
                 strSQL = strSQL & "AlarmShortcutArea2Arm = " & CheckData.CheckBoolean((bytPanelData(2) And 32) <> 0, CBool(drRow("AlarmShortcutArea2Arm")), 13).ToString() & ", "
                 strSQL = strSQL & "AlarmSirenAutoExclude = " & CheckData.CheckBoolean((bytPanelData(2) And 64) <> 0, CBool(drRow("AlarmSirenAutoExclude")), 14).ToString() & ", "
@@ -347,8 +347,8 @@ Partial Class clsEco8x
                 ' Clock fields are stored as the raw panel byte, with no range check on minute,
                 ' hour, day or month.
                 strSQL = strSQL & "RTCMinute = " & CheckData.CheckByte(bytPanelData(244), CByte(drRow("RTCMinute")), 115).ToString() & ", "
-                strSQL = strSQL & "RTCHour = " & CheckData.CheckByte(bytPanelData(ECO8_EEPROM_LENGTH_V1), CByte(drRow("RTCHour")), 116).ToString() & ", "
-                strSQL = strSQL & "RTCDay = " & CheckData.CheckByte(bytPanelData(ECO8_EEPROM_LENGTH_V14), CByte(drRow("RTCDay")), 117).ToString() & ", "
+                strSQL = strSQL & "RTCHour = " & CheckData.CheckByte(bytPanelData(245), CByte(drRow("RTCHour")), 116).ToString() & ", "
+                strSQL = strSQL & "RTCDay = " & CheckData.CheckByte(bytPanelData(246), CByte(drRow("RTCDay")), 117).ToString() & ", "
                 strSQL = strSQL & "RTCMonth = " & CheckData.CheckByte(bytPanelData(247), CByte(drRow("RTCMonth")), 118).ToString() & ", "
                 ' The panel holds a two-digit year, so 2000 is added; a byte of 24 is stored as
                 ' 2024. CheckInteger is used because the result no longer fits in a byte.

@@ -148,11 +148,11 @@ Partial Friend Class clsEco8x
                     AddressBlocks.Add(New AddressRange(0, &HF))
                     AddressBlocks.Add(New AddressRange(&H21, &HF0))
                 Case TransmissionTypes.Upload
-                    AddressBlocks.Add(New AddressRange(0, ECO8_EEPROM_LENGTH_V1))
+                    AddressBlocks.Add(New AddressRange(0, &HF5))
                 Case TransmissionTypes.UploadEvents
                     AddressBlocks.Add(New AddressRange(0, PanelEventsDataSize))
                 Case TransmissionTypes.UploadEventsTime
-                    AddressBlocks.Add(New AddressRange(&HF1, ECO8_EEPROM_LENGTH_V1))
+                    AddressBlocks.Add(New AddressRange(&HF1, &HF5))
                 Case TransmissionTypes.DownloadTime
                     AddressBlocks.Add(New AddressRange(&HF1, ECO8_EEPROM_LENGTH_V14))
                 Case Else
