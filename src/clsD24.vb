@@ -772,7 +772,7 @@ Friend Class clsD24
     Friend ReadOnly Property PanelDataSize() As Integer
         Get
             ' Versions below 15 use the shorter 464-byte image.
-            If Globals.cCustomer.Version < LATEST_VERSION Then
+            If Globals.cCustomer.Version < 15 Then
                 Return D24_EEPROM_LENGTH_V1_2
             Else
                 Return D24_EEPROM_LENGTH_V1_5
@@ -834,7 +834,7 @@ Friend Class clsD24
     ''' </summary>
     Friend Function getAddressBlocks(ByVal CustomerProductDetails As clsCustomer, ByVal intTransmissionType As LorroTix.TransmissionTypes) As List(Of AddressRange) Implements ILorroTix.getAddressBlocks
         Dim D24AddressList As New List(Of AddressRange)
-        If CustomerProductDetails.Version < LATEST_VERSION Then
+        If CustomerProductDetails.Version < 15 Then
             Select Case intTransmissionType
                 Case LorroTix.TransmissionTypes.UploadEvents
                 Case LorroTix.TransmissionTypes.UploadEventsTime
@@ -1057,7 +1057,7 @@ Friend Class clsD24
         ' radio device codes onward moves up by 10. Bytes below 374 sit in the same place in both
         ' layouts. For example, RadioSupervisionTime is at 462 for 1.2 and 472 for 1.5, and the
         ' supervision bitmask at 463 or 473, the last byte of each image.
-        If CustomerProductDetails.Version >= LATEST_VERSION Then
+        If CustomerProductDetails.Version >= 15 Then
             intVersionOffset = 10
         End If
 
@@ -1270,9 +1270,9 @@ Friend Class clsD24
                 drProductData = dsD24Database.Rows(0)
                 ' Each phone number takes 9 bytes for 18 digits, so the three numbers start 9
                 ' apart at 260, 269 and 278, and the last ends at 286.
-                DataConversion.PlacePhoneNoInMessage(bytProductData, 260, drProductData("DiallerPhone1"), 18, LATEST_VERSION)
-                DataConversion.PlacePhoneNoInMessage(bytProductData, 269, drProductData("DiallerPhone2"), 18, LATEST_VERSION)
-                DataConversion.PlacePhoneNoInMessage(bytProductData, 278, drProductData("DiallerPhone3"), 18, LATEST_VERSION)
+                DataConversion.PlacePhoneNoInMessage(bytProductData, 260, drProductData("DiallerPhone1"), 18, 15)
+                DataConversion.PlacePhoneNoInMessage(bytProductData, 269, drProductData("DiallerPhone2"), 18, 15)
+                DataConversion.PlacePhoneNoInMessage(bytProductData, 278, drProductData("DiallerPhone3"), 18, 15)
 
                 ' Dial options, dial type and the two report settings are 1-based in the database
                 ' and 0-based on the panel. A stored 0 overflows the Byte, and the Catch returns
@@ -1354,8 +1354,8 @@ Friend Class clsD24
                 End If
                 ' The open and close numbers use the same 9-byte layout at 356 and 365. The close
                 ' number ends at 373, just before the radio area.
-                DataConversion.PlacePhoneNoInMessage(bytProductData, 356, drProductData("DiallerOpenPhoneNumber"), 18, LATEST_VERSION)
-                DataConversion.PlacePhoneNoInMessage(bytProductData, 365, drProductData("DiallerClosePhoneNumber"), 18, LATEST_VERSION)
+                DataConversion.PlacePhoneNoInMessage(bytProductData, 356, drProductData("DiallerOpenPhoneNumber"), 18, 15)
+                DataConversion.PlacePhoneNoInMessage(bytProductData, 365, drProductData("DiallerClosePhoneNumber"), 18, 15)
             Else
                 Return Nothing
             End If
@@ -1501,7 +1501,7 @@ Friend Class clsD24
 
         ' This must match the offset used in EncodeData, or the radio bytes are read from the
         ' wrong place.
-        If CustomerProductDetails.Version >= LATEST_VERSION Then
+        If CustomerProductDetails.Version >= 15 Then
             intVersionOffset = 10
         End If
         CheckData.ResetItemsChanged(ProductOption.NumberOfItems)
