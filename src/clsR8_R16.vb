@@ -383,7 +383,7 @@ Implements ILorroTix
     ''' </summary>
     Friend ReadOnly Property PanelDataSize() As Integer
         Get
-            If cCustomer.Version < LATEST_VERSION Then
+            If cCustomer.Version < 20 Then
                 PanelDataSize = EEPROM_LENGTH_R8_V1
             Else
                 PanelDataSize = EEPROM_LENGTH_R8_V2
@@ -467,7 +467,7 @@ Implements ILorroTix
                 ' numbers take 0 to 35, the account number and user codes take 63 to 114, user and
                 ' zone types take 139 to 162, and options take 313 to 399. A new field outside
                 ' them would not be in any listed block.
-                If cCustomer.Version < LATEST_VERSION Then
+                If cCustomer.Version < 20 Then
                     lstAddressRange.Add(New AddressRange(0, 35))
                     lstAddressRange.Add(New AddressRange(63, 114))
                     lstAddressRange.Add(New AddressRange(139, 162))
@@ -877,8 +877,8 @@ Implements ILorroTix
             SQLList.Add("INSERT INTO tblR8_R16Zones (CustomerID, ZoneNumber) VALUES (" & strCustomerNumber & ", " & intItem.ToString & ")")
         Next
 
-        ' Rows 0 to LATEST_VERSION give 21 event rows. DecodeEventsData writes rows 1 to 20.
-        For intItem = 0 To LATEST_VERSION
+        ' Rows 0 to 20 give 21 event rows. DecodeEventsData writes rows 1 to 20.
+        For intItem = 0 To 20
             SQLList.Add("INSERT INTO tblR8_R16Events (CustomerID, EventNumber) VALUES (" & strCustomerNumber & ", " & intItem.ToString & ")")
         Next intItem
 
@@ -1005,7 +1005,7 @@ Implements ILorroTix
         Dim bytProgramData() As Byte = Nothing
 
         ' IF version is latest encode that data.
-        If CustomerProductDetails.Version >= LATEST_VERSION Then
+        If CustomerProductDetails.Version >= 20 Then
             bytProgramData = EncodeProgramDataV2(CustomerProductDetails)
         Else 'Else encode the original version
             bytProgramData = EncodeProgramDataV1(CustomerProductDetails)
@@ -1540,10 +1540,10 @@ Implements ILorroTix
             Case ProductDataTypes.EventsHistoryData
                 DecodeEventsData(CustomerProductDetails, CType(Data, Byte()))
             Case ProductDataTypes.ProgramOptionsData
-                ' The layout is chosen by the same Version < LATEST_VERSION test used by
+                ' The layout is chosen by the same Version < 20 test used by
                 ' EncodeData, PanelDataSize and getAddressBlocks. All four must agree, or a V2
                 ' image would be read with V1 offsets.
-                If CustomerProductDetails.Version >= LATEST_VERSION Then
+                If CustomerProductDetails.Version >= 20 Then
                     DecodeProgramDataV2(CustomerProductDetails, CType(Data, Byte()))
                 Else
                     DecodeProgramDataV1(CustomerProductDetails, CType(Data, Byte()))
@@ -2078,10 +2078,10 @@ Implements ILorroTix
         intOffset = intNumberOfEvents * 3
 
         strTable = "tblR8_R16Events"
-        ' The bound here is LATEST_VERSION (20), so rows 1 to 20 are updated.
-        ' AddProductDetailsSQLStatements creates rows 0 to 20 with the same constant, so the two
+        ' The bound here is 20, so rows 1 to 20 are updated.
+        ' AddProductDetailsSQLStatements creates rows 0 to 20 with the same bound, so the two
         ' must change together.
-        For intEvent = 1 To LATEST_VERSION
+        For intEvent = 1 To 20
             'Convert the data for the event
 
             ' Get the event data (/100 & 12 gives the event number)
