@@ -852,7 +852,7 @@ Friend Class clsR8_R16CBus
                 '506 C-Bus Application Address
                 bytPanelData(506) = CByte(dr("CBusARMApplicationAddress"))
                 '507 C-Bus Area1-Group Address
-                bytPanelData(EEPROM_LENGTH_V1) = CByte(dr("CBusARMArea1GroupAddress"))
+                bytPanelData(507) = CByte(dr("CBusARMArea1GroupAddress"))
             Else
                 Return Nothing
             End If
@@ -1142,7 +1142,7 @@ Friend Class clsR8_R16CBus
                     strSQLStatement &= "CBusOutputControl" & UserNumber.ToString & " = '" & SqlText(CheckData.CheckString(str, CStr(dr("CBusOutputControl" & UserNumber.ToString)), 26 + UserNumber - 1)) & "', "
                 Next
                 strSQLStatement &= "CBusARMApplicationAddress = " & CheckData.CheckByte(bytPanelData(506), CByte(dr("CBusARMApplicationAddress")), 42).ToString & ", "
-                strSQLStatement &= "CBusARMArea1GroupAddress = " & CheckData.CheckByte(bytPanelData(EEPROM_LENGTH_V1), CByte(dr("CBusARMArea1GroupAddress")), 43).ToString & ", "
+                strSQLStatement &= "CBusARMArea1GroupAddress = " & CheckData.CheckByte(bytPanelData(507), CByte(dr("CBusARMArea1GroupAddress")), 43).ToString & ", "
                 strSQLStatement &= "CBusEnable = " & CheckData.CheckBoolean((bytPanelData(505) And 1) <> 0, CBool(dr("CBusEnable")), 25).ToString
                 strSQLStatement &= " WHERE CustomerID = " & strCustomerID
                 SQLStatements.Add(strSQLStatement)
