@@ -89,7 +89,7 @@ Partial Friend Class clsD16xCBus
     End Sub
 
     Private Sub DecodeProgramData(ByVal CustomerProductDetails As clsCustomer, ByVal ProductData() As Byte)
-        CheckData.ResetItemsChanged(1688) 'All program options
+        CheckData.ResetItemsChanged(clsD8_D16.ProductOption.NumberOfItems) 'All program options
 
         If Globals.cCustomer.Version >= 14 Then
             DecodeProgramDataV14(CustomerProductDetails, ProductData)

@@ -149,7 +149,7 @@ Partial Friend Class clsEco8x
 					bytMessage = EncodeProgramDataV1(CustomerProductDetails)
 				End If
 				' The changed items are reset only when encoding produced a message.
-				If bytMessage IsNot Nothing Then CheckData.ResetItemsChanged(378)
+				If bytMessage IsNot Nothing Then CheckData.ResetItemsChanged(ProductOption.NumberOfItems)
 			Case LorroTix.ProductDataTypes.ProductTime
 				bytMessage = EncodeTimeDataV1(CustomerProductDetails)
 		End Select

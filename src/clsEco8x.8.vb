@@ -24,7 +24,7 @@ Partial Class clsEco8x
         ' Clears the change flags for items 0 to 377. The highest item number used below is zone
         ' 8's ID code, 370 + 8 - 1 = 377, so this count has to grow if an item number above 377 is
         ' added.
-        CheckData.ResetItemsChanged(378)
+        CheckData.ResetItemsChanged(ProductOption.NumberOfItems)
         Dim CustomerID As String = CustomerProductDetails.CustomerID.ToString()
         Dim tableName As String
         Dim dbError As Boolean

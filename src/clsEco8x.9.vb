@@ -17,7 +17,7 @@ Partial Class clsEco8x
         Dim lstSQL As New List(Of String)
         ' The change indexes passed to the CheckData calls below reach 377 (ZoneIdCode for zone 8
         ' is 370 + 7), which fits the 378 items reset here.
-        CheckData.ResetItemsChanged(378)
+        CheckData.ResetItemsChanged(ProductOption.NumberOfItems)
         Dim strCustomerID, strTable As String
         Dim blnError As Boolean = False
         strCustomerID = CustomerProductDetails.CustomerID.ToString()

@@ -112,7 +112,7 @@ Partial Friend Class clsEco8x
         Return DefaultValue
     End Function
     Friend Sub ResetProductOptionsChanged() Implements ILorroTix.ResetProductOptionsChanged
-        CheckData.ResetItemsChanged(378)
+        CheckData.ResetItemsChanged(ProductOption.NumberOfItems)
     End Sub
     Private Sub SetCurrentPage(SelectedPage As String) Handles Eco8Pages.SelectedPageChanged
         strCurrentPage = SelectedPage

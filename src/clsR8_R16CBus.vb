@@ -153,7 +153,7 @@ Friend Class clsR8_R16CBus
     Friend Sub ResetProductOptionsChanged() Implements ILorroTix.ResetProductOptionsChanged
         ' EncodeData and DecodeProgramDataV1 pass the same value to ResetItemsChanged, so keep all
         ' three in step.
-        CheckData.ResetItemsChanged(267)
+        CheckData.ResetItemsChanged(clsR8_R16.ProductOption.NumberOfItems)
     End Sub
 
     ''' <summary>
@@ -585,7 +585,7 @@ Friend Class clsR8_R16CBus
         bytPanelData = Me.EncodeProgramDataV1(CustomerProductDetails)
 
         If Not bytPanelData Is Nothing Then
-            CheckData.ResetItemsChanged(267)
+            CheckData.ResetItemsChanged(clsR8_R16.ProductOption.NumberOfItems)
         End If
 
         Return bytPanelData
@@ -897,7 +897,7 @@ Friend Class clsR8_R16CBus
         strCustomerID = intCustomerID.ToString
 
         'Reset Flags
-        Call CheckData.ResetItemsChanged(267)
+        Call CheckData.ResetItemsChanged(clsR8_R16.ProductOption.NumberOfItems)
 
         Try
             'Main Table
