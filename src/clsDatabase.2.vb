@@ -51,7 +51,7 @@ Class clsDatabaseCreator
                         ' Any version other than 21 triggers an update, whether it is older or
                         ' newer. A null DatabaseVersion makes CInt throw, and the catch below
                         ' treats that as an update.
-                        If CInt(SQLReader.Item("DatabaseVersion")) <> 21 Then
+                        If CInt(SQLReader.Item("DatabaseVersion")) <> clsDatabase.DATABASE_SCHEMA_VERSION Then
                             ' version is incorrect or cannot be read
                             boolUpdateDatabase = True   ' database version different to current version
                         End If
@@ -115,7 +115,7 @@ Class clsDatabaseCreator
                     Try
                         ' Unlike CheckDatabase, this test uses "<". A newer version is copied as
                         ' it is, not updated.
-                        If CInt(SQLReader.Item("DatabaseVersion")) < 21 Then
+                        If CInt(SQLReader.Item("DatabaseVersion")) < clsDatabase.DATABASE_SCHEMA_VERSION Then
                             ' version is incorrect or cannot be read
                             boolUpdateDatabase = True   ' database version older than current version
                         End If
