@@ -821,7 +821,7 @@ Public Class clsPacket
         End If
 
         Dim intPacketSize As Integer
-        intPacketSize = (bytPacket(1) And 127) + 5
+        intPacketSize = (bytPacket(1) And 127) + PACKET_OVERHEADS_SIZE
 
         ' Running the CRC over the frame and its own two stored bytes gives 0 when the frame is
         ' intact. Any nonzero result converts to True and rejects the packet.
