@@ -151,7 +151,7 @@ Public Class clsCustomer
             PanelType = CType(cProduct.MatchProductID(PanelType), Integer)
             If PanelType <> 0 Then
                 intPanelVersion = PanelVersion
-                setProductId_Version(CType(PanelType, Integer), PanelVersion)
+                setProductId_Version(PanelType, PanelVersion)
                 Return True
             Else
                 Return False

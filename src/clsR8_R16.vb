@@ -1163,19 +1163,19 @@ Implements ILorroTix
                     ' bitmaps. Any other value sets none, and it will read back as 0.
                     bytValue = CByte(thisRow.Item("ZoneEntryDelayType"))
                     If bytValue = 0 Then
-                        bytPanelData(348) = CByte(bytPanelData(348) Or bytMask)
+                        bytPanelData(348) = bytPanelData(348) Or bytMask
                     ElseIf bytValue = 1 Then
-                        bytPanelData(349) = CByte(bytPanelData(349) Or bytMask)
+                        bytPanelData(349) = bytPanelData(349) Or bytMask
                     ElseIf bytValue = 2 Then
-                        bytPanelData(350) = CByte(bytPanelData(350) Or bytMask)
+                        bytPanelData(350) = bytPanelData(350) Or bytMask
                     End If
-                    If CBool(thisRow.Item("ZoneLockout")) = True Then bytPanelData(352) = CByte(bytPanelData(352) Or bytMask)
-                    If CBool(thisRow.Item("ZoneOperateMonitor")) = True Then bytPanelData(359) = CByte(bytPanelData(359) Or bytMask)
-                    If CBool(thisRow.Item("ZoneOperate24Hours")) = True Then bytPanelData(360) = CByte(bytPanelData(360) Or bytMask)
-                    If CBool(thisRow.Item("ZoneOperateDay")) = True Then bytPanelData(361) = CByte(bytPanelData(361) Or bytMask)
-                    If CBool(thisRow.Item("ZoneReportAlarm")) = True Then bytPanelData(382) = CByte(bytPanelData(382) Or bytMask)
-                    If CBool(thisRow.Item("ZoneReportRestore")) = True Then bytPanelData(384) = CByte(bytPanelData(384) Or bytMask)
-                    If CBool(thisRow.Item("ZoneReportMultiple")) = True Then bytPanelData(386) = CByte(bytPanelData(386) Or bytMask)
+                    If CBool(thisRow.Item("ZoneLockout")) = True Then bytPanelData(352) = bytPanelData(352) Or bytMask
+                    If CBool(thisRow.Item("ZoneOperateMonitor")) = True Then bytPanelData(359) = bytPanelData(359) Or bytMask
+                    If CBool(thisRow.Item("ZoneOperate24Hours")) = True Then bytPanelData(360) = bytPanelData(360) Or bytMask
+                    If CBool(thisRow.Item("ZoneOperateDay")) = True Then bytPanelData(361) = bytPanelData(361) Or bytMask
+                    If CBool(thisRow.Item("ZoneReportAlarm")) = True Then bytPanelData(382) = bytPanelData(382) Or bytMask
+                    If CBool(thisRow.Item("ZoneReportRestore")) = True Then bytPanelData(384) = bytPanelData(384) Or bytMask
+                    If CBool(thisRow.Item("ZoneReportMultiple")) = True Then bytPanelData(386) = bytPanelData(386) Or bytMask
                 Next intZone
             Else
                 EncodeProgramDataV1 = Nothing
@@ -1410,37 +1410,37 @@ Implements ILorroTix
                     If intZone <= 8 Then
                         bytValue = CByte(thisRow.Item("ZoneEntryDelayType"))
                         If bytValue = 0 Then
-                            bytPanelData(439) = CByte(bytPanelData(439) Or bytMask)
+                            bytPanelData(439) = bytPanelData(439) Or bytMask
                         ElseIf bytValue = 1 Then
-                            bytPanelData(441) = CByte(bytPanelData(441) Or bytMask)
+                            bytPanelData(441) = bytPanelData(441) Or bytMask
                         ElseIf bytValue = 2 Then
-                            bytPanelData(443) = CByte(bytPanelData(443) Or bytMask)
+                            bytPanelData(443) = bytPanelData(443) Or bytMask
                         End If
-                        If CBool(thisRow.Item("ZoneLockout")) = True Then bytPanelData(447) = CByte(bytPanelData(447) Or bytMask)
-                        If CBool(thisRow.Item("ZoneOperateMonitor")) = True Then bytPanelData(461) = CByte(bytPanelData(461) Or bytMask)
-                        If CBool(thisRow.Item("ZoneOperate24Hours")) = True Then bytPanelData(463) = CByte(bytPanelData(463) Or bytMask)
-                        If CBool(thisRow.Item("ZoneOperateDay")) = True Then bytPanelData(465) = CByte(bytPanelData(465) Or bytMask)
-                        If CBool(thisRow.Item("ZoneReportAlarm")) = True Then bytPanelData(507) = CByte(bytPanelData(507) Or bytMask)
-                        If CBool(thisRow.Item("ZoneReportRestore")) = True Then bytPanelData(511) = CByte(bytPanelData(511) Or bytMask)
-                        If CBool(thisRow.Item("ZoneReportMultiple")) = True Then bytPanelData(515) = CByte(bytPanelData(515) Or bytMask)
+                        If CBool(thisRow.Item("ZoneLockout")) = True Then bytPanelData(447) = bytPanelData(447) Or bytMask
+                        If CBool(thisRow.Item("ZoneOperateMonitor")) = True Then bytPanelData(461) = bytPanelData(461) Or bytMask
+                        If CBool(thisRow.Item("ZoneOperate24Hours")) = True Then bytPanelData(463) = bytPanelData(463) Or bytMask
+                        If CBool(thisRow.Item("ZoneOperateDay")) = True Then bytPanelData(465) = bytPanelData(465) Or bytMask
+                        If CBool(thisRow.Item("ZoneReportAlarm")) = True Then bytPanelData(507) = bytPanelData(507) Or bytMask
+                        If CBool(thisRow.Item("ZoneReportRestore")) = True Then bytPanelData(511) = bytPanelData(511) Or bytMask
+                        If CBool(thisRow.Item("ZoneReportMultiple")) = True Then bytPanelData(515) = bytPanelData(515) Or bytMask
                     Else
                         ' Zones 9 to 16 use the same mask values 1 to 128 as zones 1 to 8, but in
                         ' the lower byte of each pair.
                         bytValue = CByte(thisRow.Item("ZoneEntryDelayType"))
                         If bytValue = 0 Then
-                            bytPanelData(438) = CByte(bytPanelData(438) Or bytMask)
+                            bytPanelData(438) = bytPanelData(438) Or bytMask
                         ElseIf bytValue = 1 Then
-                            bytPanelData(440) = CByte(bytPanelData(440) Or bytMask)
+                            bytPanelData(440) = bytPanelData(440) Or bytMask
                         ElseIf bytValue = 2 Then
-                            bytPanelData(442) = CByte(bytPanelData(442) Or bytMask)
+                            bytPanelData(442) = bytPanelData(442) Or bytMask
                         End If
-                        If CBool(thisRow.Item("ZoneLockout")) = True Then bytPanelData(446) = CByte(bytPanelData(446) Or bytMask)
-                        If CBool(thisRow.Item("ZoneOperateMonitor")) = True Then bytPanelData(460) = CByte(bytPanelData(460) Or bytMask)
-                        If CBool(thisRow.Item("ZoneOperate24Hours")) = True Then bytPanelData(462) = CByte(bytPanelData(462) Or bytMask)
-                        If CBool(thisRow.Item("ZoneOperateDay")) = True Then bytPanelData(464) = CByte(bytPanelData(464) Or bytMask)
-                        If CBool(thisRow.Item("ZoneReportAlarm")) = True Then bytPanelData(506) = CByte(bytPanelData(506) Or bytMask)
-                        If CBool(thisRow.Item("ZoneReportRestore")) = True Then bytPanelData(510) = CByte(bytPanelData(510) Or bytMask)
-                        If CBool(thisRow.Item("ZoneReportMultiple")) = True Then bytPanelData(514) = CByte(bytPanelData(514) Or bytMask)
+                        If CBool(thisRow.Item("ZoneLockout")) = True Then bytPanelData(446) = bytPanelData(446) Or bytMask
+                        If CBool(thisRow.Item("ZoneOperateMonitor")) = True Then bytPanelData(460) = bytPanelData(460) Or bytMask
+                        If CBool(thisRow.Item("ZoneOperate24Hours")) = True Then bytPanelData(462) = bytPanelData(462) Or bytMask
+                        If CBool(thisRow.Item("ZoneOperateDay")) = True Then bytPanelData(464) = bytPanelData(464) Or bytMask
+                        If CBool(thisRow.Item("ZoneReportAlarm")) = True Then bytPanelData(506) = bytPanelData(506) Or bytMask
+                        If CBool(thisRow.Item("ZoneReportRestore")) = True Then bytPanelData(510) = bytPanelData(510) Or bytMask
+                        If CBool(thisRow.Item("ZoneReportMultiple")) = True Then bytPanelData(514) = bytPanelData(514) Or bytMask
                     End If
 
                 Next intZone

@@ -34,7 +34,7 @@ Public Class clsSQLEncoder
 
 	Public Function getNewSQLByte(ByVal FieldName As String, ByVal Address As Integer, ByVal ProductOption As Integer, ByVal dbRow As DataRow) As String
 		' CByte throws if the database value is DBNull or outside 0 to 255.
-		Return FieldName & " = " & (CheckData.CheckByte(CByte(bytProductData(Address)), CByte(dbRow.Item(FieldName)), ProductOption)).ToString & ", "
+		Return FieldName & " = " & (CheckData.CheckByte(bytProductData(Address), CByte(dbRow.Item(FieldName)), ProductOption)).ToString & ", "
 	End Function
 
 	Public Function getNewSQLByte(ByVal FieldName As String, ByVal AddToData As Integer, ByVal Address As Integer, ByVal ProductOption As Integer, ByVal dbRow As DataRow) As String
@@ -43,12 +43,12 @@ Public Class clsSQLEncoder
 	End Function
 
 	Public Function getNewSQLByteV(ByVal FieldName As String, ByVal Value As Byte, ByVal ProductOption As Integer, ByVal dbRow As DataRow) As String
-		Return FieldName & " = " & (CheckData.CheckByte(CByte(Value), CByte(dbRow.Item(FieldName)), ProductOption)).ToString & ", "
+		Return FieldName & " = " & (CheckData.CheckByte(Value, CByte(dbRow.Item(FieldName)), ProductOption)).ToString & ", "
 	End Function
 
 	Public Function getNewSQLInteger(ByVal FieldName As String, ByVal AddToData As Integer, ByVal Address As Integer, ByVal ProductOption As Integer, ByVal dbRow As DataRow) As String
 		' The sum is not limited to a byte, so 250 + 10 gives 260.
-		Return FieldName & " = " & (CheckData.CheckInteger(CInt(bytProductData(Address) + AddToData), CInt(dbRow.Item(FieldName)), ProductOption)).ToString & ", "
+		Return FieldName & " = " & (CheckData.CheckInteger(bytProductData(Address) + AddToData, CInt(dbRow.Item(FieldName)), ProductOption)).ToString & ", "
 	End Function
 
 	Public Function getNewSQLString(ByVal FieldName As String, ByVal Address As Integer, ByVal Length As Integer, ByVal ProductOption As Integer, ByVal dbRow As DataRow) As String
