@@ -93,7 +93,7 @@ Friend Class clsR8_R16CBus
         End Get
     End Property
 
-    ' spr37 this works assuming different methods of determing product allow for sub classing from R8/R16 classes i.e. the Toolkit panel config page will have to determine product code from selected product section.
+    ' This works assuming different methods of determing product allow for sub classing from R8/R16 classes i.e. the Toolkit panel config page will have to determine product code from selected product section.
     Friend ReadOnly Property NumberOfZones() As Integer
         Get
             ' Any other model gives 0, which makes the zone loops in the encoder and decoder do
@@ -466,8 +466,8 @@ Friend Class clsR8_R16CBus
         intMaxZones = CInt(IIf(CustomerProductDetails.ProductModel = LorroTix.ProductModels.R16CBus, 16, 8))
         ' Zones 1 and 2 start with ZoneEntryDelayType 1 and 2, and the rest take the table
         ' default.
-        SQLList.Add("INSERT INTO tblR8_R16Zones (CustomerID, ZoneNumber, ZoneEntryDelayType) VALUES (" & strCustomerID & ", 1, 1)") 'spr750
-        SQLList.Add("INSERT INTO tblR8_R16Zones (CustomerID, ZoneNumber, ZoneEntryDelayType) VALUES (" & strCustomerID & ", 2, 2)") 'spr750
+        SQLList.Add("INSERT INTO tblR8_R16Zones (CustomerID, ZoneNumber, ZoneEntryDelayType) VALUES (" & strCustomerID & ", 1, 1)")
+        SQLList.Add("INSERT INTO tblR8_R16Zones (CustomerID, ZoneNumber, ZoneEntryDelayType) VALUES (" & strCustomerID & ", 2, 2)")
         For intZoneNumber = 3 To intMaxZones
             SQLList.Add("INSERT INTO tblR8_R16Zones (CustomerID, ZoneNumber) VALUES (" & strCustomerID & ", " & intZoneNumber.ToString & ")")
         Next
@@ -782,7 +782,7 @@ Friend Class clsR8_R16CBus
 
                 'Dialler Miscellaneous Reports 1 -> 6
                 bytMakeUp = 0
-                ' 05.603.001 - spr413: Remove silent panic report.
+                ' 05.603.001 - Remove silent panic report.
                 If CBool(dr("DiallerMiscAlarmDuress")) Then bytMakeUp = CType(bytMakeUp + 1, Byte)
                 If CBool(dr("DiallerMiscAlarmMedical")) Then bytMakeUp = CType(bytMakeUp + 2, Byte)
                 If CBool(dr("DiallerMiscAlarmPanic")) Then bytMakeUp = CType(bytMakeUp + 4, Byte)
@@ -794,7 +794,7 @@ Friend Class clsR8_R16CBus
 
                 'Dialler Miscellaneous Restorals 1 -> 6
                 bytMakeUp = 0
-                ' 05.603.001 - spr413: Remove silent panic report.
+                ' 05.603.001 - Remove silent panic report.
                 If CBool(dr("DiallerMiscRestoreDuress")) Then bytMakeUp = CType(bytMakeUp + 1, Byte)
                 If CBool(dr("DiallerMiscRestoreMedical")) Then bytMakeUp = CType(bytMakeUp + 2, Byte)
                 If CBool(dr("DiallerMiscRestorePanic")) Then bytMakeUp = CType(bytMakeUp + 4, Byte)
@@ -1078,7 +1078,7 @@ Friend Class clsR8_R16CBus
                 'Dialler Client Account Number
                 strSQLStatement &= "DiallerClientAccountNumber = '" & SqlText(CheckData.CheckString(DataConversion.getHexString(bytPanelData, 36, 4), CStr(dr("DiallerClientAccountNumber")), 48)) & "', "
 
-                'Dialler Miscellaneous Reports 1 -> 6  spr413: Removed MiscAlarmSilentPanic
+                'Dialler Miscellaneous Reports 1 -> 6  Removed MiscAlarmSilentPanic
                 strSQLStatement &= "DiallerMiscAlarmDuress = " & CheckData.CheckBoolean((bytPanelData(402) And 1) <> 0, CBool(dr("DiallerMiscAlarmDuress")), 54).ToString & ", "
                 strSQLStatement &= "DiallerMiscAlarmMedical = " & CheckData.CheckBoolean((bytPanelData(402) And 2) <> 0, CBool(dr("DiallerMiscAlarmMedical")), 55).ToString & ", "
                 strSQLStatement &= "DiallerMiscAlarmPanic = " & CheckData.CheckBoolean((bytPanelData(402) And 4) <> 0, CBool(dr("DiallerMiscAlarmPanic")), 56).ToString & ", "
@@ -1087,7 +1087,7 @@ Friend Class clsR8_R16CBus
                 strSQLStatement &= "DiallerMiscAlarmKeypadTamper = " & CheckData.CheckBoolean((bytPanelData(402) And 64) <> 0, CBool(dr("DiallerMiscAlarmKeypadTamper")), 59).ToString & ", "
                 strSQLStatement &= "DiallerMiscAlarmInstall = " & CheckData.CheckBoolean((bytPanelData(402) And 128) <> 0, CBool(dr("DiallerMiscAlarmInstall")), 60).ToString & ", "
 
-                'Dialler Miscellaneous Restorals 1 -> 6   spr413: Removed Restore Silent Panic
+                'Dialler Miscellaneous Restorals 1 -> 6   Removed Restore Silent Panic
                 strSQLStatement &= "DiallerMiscRestoreDuress = " & CheckData.CheckBoolean((bytPanelData(403) And 1) <> 0, CBool(dr("DiallerMiscRestoreDuress")), 61).ToString & ", "
                 strSQLStatement &= "DiallerMiscRestoreMedical = " & CheckData.CheckBoolean((bytPanelData(403) And 2) <> 0, CBool(dr("DiallerMiscRestoreMedical")), 62).ToString & ", "
                 strSQLStatement &= "DiallerMiscRestorePanic = " & CheckData.CheckBoolean((bytPanelData(403) And 4) <> 0, CBool(dr("DiallerMiscRestorePanic")), 63).ToString & ", "
