@@ -17,10 +17,10 @@ Partial Friend Class clsD16xCBus
         Dim i, bitRef As Integer
         Dim bits As Byte
         Dim s As String
-        Dim X As String
+        Dim strCustomerID As String
         Dim theData() As Byte
 
-        X = CustomerProductDetails.CustomerID.ToString
+        strCustomerID = CustomerProductDetails.CustomerID.ToString
         ' Indices 0 to 575 give 576 bytes, all starting at zero. Offsets that no step writes stay
         ' zero, and every "+=" bitmap below relies on its byte starting at zero.
         ReDim theData(575)
@@ -29,7 +29,7 @@ Partial Friend Class clsD16xCBus
         ' outside 0-255 fails the Byte casts with OverflowException. Both end in the Catch below.
         Try '
             'Validate Data before upload
-            mySQL = "SELECT * from tblD8_D16 WHERE CustomerID = " & X
+            mySQL = "SELECT * from tblD8_D16 WHERE CustomerID = " & strCustomerID
 
             If clsDatabase.FillDataTable(tbl, mySQL) Then
                 ' Only the first row is used; any further rows for the same customer are ignored.
@@ -158,7 +158,7 @@ Partial Friend Class clsD16xCBus
                 Exit Function
             End If
 
-            mySQL = "SELECT * from tblD8_D16AuxilaryOutputs WHERE CustomerID = " & X
+            mySQL = "SELECT * from tblD8_D16AuxilaryOutputs WHERE CustomerID = " & strCustomerID
 
             If clsDatabase.FillDataTable(tbl, mySQL) Then
                 row = tbl.Rows(0)
@@ -208,7 +208,7 @@ Partial Friend Class clsD16xCBus
                 Exit Function
             End If
 
-            mySQL = "SELECT * from tblD8_D16Users WHERE CustomerID = " & X
+            mySQL = "SELECT * from tblD8_D16Users WHERE CustomerID = " & strCustomerID
             If clsDatabase.FillDataTable(tbl, mySQL) Then
 
                 ' Users 1 to 56 are encoded, then user 99. When i reaches 57 it is forced to 99,
@@ -260,7 +260,7 @@ Partial Friend Class clsD16xCBus
             End If
 
             'Now get all the Zone Data
-            mySQL = "SELECT * from tblD8_D16Zones WHERE CustomerID = " & X
+            mySQL = "SELECT * from tblD8_D16Zones WHERE CustomerID = " & strCustomerID
             If clsDatabase.FillDataTable(tbl, mySQL) Then
                 For i = 1 To 16
                     ' As with users, a missing ZoneNumber row throws and the encode returns
@@ -358,7 +358,7 @@ Partial Friend Class clsD16xCBus
                 Exit Function
             End If
 
-            mySQL = "SELECT * from tblD8_D16Dialler WHERE CustomerID = " & X
+            mySQL = "SELECT * from tblD8_D16Dialler WHERE CustomerID = " & strCustomerID
 
             If clsDatabase.FillDataTable(tbl, mySQL) Then
                 row = tbl.Rows(0)
@@ -485,7 +485,7 @@ Partial Friend Class clsD16xCBus
             End If
 
 
-            mySQL = "SELECT * from tblD8_D16AccessControl WHERE CustomerID = " & X
+            mySQL = "SELECT * from tblD8_D16AccessControl WHERE CustomerID = " & strCustomerID
 
             If clsDatabase.FillDataTable(tbl, mySQL) Then
 
@@ -575,7 +575,7 @@ Partial Friend Class clsD16xCBus
             End If
 
             'CBus Options
-            mySQL = "SELECT * from tblD16CBus WHERE CustomerID = " & X
+            mySQL = "SELECT * from tblD16CBus WHERE CustomerID = " & strCustomerID
             If clsDatabase.FillDataTable(tbl, mySQL) Then
 
                 row = tbl.Rows(0)

@@ -148,7 +148,7 @@ Partial Friend Class clsEco8x
         Dim intZone As Integer
         Dim boolRfKeyFob As Boolean
         Dim bytZonePulseType As Byte
-        Dim boolQuantifyProgramDataChanged As Boolean
+        Dim boolUpdateFailed As Boolean
         ' Every UPDATE is collected here and sent in a single call at the end. An exception while
         ' building them therefore leaves the database unchanged.
         Dim listCommands As New List(Of String)
@@ -243,7 +243,7 @@ Partial Friend Class clsEco8x
                 ' If FillDataTable returns False for a table, that table is skipped and the
                 ' failure is flagged. The remaining tables are still processed and their updates
                 ' still run.
-                boolQuantifyProgramDataChanged = True
+                boolUpdateFailed = True
 
             End If
 
@@ -319,7 +319,7 @@ Partial Friend Class clsEco8x
                 Next
 
             Else
-                boolQuantifyProgramDataChanged = True
+                boolUpdateFailed = True
 
             End If
 
@@ -412,7 +412,7 @@ Partial Friend Class clsEco8x
                 Next
 
             Else
-                boolQuantifyProgramDataChanged = True
+                boolUpdateFailed = True
 
             End If
 
@@ -491,7 +491,7 @@ Partial Friend Class clsEco8x
                 listCommands.Add(strSQL)
 
             Else
-                boolQuantifyProgramDataChanged = True
+                boolUpdateFailed = True
 
             End If
 
@@ -516,20 +516,20 @@ Partial Friend Class clsEco8x
                 listCommands.Add(strSQL)
 
             Else
-                boolQuantifyProgramDataChanged = True
+                boolUpdateFailed = True
 
             End If
 
             ' A failed batch sets the same flag as a failed table read, so the user sees one
             ' message for either case.
             If clsDatabase.ExecuteSQLUpdateStatement(listCommands) = False Then
-                boolQuantifyProgramDataChanged = True
+                boolUpdateFailed = True
 
             End If
 
-            ' Despite its name, this flag is True only when a table read or the final update
+            ' This flag is True only when a table read or the final update
             ' failed.
-            If boolQuantifyProgramDataChanged Then
+            If boolUpdateFailed Then
                 MsgBox("Update database failed.", MsgBoxStyle.Critical, "Update")
             End If
 

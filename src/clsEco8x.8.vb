@@ -16,10 +16,10 @@ Partial Class clsEco8x
         Dim tableData As DataTable = New DataTable
         Dim dr As DataRow
         Dim i, j As Integer
-        Dim section As Integer
+        Dim bitMask As Integer
         Dim byteValue As Byte
         Dim strSQLStatement As List(Of String) = New List(Of String)
-        Dim bOrigin As Boolean
+        Dim blnRadioKey As Boolean
 
         ' Clears the change flags for items 0 to 377. The highest item number used below is zone
         ' 8's ID code, 370 + 8 - 1 = 377, so this count has to grow if an item number above 377 is
@@ -132,23 +132,23 @@ Partial Class clsEco8x
                     ' Bit mask for this user within its byte. For user 10, (9 And 7) = 1 gives 2,
                     ' and (10 - 1) \ 8 = 1 selects the second byte of each pair, for example byte
                     ' 34 for the radio key flag.
-                    section = CInt(Math.Pow(2, (i - 1) And BITMASK_00000111))
+                    bitMask = CInt(Math.Pow(2, (i - 1) And BITMASK_00000111))
                     If i <= 15 Then
                         ' Check 8 users 
                         j = 0
                         ' Bytes 33 and 34 hold the radio key flag for users 1 to 8 and 9 to 15.
                         ' This flag also decides below whether the user code is read as BCD or as
                         ' hex.
-                        bOrigin = CBool(bytPanelData(33 + (i - 1) \ 8) And section)
-                        If bOrigin Then j = 1
+                        blnRadioKey = CBool(bytPanelData(33 + (i - 1) \ 8) And bitMask)
+                        If blnRadioKey Then j = 1
                         ' Item numbers per user are a base plus i - 1: codes 120 to 134, area 1
                         ' 151 to 165, area 2 166 to 180, arm-only 181 to 195, code-only arm 196 to
                         ' 210 and radio key 211 to 225.
-                        strSQL += "UserRadioKey = " & CheckData.CheckBoolean(bOrigin, CBool(dr("UserRadioKey")), i + 211 - 1).ToString() & ", "
-                        strSQL += "UserArea1 = " & CheckData.CheckBoolean((bytPanelData(70 + (i - 1) \ 8) And section) <> 0, CBool(dr("UserArea1")), i + 151 - 1).ToString() & ", "
-                        strSQL += "UserArea2 = " & CheckData.CheckBoolean((bytPanelData(72 + (i - 1) \ 8) And section) <> 0, CBool(dr("UserArea2")), i + 166 - 1).ToString() & ", "
-                        strSQL += "UserArmOnly = " & CheckData.CheckBoolean((bytPanelData(235 + (i - 1) \ 8) And section) <> 0, CBool(dr("UserArmOnly")), i + 181 - 1).ToString() & ", "
-                        strSQL += "UserCodeOnlyArm = " & CheckData.CheckBoolean((bytPanelData(237 + (i - 1) \ 8) And section) <> 0, CBool(dr("UserCodeOnlyArm")), i + 196 - 1).ToString() & ", "
+                        strSQL += "UserRadioKey = " & CheckData.CheckBoolean(blnRadioKey, CBool(dr("UserRadioKey")), i + 211 - 1).ToString() & ", "
+                        strSQL += "UserArea1 = " & CheckData.CheckBoolean((bytPanelData(70 + (i - 1) \ 8) And bitMask) <> 0, CBool(dr("UserArea1")), i + 151 - 1).ToString() & ", "
+                        strSQL += "UserArea2 = " & CheckData.CheckBoolean((bytPanelData(72 + (i - 1) \ 8) And bitMask) <> 0, CBool(dr("UserArea2")), i + 166 - 1).ToString() & ", "
+                        strSQL += "UserArmOnly = " & CheckData.CheckBoolean((bytPanelData(235 + (i - 1) \ 8) And bitMask) <> 0, CBool(dr("UserArmOnly")), i + 181 - 1).ToString() & ", "
+                        strSQL += "UserCodeOnlyArm = " & CheckData.CheckBoolean((bytPanelData(237 + (i - 1) \ 8) And bitMask) <> 0, CBool(dr("UserCodeOnlyArm")), i + 196 - 1).ToString() & ", "
                         Dim userCode As String
                         If j = 0 Then
                             ' Each user code is 3 bytes, or 6 digits, starting at 188. User 15
@@ -183,50 +183,50 @@ Partial Class clsEco8x
                     strSQL = "UPDATE " & tableName & " SET "
                     ' Zones 1 to 8 fit one byte, so each zone attribute is a single byte and this
                     ' mask selects the zone's bit. For zone 5 the mask is 16.
-                    section = CInt(Math.Pow(2, (i - 1) And BITMASK_00000111))
+                    bitMask = CInt(Math.Pow(2, (i - 1) And BITMASK_00000111))
                     byteValue = 0
                     ' Bytes 39 to 55, at every second offset, stand for sensitivity levels 0 to 8.
                     ' Each later test overrides the earlier one, so if several bytes have this
                     ' zone's bit set, the highest level wins. A zone with no bit set gets 0, the
                     ' same as one set only in byte 39.
-                    If (bytPanelData(39) And section) > 0 Then byteValue = 0
-                    If (bytPanelData(41) And section) > 0 Then byteValue = 1
-                    If (bytPanelData(43) And section) > 0 Then byteValue = 2
-                    If (bytPanelData(45) And section) > 0 Then byteValue = 3
-                    If (bytPanelData(47) And section) > 0 Then byteValue = 4
-                    If (bytPanelData(49) And section) > 0 Then byteValue = 5
-                    If (bytPanelData(51) And section) > 0 Then byteValue = 6
-                    If (bytPanelData(53) And section) > 0 Then byteValue = 7
-                    If (bytPanelData(55) And section) > 0 Then byteValue = 8
+                    If (bytPanelData(39) And bitMask) > 0 Then byteValue = 0
+                    If (bytPanelData(41) And bitMask) > 0 Then byteValue = 1
+                    If (bytPanelData(43) And bitMask) > 0 Then byteValue = 2
+                    If (bytPanelData(45) And bitMask) > 0 Then byteValue = 3
+                    If (bytPanelData(47) And bitMask) > 0 Then byteValue = 4
+                    If (bytPanelData(49) And bitMask) > 0 Then byteValue = 5
+                    If (bytPanelData(51) And bitMask) > 0 Then byteValue = 6
+                    If (bytPanelData(53) And bitMask) > 0 Then byteValue = 7
+                    If (bytPanelData(55) And bitMask) > 0 Then byteValue = 8
                     ' Zone item numbers are a base plus i - 1 in blocks of 8, from 226 for
                     ' sensitivity up to 370 for the ID code.
                     strSQL += "ZoneVibrationSensitivityValue = " & CheckData.CheckByte(byteValue, CByte(dr("ZoneVibrationSensitivityValue")), 226 + i - 1).ToString() & ", "
-                    strSQL += "ZoneTwoTrigger = " & CheckData.CheckBoolean((bytPanelData(57) And section) <> 0, CBool(dr("ZoneTwoTrigger")), 234 + i - 1).ToString() & ", "
+                    strSQL += "ZoneTwoTrigger = " & CheckData.CheckBoolean((bytPanelData(57) And bitMask) <> 0, CBool(dr("ZoneTwoTrigger")), 234 + i - 1).ToString() & ", "
                     ' Same rule as above for entry delay type: bytes 59, 61 and 63 give 0, 1 and
                     ' 2, the last set bit wins, and no bit gives 0.
                     byteValue = 0
-                    If (bytPanelData(59) And section) > 0 Then byteValue = 0
-                    If (bytPanelData(61) And section) > 0 Then byteValue = 1
-                    If (bytPanelData(63) And section) > 0 Then byteValue = 2
+                    If (bytPanelData(59) And bitMask) > 0 Then byteValue = 0
+                    If (bytPanelData(61) And bitMask) > 0 Then byteValue = 1
+                    If (bytPanelData(63) And bitMask) > 0 Then byteValue = 2
                     strSQL += "ZoneEntryDelayType = " & CheckData.CheckByte(byteValue, CByte(dr("ZoneEntryDelayType")), 242 + i - 1).ToString() & ", "
-                    strSQL += "ZoneLockout = " & CheckData.CheckBoolean((bytPanelData(65) And section) <> 0, CBool(dr("ZoneLockout")), 250 + i - 1).ToString() & ", "
-                    strSQL += "ZoneOperateArea1 = " & CheckData.CheckBoolean((bytPanelData(67) And section) <> 0, CBool(dr("ZoneOperateArea1")), 258 + i - 1).ToString() & ", "
-                    strSQL += "ZoneOperateArea2 = " & CheckData.CheckBoolean((bytPanelData(69) And section) <> 0, CBool(dr("ZoneOperateArea2")), 266 + i - 1).ToString() & ", "
-                    strSQL += "ZoneOperateMonitor = " & CheckData.CheckBoolean((bytPanelData(75) And section) <> 0, CBool(dr("ZoneOperateMonitor")), 274 + i - 1).ToString() & ", "
-                    strSQL += "ZoneOperate24Hours = " & CheckData.CheckBoolean((bytPanelData(77) And section) <> 0, CBool(dr("ZoneOperate24Hours")), 282 + i - 1).ToString() & ", "
-                    strSQL += "ZoneOperateDay = " & CheckData.CheckBoolean((bytPanelData(79) And section) <> 0, CBool(dr("ZoneOperateDay")), 290 + i - 1).ToString() & ", "
-                    strSQL += "ZoneOutputReset = " & CheckData.CheckBoolean((bytPanelData(81) And section) <> 0, CBool(dr("ZoneOutputReset")), 298 + i - 1).ToString() & ", "
-                    strSQL += "ZoneOutputStrobe = " & CheckData.CheckBoolean((bytPanelData(83) And section) <> 0, CBool(dr("ZoneOutputStrobe")), 306 + i - 1).ToString() & ", "
-                    strSQL += "ZoneOutputSonalert = " & CheckData.CheckBoolean((bytPanelData(85) And section) <> 0, CBool(dr("ZoneOutputSonalert")), 314 + i - 1).ToString() & ", "
-                    strSQL += "ZoneOutputSiren = " & CheckData.CheckBoolean((bytPanelData(87) And section) <> 0, CBool(dr("ZoneOutputSiren")), 322 + i - 1).ToString() & ", "
-                    strSQL += "ZoneOutputAuxilary2 = " & CheckData.CheckBoolean((bytPanelData(89) And section) <> 0, CBool(dr("ZoneOutputAuxilary2")), 330 + i - 1).ToString() & ", "
+                    strSQL += "ZoneLockout = " & CheckData.CheckBoolean((bytPanelData(65) And bitMask) <> 0, CBool(dr("ZoneLockout")), 250 + i - 1).ToString() & ", "
+                    strSQL += "ZoneOperateArea1 = " & CheckData.CheckBoolean((bytPanelData(67) And bitMask) <> 0, CBool(dr("ZoneOperateArea1")), 258 + i - 1).ToString() & ", "
+                    strSQL += "ZoneOperateArea2 = " & CheckData.CheckBoolean((bytPanelData(69) And bitMask) <> 0, CBool(dr("ZoneOperateArea2")), 266 + i - 1).ToString() & ", "
+                    strSQL += "ZoneOperateMonitor = " & CheckData.CheckBoolean((bytPanelData(75) And bitMask) <> 0, CBool(dr("ZoneOperateMonitor")), 274 + i - 1).ToString() & ", "
+                    strSQL += "ZoneOperate24Hours = " & CheckData.CheckBoolean((bytPanelData(77) And bitMask) <> 0, CBool(dr("ZoneOperate24Hours")), 282 + i - 1).ToString() & ", "
+                    strSQL += "ZoneOperateDay = " & CheckData.CheckBoolean((bytPanelData(79) And bitMask) <> 0, CBool(dr("ZoneOperateDay")), 290 + i - 1).ToString() & ", "
+                    strSQL += "ZoneOutputReset = " & CheckData.CheckBoolean((bytPanelData(81) And bitMask) <> 0, CBool(dr("ZoneOutputReset")), 298 + i - 1).ToString() & ", "
+                    strSQL += "ZoneOutputStrobe = " & CheckData.CheckBoolean((bytPanelData(83) And bitMask) <> 0, CBool(dr("ZoneOutputStrobe")), 306 + i - 1).ToString() & ", "
+                    strSQL += "ZoneOutputSonalert = " & CheckData.CheckBoolean((bytPanelData(85) And bitMask) <> 0, CBool(dr("ZoneOutputSonalert")), 314 + i - 1).ToString() & ", "
+                    strSQL += "ZoneOutputSiren = " & CheckData.CheckBoolean((bytPanelData(87) And bitMask) <> 0, CBool(dr("ZoneOutputSiren")), 322 + i - 1).ToString() & ", "
+                    strSQL += "ZoneOutputAuxilary2 = " & CheckData.CheckBoolean((bytPanelData(89) And bitMask) <> 0, CBool(dr("ZoneOutputAuxilary2")), 330 + i - 1).ToString() & ", "
                     ' The zone report bytes 157, 161 and 165 sit between the dialler's own alarm
                     ' bytes (158, 159) and restore bytes (162, 163), which are read further down.
-                    strSQL += "ZoneReportAlarm = " & CheckData.CheckBoolean((bytPanelData(157) And section) <> 0, CBool(dr("ZoneReportAlarm")), 338 + i - 1).ToString() & ", "
-                    strSQL += "ZoneReportRestore = " & CheckData.CheckBoolean((bytPanelData(161) And section) <> 0, CBool(dr("ZoneReportRestore")), 346 + i - 1).ToString() & ", "
-                    strSQL += "ZoneReportMultiple = " & CheckData.CheckBoolean((bytPanelData(165) And section) <> 0, CBool(dr("ZoneReportMultiple")), 354 + i - 1).ToString() & ", "
+                    strSQL += "ZoneReportAlarm = " & CheckData.CheckBoolean((bytPanelData(157) And bitMask) <> 0, CBool(dr("ZoneReportAlarm")), 338 + i - 1).ToString() & ", "
+                    strSQL += "ZoneReportRestore = " & CheckData.CheckBoolean((bytPanelData(161) And bitMask) <> 0, CBool(dr("ZoneReportRestore")), 346 + i - 1).ToString() & ", "
+                    strSQL += "ZoneReportMultiple = " & CheckData.CheckBoolean((bytPanelData(165) And bitMask) <> 0, CBool(dr("ZoneReportMultiple")), 354 + i - 1).ToString() & ", "
                     ' A set bit in byte 234 marks a reed switch; a clear bit marks a PIR.
-                    Dim zoneType As Integer = CInt(IIf((bytPanelData(234) And section) <> 0, ZoneTypes.RadioReedSwitch, ZoneTypes.RadioPIR))
+                    Dim zoneType As Integer = CInt(IIf((bytPanelData(234) And bitMask) <> 0, ZoneTypes.RadioReedSwitch, ZoneTypes.RadioPIR))
                     ' Two bytes give four hex digits per zone, starting at 172. Zone 8 uses bytes
                     ' 186 and 187, which ends just before the user codes at 188.
                     Dim idCode As String = DataConversion.getHexString(bytPanelData, 172 + (i - 1) * 2, 2 * 2)

@@ -5,11 +5,11 @@ Partial Friend Class clsEco8x
 
         Dim sSQL As String
         Dim TimeDataTable As New DataTable
-        Dim budgetMinute As Integer
-        Dim budgetHour As Integer
-        Dim budgetDay As Integer
-        Dim budgetMonth As Integer
-        Dim budgetYear As Integer
+        Dim intMinute As Integer
+        Dim intHour As Integer
+        Dim intDay As Integer
+        Dim intMonth As Integer
+        Dim intYear As Integer
         Dim CustomerID As String
         Dim commsData(PanelDataSize) As Byte
         Dim StartOffset As Integer
@@ -22,26 +22,26 @@ Partial Friend Class clsEco8x
             If clsDatabase.FillDataTable(TimeDataTable, sSQL) Then
                 ' If no row exists for the customer, this throws and the caller gets Nothing.
                 With TimeDataTable.Rows.Item(0)
-                    budgetMinute = CInt(.Item("RTCMinute"))
-                    budgetHour = CInt(.Item("RTCHour"))
-                    budgetDay = CInt(.Item("RTCDay"))
-                    budgetMonth = CInt(.Item("RTCMonth"))
-                    budgetYear = CInt(.Item("RTCYear"))
+                    intMinute = CInt(.Item("RTCMinute"))
+                    intHour = CInt(.Item("RTCHour"))
+                    intDay = CInt(.Item("RTCDay"))
+                    intMonth = CInt(.Item("RTCMonth"))
+                    intYear = CInt(.Item("RTCYear"))
                     ' A zero day or month is raised to 1 so the DateTime constructor does not
                     ' throw. The raised value is also what gets written.
-                    If budgetDay = 0 Then budgetDay = 1
-                    If budgetMonth = 0 Then budgetMonth = 1
-                    datePanelTime = New DateTime(budgetYear, budgetMonth, budgetDay, budgetHour, budgetMinute, 0)
+                    If intDay = 0 Then intDay = 1
+                    If intMonth = 0 Then intMonth = 1
+                    datePanelTime = New DateTime(intYear, intMonth, intDay, intHour, intMinute, 0)
                     ' The clock block's start depends on firmware version: 244 for 15 and later,
                     ' 241 for 14, 240 otherwise. It fills six bytes from there.
                     If Globals.cCustomer.Version >= 15 Then StartOffset = 244 Else If Globals.cCustomer.Version >= 14 Then StartOffset = 241 Else StartOffset = 240
-                    commsData(StartOffset) = CByte(budgetMinute)
-                    commsData(StartOffset + 1) = CByte(budgetHour)
-                    commsData(StartOffset + 2) = CByte(budgetDay)
-                    commsData(StartOffset + 3) = CByte(budgetMonth)
+                    commsData(StartOffset) = CByte(intMinute)
+                    commsData(StartOffset + 1) = CByte(intHour)
+                    commsData(StartOffset + 2) = CByte(intDay)
+                    commsData(StartOffset + 3) = CByte(intMonth)
                     ' The year is stored as an offset from 2000, so 2024 is written as 24. A year
                     ' outside 2000 to 2255 overflows CByte and ends in the error message.
-                    commsData(StartOffset + 4) = CByte(budgetYear - 2000)
+                    commsData(StartOffset + 4) = CByte(intYear - 2000)
                     ' DayOfWeek counts Sunday as 0, so this stores 1 to 7 with Sunday as 1.
                     commsData(StartOffset + 5) = CByte(CInt(datePanelTime.DayOfWeek) + 1)
                 End With
