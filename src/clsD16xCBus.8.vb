@@ -13,13 +13,13 @@ Partial Friend Class clsD16xCBus
         Dim strSQL As String
         Dim dtData As New DataTable
         Dim drData As DataRow
-        Dim x, y As Integer
+        Dim intIndex, intMask As Integer
         Dim bytTemp As Byte
         Dim flgData As Boolean
-        Dim strAddress As String
+        Dim strCode As String
         ' Statements are added in the order decoded and handed over together at the end.
-        Dim arlHexData As New List(Of String)
-        Dim StrCustIDAsStr, strTable As String
+        Dim lstSQL As New List(Of String)
+        Dim strCustomerID, strTable As String
 
         ' Set when any table has no data or the final write reports failure. One message covers
         ' both cases.
@@ -28,7 +28,7 @@ Partial Friend Class clsD16xCBus
 
         ' CustomerID is an Integer, so every WHERE clause gets plain digits.
         Dim CustomerID As Integer = CustomerProductDetails.CustomerID
-        StrCustIDAsStr = CustomerID.ToString
+        strCustomerID = CustomerID.ToString
 
         Try
 
@@ -37,7 +37,7 @@ Partial Friend Class clsD16xCBus
 
             ' The stored values loaded here are passed alongside each decoded value in the SET
             ' list.
-            strSQL = "SELECT * from " & strTable & " WHERE CustomerID = " & StrCustIDAsStr
+            strSQL = "SELECT * from " & strTable & " WHERE CustomerID = " & strCustomerID
             ' A True result with no row for this customer makes Rows(0) throw. The Catch then
             ' shows the message and none of the collected statements run. A False result only
             ' marks the warning, and decoding moves on to the next table.
@@ -142,8 +142,8 @@ Partial Friend Class clsD16xCBus
                 strSQL &= "AlarmSupervisoryTime = " & CheckData.CheckByte(bytPanelData(213), drData("AlarmSupervisoryTime"), clsDB.ColumnEEPROM.AlarmSupervisoryTime).ToString
 
                 ' Single-row tables are keyed on CustomerID alone.
-                strSQL &= " WHERE CustomerID = " & StrCustIDAsStr
-                arlHexData.Add(strSQL)
+                strSQL &= " WHERE CustomerID = " & strCustomerID
+                lstSQL.Add(strSQL)
 
             Else
                 flgWarning = True
@@ -152,7 +152,7 @@ Partial Friend Class clsD16xCBus
             '------------------- tblD8_D16AuxilaryOutputs --------------------------
             strTable = "tblD8_D16AuxilaryOutputs"
 
-            strSQL = "SELECT * from " & strTable & " WHERE CustomerID = " & StrCustIDAsStr
+            strSQL = "SELECT * from " & strTable & " WHERE CustomerID = " & strCustomerID
             If clsDatabase.FillDataTable(dtData, strSQL) Then
                 drData = dtData.Rows(0)
 
@@ -186,8 +186,8 @@ Partial Friend Class clsD16xCBus
                 strSQL &= "Aux4RemoteControl = " & CheckData.CheckBoolean(bytPanelData(25) And &H20, drData("Aux4RemoteControl"), clsDB.ColumnEEPROM.Aux4RemoteControl).ToString & ", "
                 strSQL &= "Aux4Reader = " & CheckData.CheckBoolean(bytPanelData(25) And &H80, drData("Aux4Reader"), clsDB.ColumnEEPROM.Aux4Reader).ToString
 
-                strSQL &= " WHERE CustomerID = " & StrCustIDAsStr
-                arlHexData.Add(strSQL)
+                strSQL &= " WHERE CustomerID = " & strCustomerID
+                lstSQL.Add(strSQL)
 
             Else
                 flgWarning = True
@@ -196,34 +196,34 @@ Partial Friend Class clsD16xCBus
             '------------------- tblD8_D16Users ----------------------------------
             strTable = "tblD8_D16Users"
 
-            strSQL = "SELECT * from " & strTable & " WHERE CustomerID = " & StrCustIDAsStr
+            strSQL = "SELECT * from " & strTable & " WHERE CustomerID = " & strCustomerID
             ' Users and zones have many rows per customer. Each row is picked out below by its
             ' number rather than by position.
             If clsDatabase.FillDataTable(dtData, strSQL) Then
 
                 ' Users 1 to 56 are processed in order, then the jump on the next line sends the
                 ' loop straight to user 99. So 57 rows are updated and numbers 57 to 98 are never
-                ' touched. After user 99, Next moves x to 100 and the loop ends.
-                For x = 1 To 99
+                ' touched. After user 99, Next moves intIndex to 100 and the loop ends.
+                For intIndex = 1 To 99
 
-                    ' Changing x here also changes the loop counter. Without this line the loop
+                    ' Changing intIndex here also changes the loop counter. Without this line the loop
                     ' would walk through users 57 to 98, and any number with no row would throw at
                     ' the Select below.
-                    If x > 56 Then x = 99
+                    If intIndex > 56 Then intIndex = 99
 
                     ' Each of the 57 user numbers needs a row for this customer. If Select returns
                     ' no row, (0) throws, and the Catch then drops every statement built so far.
-                    drData = dtData.Select("UserNumber = " & x.ToString)(0)
+                    drData = dtData.Select("UserNumber = " & intIndex.ToString)(0)
 
                     strSQL = "UPDATE " & strTable & " SET "
 
-                    ' Bit mask for this user within its bitmap byte, while (x - 1) \ 8 picks the
-                    ' byte. User 10 gives (9 And 7) = 1, so y = 2, and 9 \ 8 = 1 selects the
+                    ' Bit mask for this user within its bitmap byte, while (intIndex - 1) \ 8 picks the
+                    ' byte. User 10 gives (9 And 7) = 1, so intMask = 2, and 9 \ 8 = 1 selects the
                     ' second byte of each bitmap. The ^ operator yields a Double that is converted
                     ' to Integer, and powers 1 to 128 are exact.
-                    y = 2 ^ ((x - 1) And 7)
+                    intMask = 2 ^ ((intIndex - 1) And 7)
 
-                    If x < 57 Then
+                    If intIndex < 57 Then
 
                         ' bytTemp only picks the code format further down. It stays 0 when no
                         ' reader bit and no radio key bit is set for this user, and any nonzero
@@ -235,41 +235,41 @@ Partial Friend Class clsD16xCBus
                         ' bit is set. Reader bitmaps sit 8 bytes apart at 219, 227 and 235, each
                         ' seven bytes long for 56 users. The eighth byte of each block (226, 234,
                         ' 242) is that reader's output timer, read in the access control section.
-                        flgData = bytPanelData(219 + (x - 1) \ 8) And y
+                        flgData = bytPanelData(219 + (intIndex - 1) \ 8) And intMask
                         If flgData Then bytTemp = 2
-                        strSQL &= "UserReader1Enable = " & CheckData.CheckBoolean(flgData, drData("UserReader1Enable"), clsDB.ColumnEEPROM.UserReader1Enable + x - 1).ToString & ", "
+                        strSQL &= "UserReader1Enable = " & CheckData.CheckBoolean(flgData, drData("UserReader1Enable"), clsDB.ColumnEEPROM.UserReader1Enable + intIndex - 1).ToString & ", "
 
-                        flgData = bytPanelData(227 + (x - 1) \ 8) And y
+                        flgData = bytPanelData(227 + (intIndex - 1) \ 8) And intMask
                         If flgData Then bytTemp = 2
-                        strSQL &= "UserReader2Enable = " & CheckData.CheckBoolean(flgData, drData("UserReader2Enable"), clsDB.ColumnEEPROM.UserReader2Enable + x - 1).ToString & ", "
+                        strSQL &= "UserReader2Enable = " & CheckData.CheckBoolean(flgData, drData("UserReader2Enable"), clsDB.ColumnEEPROM.UserReader2Enable + intIndex - 1).ToString & ", "
 
-                        flgData = bytPanelData(235 + (x - 1) \ 8) And y
+                        flgData = bytPanelData(235 + (intIndex - 1) \ 8) And intMask
                         If flgData Then bytTemp = 2
-                        strSQL &= "UserReader3Enable = " & CheckData.CheckBoolean(flgData, drData("UserReader3Enable"), clsDB.ColumnEEPROM.UserReader3Enable + x - 1).ToString & ", "
+                        strSQL &= "UserReader3Enable = " & CheckData.CheckBoolean(flgData, drData("UserReader3Enable"), clsDB.ColumnEEPROM.UserReader3Enable + intIndex - 1).ToString & ", "
 
                         ' The radio key bitmap spans bytes 33 to 39.
-                        flgData = bytPanelData(33 + (x - 1) \ 8) And y
+                        flgData = bytPanelData(33 + (intIndex - 1) \ 8) And intMask
                         If flgData Then bytTemp = 1
-                        strSQL &= "UserRadioKey = " & CheckData.CheckBoolean(flgData, drData("UserRadioKey"), clsDB.ColumnEEPROM.UserRadioKey + x - 1).ToString & ", "
+                        strSQL &= "UserRadioKey = " & CheckData.CheckBoolean(flgData, drData("UserRadioKey"), clsDB.ColumnEEPROM.UserRadioKey + intIndex - 1).ToString & ", "
 
                         ' The area 1 and area 2 bitmaps are seven bytes each, back to back at 78
                         ' and 85, matching the 56 users. The arm-only and code-only bitmaps at 451
                         ' and 459 are eight bytes apart.
-                        strSQL &= "UserArea1 = " & CheckData.CheckBoolean(bytPanelData(78 + (x - 1) \ 8) And y, drData("UserArea1"), clsDB.ColumnEEPROM.UserArea1 + x - 1).ToString & ", "
-                        strSQL &= "UserArea2 = " & CheckData.CheckBoolean(bytPanelData(85 + (x - 1) \ 8) And y, drData("UserArea2"), clsDB.ColumnEEPROM.UserArea2 + x - 1).ToString & ", "
-                        strSQL &= "UserArmOnly = " & CheckData.CheckBoolean(bytPanelData(451 + (x - 1) \ 8) And y, drData("UserArmOnly"), clsDB.ColumnEEPROM.UserArmOnly + x - 1).ToString & ", "
-                        strSQL &= "UserCodeOnlyArm = " & CheckData.CheckBoolean(bytPanelData(459 + (x - 1) \ 8) And y, drData("UserCodeOnlyArm"), clsDB.ColumnEEPROM.UserCodeOnlyArm + x - 1).ToString & ", "
+                        strSQL &= "UserArea1 = " & CheckData.CheckBoolean(bytPanelData(78 + (intIndex - 1) \ 8) And intMask, drData("UserArea1"), clsDB.ColumnEEPROM.UserArea1 + intIndex - 1).ToString & ", "
+                        strSQL &= "UserArea2 = " & CheckData.CheckBoolean(bytPanelData(85 + (intIndex - 1) \ 8) And intMask, drData("UserArea2"), clsDB.ColumnEEPROM.UserArea2 + intIndex - 1).ToString & ", "
+                        strSQL &= "UserArmOnly = " & CheckData.CheckBoolean(bytPanelData(451 + (intIndex - 1) \ 8) And intMask, drData("UserArmOnly"), clsDB.ColumnEEPROM.UserArmOnly + intIndex - 1).ToString & ", "
+                        strSQL &= "UserCodeOnlyArm = " & CheckData.CheckBoolean(bytPanelData(459 + (intIndex - 1) \ 8) And intMask, drData("UserCodeOnlyArm"), clsDB.ColumnEEPROM.UserCodeOnlyArm + intIndex - 1).ToString & ", "
 
                         If bytTemp = 0 Then
                             ' Each user code takes three bytes from 281, read as six characters:
                             ' user 2 starts at 284 and user 56 at 446. Users with no reader and no
                             ' radio key are read as BCD digits, the others as hex text over the
                             ' same span.
-                            strAddress = DataConversion.getBCDString(bytPanelData, 281 + (x - 1) * 3, 6)
+                            strCode = DataConversion.getBCDString(bytPanelData, 281 + (intIndex - 1) * 3, 6)
                         Else
-                            strAddress = DataConversion.getHexString(bytPanelData, 281 + (x - 1) * 3, 6)
+                            strCode = DataConversion.getHexString(bytPanelData, 281 + (intIndex - 1) * 3, 6)
                         End If
-                        strSQL &= "UserCode = '" & CheckData.CheckString(strAddress, drData("UserCode"), clsDB.ColumnEEPROM.UserCode + x - 1) & "'"
+                        strSQL &= "UserCode = '" & CheckData.CheckString(strCode, drData("UserCode"), clsDB.ColumnEEPROM.UserCode + intIndex - 1) & "'"
 
                     Else
                         ' User 99 only gets its code updated, always as BCD from byte 208, using
@@ -281,9 +281,9 @@ Partial Friend Class clsD16xCBus
 
                     ' Per-row statements need both keys. Without UserNumber, one statement would
                     ' overwrite every user of the customer.
-                    strSQL &= " WHERE CustomerID = " & StrCustIDAsStr & " AND UserNumber = " & x.ToString
+                    strSQL &= " WHERE CustomerID = " & strCustomerID & " AND UserNumber = " & intIndex.ToString
 
-                    arlHexData.Add(strSQL)
+                    lstSQL.Add(strSQL)
 
                 Next
 
@@ -295,159 +295,159 @@ Partial Friend Class clsD16xCBus
             '------------------- tblD8_D16Zones ----------------------------------
             strTable = "tblD8_D16Zones"
 
-            strSQL = "SELECT * from " & strTable & " WHERE CustomerID = " & StrCustIDAsStr
+            strSQL = "SELECT * from " & strTable & " WHERE CustomerID = " & strCustomerID
             ' All 16 zone numbers need a row for this customer. A missing one makes Select return
             ' nothing, and (0) throws into the Catch.
             If clsDatabase.FillDataTable(dtData, strSQL) Then
 
-                x = 16
-                ' x is reused only as the zone count bound. It is free here because the user loop
+                intIndex = 16
+                ' intIndex is reused only as the zone count bound. It is free here because the user loop
                 ' has finished.
-                For Address As Integer = 1 To x
+                For intZone As Integer = 1 To intIndex
 
-                    drData = dtData.Select("ZoneNumber = " & Address.ToString)(0)
+                    drData = dtData.Select("ZoneNumber = " & intZone.ToString)(0)
 
                     strSQL = "UPDATE " & strTable & " SET "
                     ' Zone 9 maps back to bit 0, like zone 1. Zones 1 to 8 and 9 to 16 use the
                     ' same masks and differ only in which byte of each pair is read.
-                    y = 2 ^ ((Address - 1) And 7)
+                    intMask = 2 ^ ((intZone - 1) And 7)
 
                     ' Each zone setting is a pair of adjacent bytes. Zones 1 to 8 use the odd byte
                     ' (45, 47, ... 450) and zones 9 to 16 use the even byte one below it (44, 46,
                     ' ... 449). Keep the two branches in step when an offset changes.
-                    If Address <= 8 Then
+                    If intZone <= 8 Then
 
                         bytTemp = 0
 
                         ' Sensitivity is one bit per level across nine bitmaps, two bytes apart.
                         ' The last set bit in this sequence wins, and no set bit leaves 0. Zone 3
-                        ' (y = 4) with that bit set at 49 and at 55 stores 5. The first check only
+                        ' (intMask = 4) with that bit set at 49 and at 55 stores 5. The first check only
                         ' repeats the default.
-                        If (bytPanelData(45) And y) > 0 Then bytTemp = 0
-                        If (bytPanelData(47) And y) > 0 Then bytTemp = 1
-                        If (bytPanelData(49) And y) > 0 Then bytTemp = 2
-                        If (bytPanelData(51) And y) > 0 Then bytTemp = 3
-                        If (bytPanelData(53) And y) > 0 Then bytTemp = 4
-                        If (bytPanelData(55) And y) > 0 Then bytTemp = 5
-                        If (bytPanelData(57) And y) > 0 Then bytTemp = 6
-                        If (bytPanelData(59) And y) > 0 Then bytTemp = 7
-                        If (bytPanelData(61) And y) > 0 Then bytTemp = 8
-                        strSQL &= "ZoneVibrationSensitivityValue = " & CheckData.CheckByte(bytTemp, drData("ZoneVibrationSensitivityValue"), clsDB.ColumnEEPROM.ZoneVibrationSensitivityValue + Address - 1).ToString & ", "
+                        If (bytPanelData(45) And intMask) > 0 Then bytTemp = 0
+                        If (bytPanelData(47) And intMask) > 0 Then bytTemp = 1
+                        If (bytPanelData(49) And intMask) > 0 Then bytTemp = 2
+                        If (bytPanelData(51) And intMask) > 0 Then bytTemp = 3
+                        If (bytPanelData(53) And intMask) > 0 Then bytTemp = 4
+                        If (bytPanelData(55) And intMask) > 0 Then bytTemp = 5
+                        If (bytPanelData(57) And intMask) > 0 Then bytTemp = 6
+                        If (bytPanelData(59) And intMask) > 0 Then bytTemp = 7
+                        If (bytPanelData(61) And intMask) > 0 Then bytTemp = 8
+                        strSQL &= "ZoneVibrationSensitivityValue = " & CheckData.CheckByte(bytTemp, drData("ZoneVibrationSensitivityValue"), clsDB.ColumnEEPROM.ZoneVibrationSensitivityValue + intZone - 1).ToString & ", "
 
-                        strSQL &= "ZoneTwoTrigger = " & CheckData.CheckBoolean(bytPanelData(63) And y, drData("ZoneTwoTrigger"), clsDB.ColumnEEPROM.ZoneTwoTrigger + Address - 1).ToString & ", "
+                        strSQL &= "ZoneTwoTrigger = " & CheckData.CheckBoolean(bytPanelData(63) And intMask, drData("ZoneTwoTrigger"), clsDB.ColumnEEPROM.ZoneTwoTrigger + intZone - 1).ToString & ", "
 
                         bytTemp = 0
 
                         ' Entry delay type follows the same scheme: bitmaps 65 to 71 give values 0
                         ' to 3, the last set bit wins, and 0 is kept when none is set.
-                        If (bytPanelData(65) And y) > 0 Then bytTemp = 0
-                        If (bytPanelData(67) And y) > 0 Then bytTemp = 1
-                        If (bytPanelData(69) And y) > 0 Then bytTemp = 2
-                        If (bytPanelData(71) And y) > 0 Then bytTemp = 3
-                        strSQL &= "ZoneEntryDelayType = " & CheckData.CheckByte(bytTemp, drData("ZoneEntryDelayType"), clsDB.ColumnEEPROM.ZoneEntryDelayType + Address - 1).ToString & ", "
+                        If (bytPanelData(65) And intMask) > 0 Then bytTemp = 0
+                        If (bytPanelData(67) And intMask) > 0 Then bytTemp = 1
+                        If (bytPanelData(69) And intMask) > 0 Then bytTemp = 2
+                        If (bytPanelData(71) And intMask) > 0 Then bytTemp = 3
+                        strSQL &= "ZoneEntryDelayType = " & CheckData.CheckByte(bytTemp, drData("ZoneEntryDelayType"), clsDB.ColumnEEPROM.ZoneEntryDelayType + intZone - 1).ToString & ", "
 
-                        strSQL &= "ZoneLockout = " & CheckData.CheckBoolean(bytPanelData(73) And y, drData("ZoneLockout"), clsDB.ColumnEEPROM.ZoneLockout + Address - 1).ToString & ", "
-                        strSQL &= "ZoneOperateArea1 = " & CheckData.CheckBoolean(bytPanelData(75) And y, drData("ZoneOperateArea1"), clsDB.ColumnEEPROM.ZoneOperateArea1 + Address - 1).ToString & ", "
-                        strSQL &= "ZoneOperateArea2 = " & CheckData.CheckBoolean(bytPanelData(77) And y, drData("ZoneOperateArea2"), clsDB.ColumnEEPROM.ZoneOperateArea2 + Address - 1).ToString & ", "
-                        strSQL &= "ZoneOperateMonitor = " & CheckData.CheckBoolean(bytPanelData(93) And y, drData("ZoneOperateMonitor"), clsDB.ColumnEEPROM.ZoneOperateMonitor + Address - 1).ToString & ", "
-                        strSQL &= "ZoneOperate24Hours = " & CheckData.CheckBoolean(bytPanelData(95) And y, drData("ZoneOperate24Hours"), clsDB.ColumnEEPROM.ZoneOperate24Hours + Address - 1).ToString & ", "
-                        strSQL &= "ZoneOperateDay = " & CheckData.CheckBoolean(bytPanelData(97) And y, drData("ZoneOperateDay"), clsDB.ColumnEEPROM.ZoneOperateDay + Address - 1).ToString & ", "
-                        strSQL &= "ZoneOutputReset = " & CheckData.CheckBoolean(bytPanelData(99) And y, drData("ZoneOutputReset"), clsDB.ColumnEEPROM.ZoneOutputReset + Address - 1).ToString & ", "
-                        strSQL &= "ZoneOutputStrobe = " & CheckData.CheckBoolean(bytPanelData(101) And y, drData("ZoneOutputStrobe"), clsDB.ColumnEEPROM.ZoneOutputStrobe + Address - 1).ToString & ", "
-                        strSQL &= "ZoneOutputSonalert = " & CheckData.CheckBoolean(bytPanelData(103) And y, drData("ZoneOutputSonalert"), clsDB.ColumnEEPROM.ZoneOutputSonalert + Address - 1).ToString & ", "
-                        strSQL &= "ZoneOutputSiren = " & CheckData.CheckBoolean(bytPanelData(105) And y, drData("ZoneOutputSiren"), clsDB.ColumnEEPROM.ZoneOutputSiren + Address - 1).ToString & ", "
-                        strSQL &= "ZoneOutputAuxilary1 = " & CheckData.CheckBoolean(bytPanelData(107) And y, drData("ZoneOutputAuxilary1"), clsDB.ColumnEEPROM.ZoneOutputAuxilary1 + Address - 1).ToString & ", "
-                        strSQL &= "ZoneOutputAuxilary2 = " & CheckData.CheckBoolean(bytPanelData(109) And y, drData("ZoneOutputAuxilary2"), clsDB.ColumnEEPROM.ZoneOutputAuxilary2 + Address - 1).ToString & ", "
+                        strSQL &= "ZoneLockout = " & CheckData.CheckBoolean(bytPanelData(73) And intMask, drData("ZoneLockout"), clsDB.ColumnEEPROM.ZoneLockout + intZone - 1).ToString & ", "
+                        strSQL &= "ZoneOperateArea1 = " & CheckData.CheckBoolean(bytPanelData(75) And intMask, drData("ZoneOperateArea1"), clsDB.ColumnEEPROM.ZoneOperateArea1 + intZone - 1).ToString & ", "
+                        strSQL &= "ZoneOperateArea2 = " & CheckData.CheckBoolean(bytPanelData(77) And intMask, drData("ZoneOperateArea2"), clsDB.ColumnEEPROM.ZoneOperateArea2 + intZone - 1).ToString & ", "
+                        strSQL &= "ZoneOperateMonitor = " & CheckData.CheckBoolean(bytPanelData(93) And intMask, drData("ZoneOperateMonitor"), clsDB.ColumnEEPROM.ZoneOperateMonitor + intZone - 1).ToString & ", "
+                        strSQL &= "ZoneOperate24Hours = " & CheckData.CheckBoolean(bytPanelData(95) And intMask, drData("ZoneOperate24Hours"), clsDB.ColumnEEPROM.ZoneOperate24Hours + intZone - 1).ToString & ", "
+                        strSQL &= "ZoneOperateDay = " & CheckData.CheckBoolean(bytPanelData(97) And intMask, drData("ZoneOperateDay"), clsDB.ColumnEEPROM.ZoneOperateDay + intZone - 1).ToString & ", "
+                        strSQL &= "ZoneOutputReset = " & CheckData.CheckBoolean(bytPanelData(99) And intMask, drData("ZoneOutputReset"), clsDB.ColumnEEPROM.ZoneOutputReset + intZone - 1).ToString & ", "
+                        strSQL &= "ZoneOutputStrobe = " & CheckData.CheckBoolean(bytPanelData(101) And intMask, drData("ZoneOutputStrobe"), clsDB.ColumnEEPROM.ZoneOutputStrobe + intZone - 1).ToString & ", "
+                        strSQL &= "ZoneOutputSonalert = " & CheckData.CheckBoolean(bytPanelData(103) And intMask, drData("ZoneOutputSonalert"), clsDB.ColumnEEPROM.ZoneOutputSonalert + intZone - 1).ToString & ", "
+                        strSQL &= "ZoneOutputSiren = " & CheckData.CheckBoolean(bytPanelData(105) And intMask, drData("ZoneOutputSiren"), clsDB.ColumnEEPROM.ZoneOutputSiren + intZone - 1).ToString & ", "
+                        strSQL &= "ZoneOutputAuxilary1 = " & CheckData.CheckBoolean(bytPanelData(107) And intMask, drData("ZoneOutputAuxilary1"), clsDB.ColumnEEPROM.ZoneOutputAuxilary1 + intZone - 1).ToString & ", "
+                        strSQL &= "ZoneOutputAuxilary2 = " & CheckData.CheckBoolean(bytPanelData(109) And intMask, drData("ZoneOutputAuxilary2"), clsDB.ColumnEEPROM.ZoneOutputAuxilary2 + intZone - 1).ToString & ", "
 
-                        strSQL &= "ZoneReportAlarm = " & CheckData.CheckBoolean(bytPanelData(195) And y, drData("ZoneReportAlarm"), clsDB.ColumnEEPROM.ZoneReportAlarm + Address - 1).ToString & ", "
-                        strSQL &= "ZoneReportRestore = " & CheckData.CheckBoolean(bytPanelData(199) And y, drData("ZoneReportRestore"), clsDB.ColumnEEPROM.ZoneReportRestore + Address - 1).ToString & ", "
-                        strSQL &= "ZoneReportMultiple = " & CheckData.CheckBoolean(bytPanelData(203) And y, drData("ZoneReportMultiple"), clsDB.ColumnEEPROM.ZoneReportMultiple + Address - 1).ToString & ", "
-                        strSQL &= "ZoneReportToClient2 = " & CheckData.CheckBoolean(bytPanelData(205) And y, drData("ZoneReportToClient2"), clsDB.ColumnEEPROM.ZoneReportToClient2 + Address - 1).ToString & ", "
-                        strSQL &= "ZoneReportSupervisory = " & CheckData.CheckBoolean(bytPanelData(212) And y, drData("ZoneReportSupervisory"), clsDB.ColumnEEPROM.ZoneReportSupervisory + Address - 1).ToString & ", "
+                        strSQL &= "ZoneReportAlarm = " & CheckData.CheckBoolean(bytPanelData(195) And intMask, drData("ZoneReportAlarm"), clsDB.ColumnEEPROM.ZoneReportAlarm + intZone - 1).ToString & ", "
+                        strSQL &= "ZoneReportRestore = " & CheckData.CheckBoolean(bytPanelData(199) And intMask, drData("ZoneReportRestore"), clsDB.ColumnEEPROM.ZoneReportRestore + intZone - 1).ToString & ", "
+                        strSQL &= "ZoneReportMultiple = " & CheckData.CheckBoolean(bytPanelData(203) And intMask, drData("ZoneReportMultiple"), clsDB.ColumnEEPROM.ZoneReportMultiple + intZone - 1).ToString & ", "
+                        strSQL &= "ZoneReportToClient2 = " & CheckData.CheckBoolean(bytPanelData(205) And intMask, drData("ZoneReportToClient2"), clsDB.ColumnEEPROM.ZoneReportToClient2 + intZone - 1).ToString & ", "
+                        strSQL &= "ZoneReportSupervisory = " & CheckData.CheckBoolean(bytPanelData(212) And intMask, drData("ZoneReportSupervisory"), clsDB.ColumnEEPROM.ZoneReportSupervisory + intZone - 1).ToString & ", "
 
-                        strSQL &= "ZoneXpandFollower = " & CheckData.CheckBoolean(bytPanelData(215) And y, drData("ZoneXpandFollower"), clsDB.ColumnEEPROM.ZoneXpandFollower + Address - 1).ToString & ", "
-                        strSQL &= "ZoneXpandLatch = " & CheckData.CheckBoolean(bytPanelData(217) And y, drData("ZoneXpandLatch"), clsDB.ColumnEEPROM.ZoneXpandLatch + Address - 1).ToString & ", "
+                        strSQL &= "ZoneXpandFollower = " & CheckData.CheckBoolean(bytPanelData(215) And intMask, drData("ZoneXpandFollower"), clsDB.ColumnEEPROM.ZoneXpandFollower + intZone - 1).ToString & ", "
+                        strSQL &= "ZoneXpandLatch = " & CheckData.CheckBoolean(bytPanelData(217) And intMask, drData("ZoneXpandLatch"), clsDB.ColumnEEPROM.ZoneXpandLatch + intZone - 1).ToString & ", "
                         ' Only zones 1 to 8 carry this flag. The branch for zones 9 to 16 writes
                         ' no ZoneNoMemoryWarning, so those rows keep their stored value.
-                        strSQL &= "ZoneNoMemoryWarning = " & CheckData.CheckBoolean(bytPanelData(218) And y, drData("ZoneNoMemoryWarning"), clsDB.ColumnEEPROM.ZoneNoMemoryWarning + Address - 1).ToString & ", "
-                        strSQL &= "ZoneInputEnable = " & CheckData.CheckBoolean(bytPanelData(247) And y, drData("ZoneInputEnable"), clsDB.ColumnEEPROM.ZoneInputEnable + Address - 1).ToString & ", "
+                        strSQL &= "ZoneNoMemoryWarning = " & CheckData.CheckBoolean(bytPanelData(218) And intMask, drData("ZoneNoMemoryWarning"), clsDB.ColumnEEPROM.ZoneNoMemoryWarning + intZone - 1).ToString & ", "
+                        strSQL &= "ZoneInputEnable = " & CheckData.CheckBoolean(bytPanelData(247) And intMask, drData("ZoneInputEnable"), clsDB.ColumnEEPROM.ZoneInputEnable + intZone - 1).ToString & ", "
 
                         ' bytTemp is reused here for the zone type. It is written only after the
                         ' ID code check below, which may reset it.
-                        bytTemp = If((bytPanelData(450) And y) <> 0, ZoneTypes.RadioReedSwitch, ZoneTypes.RadioPIR)
+                        bytTemp = If((bytPanelData(450) And intMask) <> 0, ZoneTypes.RadioReedSwitch, ZoneTypes.RadioPIR)
 
 
                     Else
 
                         bytTemp = 0
 
-                        ' Zone 10 (y = 2) with that bit set only at 52 stores 4. The even bytes 44
+                        ' Zone 10 (intMask = 2) with that bit set only at 52 stores 4. The even bytes 44
                         ' to 60 mirror the odd ones used for zones 1 to 8.
-                        If (bytPanelData(44) And y) > 0 Then bytTemp = 0
-                        If (bytPanelData(46) And y) > 0 Then bytTemp = 1
-                        If (bytPanelData(48) And y) > 0 Then bytTemp = 2
-                        If (bytPanelData(50) And y) > 0 Then bytTemp = 3
-                        If (bytPanelData(52) And y) > 0 Then bytTemp = 4
-                        If (bytPanelData(54) And y) > 0 Then bytTemp = 5
-                        If (bytPanelData(56) And y) > 0 Then bytTemp = 6
-                        If (bytPanelData(58) And y) > 0 Then bytTemp = 7
-                        If (bytPanelData(60) And y) > 0 Then bytTemp = 8
-                        strSQL &= "ZoneVibrationSensitivityValue = " & CheckData.CheckByte(bytTemp, drData("ZoneVibrationSensitivityValue"), clsDB.ColumnEEPROM.ZoneVibrationSensitivityValue + Address - 1).ToString & ", "
+                        If (bytPanelData(44) And intMask) > 0 Then bytTemp = 0
+                        If (bytPanelData(46) And intMask) > 0 Then bytTemp = 1
+                        If (bytPanelData(48) And intMask) > 0 Then bytTemp = 2
+                        If (bytPanelData(50) And intMask) > 0 Then bytTemp = 3
+                        If (bytPanelData(52) And intMask) > 0 Then bytTemp = 4
+                        If (bytPanelData(54) And intMask) > 0 Then bytTemp = 5
+                        If (bytPanelData(56) And intMask) > 0 Then bytTemp = 6
+                        If (bytPanelData(58) And intMask) > 0 Then bytTemp = 7
+                        If (bytPanelData(60) And intMask) > 0 Then bytTemp = 8
+                        strSQL &= "ZoneVibrationSensitivityValue = " & CheckData.CheckByte(bytTemp, drData("ZoneVibrationSensitivityValue"), clsDB.ColumnEEPROM.ZoneVibrationSensitivityValue + intZone - 1).ToString & ", "
 
-                        strSQL &= "ZoneTwoTrigger = " & CheckData.CheckBoolean(bytPanelData(62) And y, drData("ZoneTwoTrigger"), clsDB.ColumnEEPROM.ZoneTwoTrigger + Address - 1).ToString & ", "
+                        strSQL &= "ZoneTwoTrigger = " & CheckData.CheckBoolean(bytPanelData(62) And intMask, drData("ZoneTwoTrigger"), clsDB.ColumnEEPROM.ZoneTwoTrigger + intZone - 1).ToString & ", "
 
                         bytTemp = 0
 
-                        If (bytPanelData(64) And y) > 0 Then bytTemp = 0
-                        If (bytPanelData(66) And y) > 0 Then bytTemp = 1
-                        If (bytPanelData(68) And y) > 0 Then bytTemp = 2
-                        If (bytPanelData(70) And y) > 0 Then bytTemp = 3
-                        strSQL &= "ZoneEntryDelayType = " & CheckData.CheckByte(bytTemp, drData("ZoneEntryDelayType"), clsDB.ColumnEEPROM.ZoneEntryDelayType + Address - 1).ToString & ", "
+                        If (bytPanelData(64) And intMask) > 0 Then bytTemp = 0
+                        If (bytPanelData(66) And intMask) > 0 Then bytTemp = 1
+                        If (bytPanelData(68) And intMask) > 0 Then bytTemp = 2
+                        If (bytPanelData(70) And intMask) > 0 Then bytTemp = 3
+                        strSQL &= "ZoneEntryDelayType = " & CheckData.CheckByte(bytTemp, drData("ZoneEntryDelayType"), clsDB.ColumnEEPROM.ZoneEntryDelayType + intZone - 1).ToString & ", "
 
-                        strSQL &= "ZoneLockout = " & CheckData.CheckBoolean(bytPanelData(72) And y, drData("ZoneLockout"), clsDB.ColumnEEPROM.ZoneLockout + Address - 1).ToString & ", "
-                        strSQL &= "ZoneOperateArea1 = " & CheckData.CheckBoolean(bytPanelData(74) And y, drData("ZoneOperateArea1"), clsDB.ColumnEEPROM.ZoneOperateArea1 + Address - 1).ToString & ", "
-                        strSQL &= "ZoneOperateArea2 = " & CheckData.CheckBoolean(bytPanelData(76) And y, drData("ZoneOperateArea2"), clsDB.ColumnEEPROM.ZoneOperateArea2 + Address - 1).ToString & ", "
-                        strSQL &= "ZoneOperateMonitor = " & CheckData.CheckBoolean(bytPanelData(92) And y, drData("ZoneOperateMonitor"), clsDB.ColumnEEPROM.ZoneOperateMonitor + Address - 1).ToString & ", "
-                        strSQL &= "ZoneOperate24Hours = " & CheckData.CheckBoolean(bytPanelData(94) And y, drData("ZoneOperate24Hours"), clsDB.ColumnEEPROM.ZoneOperate24Hours + Address - 1).ToString & ", "
-                        strSQL &= "ZoneOperateDay = " & CheckData.CheckBoolean(bytPanelData(96) And y, drData("ZoneOperateDay"), clsDB.ColumnEEPROM.ZoneOperateDay + Address - 1).ToString & ", "
-                        strSQL &= "ZoneOutputReset = " & CheckData.CheckBoolean(bytPanelData(98) And y, drData("ZoneOutputReset"), clsDB.ColumnEEPROM.ZoneOutputReset + Address - 1).ToString & ", "
-                        strSQL &= "ZoneOutputStrobe = " & CheckData.CheckBoolean(bytPanelData(100) And y, drData("ZoneOutputStrobe"), clsDB.ColumnEEPROM.ZoneOutputStrobe + Address - 1).ToString & ", "
-                        strSQL &= "ZoneOutputSonalert = " & CheckData.CheckBoolean(bytPanelData(102) And y, drData("ZoneOutputSonalert"), clsDB.ColumnEEPROM.ZoneOutputSonalert + Address - 1).ToString & ", "
-                        strSQL &= "ZoneOutputSiren = " & CheckData.CheckBoolean(bytPanelData(104) And y, drData("ZoneOutputSiren"), clsDB.ColumnEEPROM.ZoneOutputSiren + Address - 1).ToString & ", "
-                        strSQL &= "ZoneOutputAuxilary1 = " & CheckData.CheckBoolean(bytPanelData(106) And y, drData("ZoneOutputAuxilary1"), clsDB.ColumnEEPROM.ZoneOutputAuxilary1 + Address - 1).ToString & ", "
-                        strSQL &= "ZoneOutputAuxilary2 = " & CheckData.CheckBoolean(bytPanelData(108) And y, drData("ZoneOutputAuxilary2"), clsDB.ColumnEEPROM.ZoneOutputAuxilary2 + Address - 1).ToString & ", "
+                        strSQL &= "ZoneLockout = " & CheckData.CheckBoolean(bytPanelData(72) And intMask, drData("ZoneLockout"), clsDB.ColumnEEPROM.ZoneLockout + intZone - 1).ToString & ", "
+                        strSQL &= "ZoneOperateArea1 = " & CheckData.CheckBoolean(bytPanelData(74) And intMask, drData("ZoneOperateArea1"), clsDB.ColumnEEPROM.ZoneOperateArea1 + intZone - 1).ToString & ", "
+                        strSQL &= "ZoneOperateArea2 = " & CheckData.CheckBoolean(bytPanelData(76) And intMask, drData("ZoneOperateArea2"), clsDB.ColumnEEPROM.ZoneOperateArea2 + intZone - 1).ToString & ", "
+                        strSQL &= "ZoneOperateMonitor = " & CheckData.CheckBoolean(bytPanelData(92) And intMask, drData("ZoneOperateMonitor"), clsDB.ColumnEEPROM.ZoneOperateMonitor + intZone - 1).ToString & ", "
+                        strSQL &= "ZoneOperate24Hours = " & CheckData.CheckBoolean(bytPanelData(94) And intMask, drData("ZoneOperate24Hours"), clsDB.ColumnEEPROM.ZoneOperate24Hours + intZone - 1).ToString & ", "
+                        strSQL &= "ZoneOperateDay = " & CheckData.CheckBoolean(bytPanelData(96) And intMask, drData("ZoneOperateDay"), clsDB.ColumnEEPROM.ZoneOperateDay + intZone - 1).ToString & ", "
+                        strSQL &= "ZoneOutputReset = " & CheckData.CheckBoolean(bytPanelData(98) And intMask, drData("ZoneOutputReset"), clsDB.ColumnEEPROM.ZoneOutputReset + intZone - 1).ToString & ", "
+                        strSQL &= "ZoneOutputStrobe = " & CheckData.CheckBoolean(bytPanelData(100) And intMask, drData("ZoneOutputStrobe"), clsDB.ColumnEEPROM.ZoneOutputStrobe + intZone - 1).ToString & ", "
+                        strSQL &= "ZoneOutputSonalert = " & CheckData.CheckBoolean(bytPanelData(102) And intMask, drData("ZoneOutputSonalert"), clsDB.ColumnEEPROM.ZoneOutputSonalert + intZone - 1).ToString & ", "
+                        strSQL &= "ZoneOutputSiren = " & CheckData.CheckBoolean(bytPanelData(104) And intMask, drData("ZoneOutputSiren"), clsDB.ColumnEEPROM.ZoneOutputSiren + intZone - 1).ToString & ", "
+                        strSQL &= "ZoneOutputAuxilary1 = " & CheckData.CheckBoolean(bytPanelData(106) And intMask, drData("ZoneOutputAuxilary1"), clsDB.ColumnEEPROM.ZoneOutputAuxilary1 + intZone - 1).ToString & ", "
+                        strSQL &= "ZoneOutputAuxilary2 = " & CheckData.CheckBoolean(bytPanelData(108) And intMask, drData("ZoneOutputAuxilary2"), clsDB.ColumnEEPROM.ZoneOutputAuxilary2 + intZone - 1).ToString & ", "
 
-                        strSQL &= "ZoneReportAlarm = " & CheckData.CheckBoolean(bytPanelData(194) And y, drData("ZoneReportAlarm"), clsDB.ColumnEEPROM.ZoneReportAlarm + Address - 1).ToString & ", "
-                        strSQL &= "ZoneReportRestore = " & CheckData.CheckBoolean(bytPanelData(198) And y, drData("ZoneReportRestore"), clsDB.ColumnEEPROM.ZoneReportRestore + Address - 1).ToString & ", "
-                        strSQL &= "ZoneReportMultiple = " & CheckData.CheckBoolean(bytPanelData(202) And y, drData("ZoneReportMultiple"), clsDB.ColumnEEPROM.ZoneReportMultiple + Address - 1).ToString & ", "
-                        strSQL &= "ZoneReportToClient2 = " & CheckData.CheckBoolean(bytPanelData(204) And y, drData("ZoneReportToClient2"), clsDB.ColumnEEPROM.ZoneReportToClient2 + Address - 1).ToString & ", "
-                        strSQL &= "ZoneReportSupervisory = " & CheckData.CheckBoolean(bytPanelData(211) And y, drData("ZoneReportSupervisory"), clsDB.ColumnEEPROM.ZoneReportSupervisory + Address - 1).ToString & ", "
+                        strSQL &= "ZoneReportAlarm = " & CheckData.CheckBoolean(bytPanelData(194) And intMask, drData("ZoneReportAlarm"), clsDB.ColumnEEPROM.ZoneReportAlarm + intZone - 1).ToString & ", "
+                        strSQL &= "ZoneReportRestore = " & CheckData.CheckBoolean(bytPanelData(198) And intMask, drData("ZoneReportRestore"), clsDB.ColumnEEPROM.ZoneReportRestore + intZone - 1).ToString & ", "
+                        strSQL &= "ZoneReportMultiple = " & CheckData.CheckBoolean(bytPanelData(202) And intMask, drData("ZoneReportMultiple"), clsDB.ColumnEEPROM.ZoneReportMultiple + intZone - 1).ToString & ", "
+                        strSQL &= "ZoneReportToClient2 = " & CheckData.CheckBoolean(bytPanelData(204) And intMask, drData("ZoneReportToClient2"), clsDB.ColumnEEPROM.ZoneReportToClient2 + intZone - 1).ToString & ", "
+                        strSQL &= "ZoneReportSupervisory = " & CheckData.CheckBoolean(bytPanelData(211) And intMask, drData("ZoneReportSupervisory"), clsDB.ColumnEEPROM.ZoneReportSupervisory + intZone - 1).ToString & ", "
 
-                        strSQL &= "ZoneXpandFollower = " & CheckData.CheckBoolean(bytPanelData(214) And y, drData("ZoneXpandFollower"), clsDB.ColumnEEPROM.ZoneXpandFollower + Address - 1).ToString & ", "
-                        strSQL &= "ZoneXpandLatch = " & CheckData.CheckBoolean(bytPanelData(216) And y, drData("ZoneXpandLatch"), clsDB.ColumnEEPROM.ZoneXpandLatch + Address - 1).ToString & ", "
-                        strSQL &= "ZoneInputEnable = " & CheckData.CheckBoolean(bytPanelData(246) And y, drData("ZoneInputEnable"), clsDB.ColumnEEPROM.ZoneInputEnable + Address - 1).ToString & ", "
+                        strSQL &= "ZoneXpandFollower = " & CheckData.CheckBoolean(bytPanelData(214) And intMask, drData("ZoneXpandFollower"), clsDB.ColumnEEPROM.ZoneXpandFollower + intZone - 1).ToString & ", "
+                        strSQL &= "ZoneXpandLatch = " & CheckData.CheckBoolean(bytPanelData(216) And intMask, drData("ZoneXpandLatch"), clsDB.ColumnEEPROM.ZoneXpandLatch + intZone - 1).ToString & ", "
+                        strSQL &= "ZoneInputEnable = " & CheckData.CheckBoolean(bytPanelData(246) And intMask, drData("ZoneInputEnable"), clsDB.ColumnEEPROM.ZoneInputEnable + intZone - 1).ToString & ", "
 
-                        bytTemp = If((bytPanelData(449) And y) <> 0, ZoneTypes.RadioReedSwitch, ZoneTypes.RadioPIR)
+                        bytTemp = If((bytPanelData(449) And intMask) <> 0, ZoneTypes.RadioReedSwitch, ZoneTypes.RadioPIR)
 
                     End If
 
                     ' Two bytes per zone ID from 249, read as four hex characters. Zone 16 starts
                     ' at 279 and ends at 280, just before the user codes at 281.
-                    strAddress = DataConversion.getHexString(bytPanelData, 249 + (Address - 1) * 2, 4)
+                    strCode = DataConversion.getHexString(bytPanelData, 249 + (intZone - 1) * 2, 4)
                     ' An all-F ID is taken as no transmitter, so the zone type becomes 0 whatever
                     ' the radio type bit said. Both letter cases are compared, so the check holds
                     ' whichever case the hex text uses. This must stay after the type is chosen in
                     ' the branches above.
-                    If (strAddress = "FFFF" OrElse strAddress = "ffff") Then bytTemp = 0
+                    If (strCode = "FFFF" OrElse strCode = "ffff") Then bytTemp = 0
                     ' ZoneType and ZoneIdCode are shared by both branches, so they are written
                     ' once here for every zone.
-                    strSQL &= "ZoneType = " & CheckData.CheckByte(bytTemp, drData("ZoneType"), clsDB.ColumnEEPROM.ZoneType + Address - 1).ToString & ", "
+                    strSQL &= "ZoneType = " & CheckData.CheckByte(bytTemp, drData("ZoneType"), clsDB.ColumnEEPROM.ZoneType + intZone - 1).ToString & ", "
 
-                    strSQL &= "ZoneIdCode = '" & CheckData.CheckString(strAddress, drData("ZoneIdCode"), clsDB.ColumnEEPROM.ZoneIdCode + Address - 1) & "'"
+                    strSQL &= "ZoneIdCode = '" & CheckData.CheckString(strCode, drData("ZoneIdCode"), clsDB.ColumnEEPROM.ZoneIdCode + intZone - 1) & "'"
 
-                    strSQL &= " WHERE CustomerID = " & StrCustIDAsStr & " AND ZoneNumber = " & Address.ToString
+                    strSQL &= " WHERE CustomerID = " & strCustomerID & " AND ZoneNumber = " & intZone.ToString
 
-                    arlHexData.Add(strSQL)
+                    lstSQL.Add(strSQL)
 
                 Next
 
@@ -458,7 +458,7 @@ Partial Friend Class clsD16xCBus
             '------------------- tblD8_D16Dialler ---------------------------------
             strTable = "tblD8_D16Dialler"
 
-            strSQL = "SELECT * from " & strTable & " WHERE CustomerID = " & StrCustIDAsStr
+            strSQL = "SELECT * from " & strTable & " WHERE CustomerID = " & strCustomerID
             If clsDatabase.FillDataTable(dtData, strSQL) Then
                 drData = dtData.Rows(0)
 
@@ -549,8 +549,8 @@ Partial Friend Class clsD16xCBus
                 ' the clock at 568.
                 strSQL &= "DiallerTimeBeforeNextTestCall = " & CheckData.CheckByte(bytPanelData(567), drData("DiallerTimeBeforeNextTestCall"), clsDB.ColumnEEPROM.DiallerTimeBeforeNextTestCall).ToString
 
-                strSQL &= " WHERE CustomerID = " & StrCustIDAsStr
-                arlHexData.Add(strSQL)
+                strSQL &= " WHERE CustomerID = " & strCustomerID
+                lstSQL.Add(strSQL)
 
             Else
                 flgWarning = True
@@ -559,7 +559,7 @@ Partial Friend Class clsD16xCBus
             '------------------- tblD8_D16AccessControl -------------------------------
             strTable = "tblD8_D16AccessControl"
 
-            strSQL = "SELECT * from " & strTable & " WHERE CustomerID = " & StrCustIDAsStr
+            strSQL = "SELECT * from " & strTable & " WHERE CustomerID = " & strCustomerID
             If clsDatabase.FillDataTable(dtData, strSQL) Then
                 drData = dtData.Rows(0)
 
@@ -616,8 +616,8 @@ Partial Friend Class clsD16xCBus
                 strSQL &= "AccessDoorZone8 = " & CheckData.CheckBoolean(bytPanelData(244) And &H80, drData("AccessDoorZone8"), clsDB.ColumnEEPROM.AccessDoorZone8).ToString & ", "
                 strSQL &= "AccessDoorLeftOpenTime = " & CheckData.CheckByte(bytPanelData(245), drData("AccessDoorLeftOpenTime"), clsDB.ColumnEEPROM.AccessDoorLeftOpenTime).ToString
 
-                strSQL &= " WHERE CustomerID = " & StrCustIDAsStr
-                arlHexData.Add(strSQL)
+                strSQL &= " WHERE CustomerID = " & strCustomerID
+                lstSQL.Add(strSQL)
 
             Else
                 flgWarning = True
@@ -627,27 +627,27 @@ Partial Friend Class clsD16xCBus
             'Only available to D16
             strTable = "tblD16CBus"
 
-            strSQL = "SELECT * from " & strTable & " WHERE CustomerID = " & StrCustIDAsStr
+            strSQL = "SELECT * from " & strTable & " WHERE CustomerID = " & strCustomerID
             If clsDatabase.FillDataTable(dtData, strSQL) Then
                 drData = dtData.Rows(0)
 
                 strSQL = "UPDATE " & strTable & " SET "
 
-                For x = 1 To 16
+                For intIndex = 1 To 16
                     ' Sixteen lighting-bus entries sit six bytes apart from 467, each read as 11
                     ' BCD digits. Entry 16 starts at 557 and the next field starts at 563, so the
                     ' block spans 467 to 562.
-                    strAddress = DataConversion.getBCDString(bytPanelData, 467 + (x - 1) * 6, 11)
+                    strCode = DataConversion.getBCDString(bytPanelData, 467 + (intIndex - 1) * 6, 11)
                     ' An entry whose first two digits are 00 is stored as empty text: a value
                     ' starting 00 becomes "", one starting 12 is kept. The length check keeps
                     ' Substring from throwing on a string shorter than two characters. Non-digit
                     ' characters in that spot make CInt throw, and the Catch then ends the whole
                     ' run.
-                    If strAddress.Length > 1 AndAlso CInt(strAddress.Substring(0, 2)) = 0 Then strAddress = ""
+                    If strCode.Length > 1 AndAlso CInt(strCode.Substring(0, 2)) = 0 Then strCode = ""
                     ' Column names are built from the loop counter, CBusOutputControl1 to
                     ' CBusOutputControl16, and the column slot advances with them from
                     ' CBusOutputControl1.
-                    strSQL &= "CBusOutputControl" & x.ToString & " = '" & CheckData.CheckString(strAddress, drData("CBusOutputControl" & x.ToString), clsDB.ColumnEEPROM.CBusOutputControl1 + x - 1) & "', "
+                    strSQL &= "CBusOutputControl" & intIndex.ToString & " = '" & CheckData.CheckString(strCode, drData("CBusOutputControl" & intIndex.ToString), clsDB.ColumnEEPROM.CBusOutputControl1 + intIndex - 1) & "', "
                 Next
 
                 strSQL &= "CBusARMApplicationAddress = " & CheckData.CheckByte(bytPanelData(563), drData("CBusARMApplicationAddress"), clsDB.ColumnEEPROM.CBusARMApplicationAddress).ToString & ", "
@@ -658,8 +658,8 @@ Partial Friend Class clsD16xCBus
                 ' last column, it takes no trailing comma.
                 strSQL &= "CBusEnable = " & CheckData.CheckBoolean(bytPanelData(26) And &H1, drData("CBusEnable"), clsDB.ColumnEEPROM.CBusEnable).ToString
 
-                strSQL &= " WHERE CustomerID = " & StrCustIDAsStr
-                arlHexData.Add(strSQL)
+                strSQL &= " WHERE CustomerID = " & strCustomerID
+                lstSQL.Add(strSQL)
 
             Else
                 flgWarning = True
@@ -668,7 +668,7 @@ Partial Friend Class clsD16xCBus
             '------------------- tblD8_D16RealTimeClock --------------------------------
             strTable = "tblD8_D16RealTimeClock"
 
-            strSQL = "SELECT * from " & strTable & " WHERE CustomerID = " & StrCustIDAsStr
+            strSQL = "SELECT * from " & strTable & " WHERE CustomerID = " & strCustomerID
             If clsDatabase.FillDataTable(dtData, strSQL) Then
                 drData = dtData.Rows(0)
 
@@ -683,8 +683,8 @@ Partial Friend Class clsD16xCBus
                 ' byte.
                 strSQL &= "RTCYear = " & CheckData.CheckInteger(bytPanelData(572) + 2000, drData("RTCYear"), clsDB.ColumnEEPROM.RTCYear).ToString
 
-                strSQL &= " WHERE CustomerID = " & StrCustIDAsStr
-                arlHexData.Add(strSQL)
+                strSQL &= " WHERE CustomerID = " & strCustomerID
+                lstSQL.Add(strSQL)
 
             Else
                 flgWarning = True
@@ -692,7 +692,7 @@ Partial Friend Class clsD16xCBus
 
             ' All statements go to the database in one call after decoding. Tables whose SELECT
             ' failed are left out, yet the others are still written, and then the warning shows.
-            If Not clsDatabase.ExecuteSQLUpdateStatement(arlHexData) Then flgWarning = True
+            If Not clsDatabase.ExecuteSQLUpdateStatement(lstSQL) Then flgWarning = True
 
             ' The message does not say which table or statement was the cause.
             If flgWarning Then MsgBox("Update database failed.", MsgBoxStyle.Critical, "Update")
