@@ -101,10 +101,10 @@ Public Class clsDatabaseImport
         End If
 
         ' we should have the records now
-        NewRow = OldTable.Rows(0)
-        OldRow = NewTable.Rows(0)
+        OldRow = OldTable.Rows(0)
+        NewRow = NewTable.Rows(0)
 
-        ' Despite the names, NewRow holds the old database's row and supplies the values. Columns
+        ' OldRow holds the old database's row and supplies the values. Columns
         ' found only in the old table are skipped. Columns found only in the new table keep their
         ' defaults.
         ColumnStrings.Append("UPDATE " & DataTableName & " SET ")
@@ -119,10 +119,10 @@ Public Class clsDatabaseImport
                     ' Quotes inside strings are doubled: O'Brien becomes 'O''Brien'.
                     If NewTable.Columns(columnName).DataType Is Type.GetType("System.String") Then
                         ' put quotes around the strings
-                        ColumnStrings.Append(columnName & " = " & "'" & NewRow(columnName).ToString.Replace("'", "''") & "'")
+                        ColumnStrings.Append(columnName & " = " & "'" & OldRow(columnName).ToString.Replace("'", "''") & "'")
                     Else
                         ' other types don't have quotes on them
-                        ColumnStrings.Append(columnName & " = " & SQLValue(NewRow(columnName), NewTable.Columns(columnName).DataType))
+                        ColumnStrings.Append(columnName & " = " & SQLValue(OldRow(columnName), NewTable.Columns(columnName).DataType))
                     End If
                     ColumnStrings.Append(", ")
                 End If
