@@ -1043,7 +1043,7 @@ Friend Class clsD24
         Dim drProductData As DataRow
         Dim strFieldName As String
         Dim i As Integer
-        Dim intDataPointPair As Integer
+        Dim intDataPointer As Integer
         Dim intBitValue As Integer
         Dim bytByteValue1 As Byte
         Dim intIntegerValue As Integer
@@ -1161,7 +1161,7 @@ Friend Class clsD24
                 ' installer, user 99, at 98 to 100. The code is a 20-bit number, high byte first,
                 ' and the top nibble of the first byte holds UserCodeType. Example: code 123456
                 ' (&H1E240) with type 2 gives &H21, &HE2, &H40.
-                intDataPointPair = 8
+                intDataPointer = 8
                 i = 1
                 ' After user 30 the counter jumps to 99, so the loop runs 31 times and ends once
                 ' it passes 99.
@@ -1178,17 +1178,17 @@ Friend Class clsD24
                     ' are cut off by the masks below.
                     intIntegerValue = Integer.Parse("0" & drProductData("UserCode").ToString)
 
-                    bytProductData(intDataPointPair + 2) = intIntegerValue And &HFF 'Low Byte
-                    bytProductData(intDataPointPair + 1) = (intIntegerValue And &HFF00) / 256 ' High byte
-                    bytProductData(intDataPointPair) = (intIntegerValue And &HF0000) / &H10000 ' High byte
+                    bytProductData(intDataPointer + 2) = intIntegerValue And &HFF 'Low Byte
+                    bytProductData(intDataPointer + 1) = (intIntegerValue And &HFF00) / 256 ' High byte
+                    bytProductData(intDataPointer) = (intIntegerValue And &HF0000) / &H10000 ' High byte
 
                     ' The installer has no type nibble; DecodeDataV1 always sets its type to 5.
                     ' UserCodeType must be 0 to 15, or the += overflows the Byte.
                     If i <= NumberOfUserCodes Then
                         bytByteValue1 = drProductData("UserCodeType")
-                        bytProductData(intDataPointPair) += bytByteValue1 * &H10S
+                        bytProductData(intDataPointer) += bytByteValue1 * &H10S
                     End If
-                    intDataPointPair += 3
+                    intDataPointer += 3
                     i += 1
                 Loop
             Else
@@ -1305,17 +1305,17 @@ Friend Class clsD24
                 ' The 24 abort-zone flags are packed low bit first over 303 to 305. Zone 1 is bit
                 ' 0 of 303, zone 9 is bit 0 of 304, and zone 24 is bit 7 of 305. After every
                 ' eighth zone the bit resets to 1 and the byte advances.
-                intDataPointPair = 303
+                intDataPointer = 303
                 intBitValue = 1
                 For i = 1 To 24
                     strFieldName = "DiallerAlarmAbortZone" & i
                     If CBool(drProductData(strFieldName)) Then
-                        bytProductData(intDataPointPair) = bytProductData(intDataPointPair) Or CByte(intBitValue)
+                        bytProductData(intDataPointer) = bytProductData(intDataPointer) Or CByte(intBitValue)
                     End If
                     intBitValue *= 2
                     If intBitValue > 128 Then
                         intBitValue = 1
-                        intDataPointPair += 1
+                        intDataPointer += 1
                     End If
                 Next
                 bytProductData(306) = CByte(drProductData("DiallerTestCallTime"))
@@ -1367,10 +1367,10 @@ Friend Class clsD24
                 ' Zone i goes to 308 + i, so zone 1 is at 309, because 308 itself is the ring
                 ' count; zone 24 is at 332. System events follow from 333, and 346 and 351 are
                 ' skipped on both send and receive.
-                intDataPointPair = 308
+                intDataPointer = 308
                 For i = 1 To 24
                     strFieldName = "Zone" & i & "Number"
-                    bytProductData(intDataPointPair + i) = PlaceContactId(CInt(drProductData(strFieldName)))
+                    bytProductData(intDataPointer + i) = PlaceContactId(CInt(drProductData(strFieldName)))
                 Next
 
                 bytProductData(333) = PlaceContactId(drProductData("SystemKeyswitchNumber"))
@@ -1404,29 +1404,29 @@ Friend Class clsD24
                 ' Eight keys of 8 bytes each from 398 plus the offset, all high byte first. The
                 ' code takes the first two bytes, the counter the next two and the encryption
                 ' value the last four. Key 8 ends at 461, just before the supervision time at 462.
-                intDataPointPair = 398 + intVersionOffset
+                intDataPointer = 398 + intVersionOffset
                 ' intBitValue is not set before this loop. It arrives as 1 only because the
                 ' abort-zone loop above wraps after exactly 24 bits, three full bytes of eight.
                 ' Device i then lands on bit i-1 of the supervision byte, so device 3 sets &H04.
                 ' If that loop stops ending on a byte boundary, every supervision bit shifts.
                 For i = 1 To 8
                     strFieldName = "RadioKeyCode" & i
-                    bytProductData(intDataPointPair + 1) = CInt(drProductData(strFieldName)) And &HFF
-                    bytProductData(intDataPointPair) = (CInt(drProductData(strFieldName)) And &HFF00) / 256
+                    bytProductData(intDataPointer + 1) = CInt(drProductData(strFieldName)) And &HFF
+                    bytProductData(intDataPointer) = (CInt(drProductData(strFieldName)) And &HFF00) / 256
 
                     strFieldName = "RadioKeyCounter" & i
-                    bytProductData(intDataPointPair + 3) = CInt(drProductData(strFieldName)) And &HFF
-                    bytProductData(intDataPointPair + 2) = (CInt(drProductData(strFieldName)) And &HFF00) / 256
+                    bytProductData(intDataPointer + 3) = CInt(drProductData(strFieldName)) And &HFF
+                    bytProductData(intDataPointer + 2) = (CInt(drProductData(strFieldName)) And &HFF00) / 256
 
                     strFieldName = "RadioKeyEncryption" & i
                     ' Long keeps a 32-bit value positive; the masks take its four bytes from the
                     ' top down.
                     intLongValue = CLng(drProductData(strFieldName))
-                    bytProductData(intDataPointPair + 7) = (intLongValue And &HFFL)
-                    bytProductData(intDataPointPair + 6) = (intLongValue And &HFF00L) / 256
-                    bytProductData(intDataPointPair + 5) = (intLongValue And &HFF0000L) / &H10000
-                    bytProductData(intDataPointPair + 4) = (intLongValue And &HFF000000L) / &H1000000
-                    intDataPointPair += 8
+                    bytProductData(intDataPointer + 7) = (intLongValue And &HFFL)
+                    bytProductData(intDataPointer + 6) = (intLongValue And &HFF00L) / 256
+                    bytProductData(intDataPointer + 5) = (intLongValue And &HFF0000L) / &H10000
+                    bytProductData(intDataPointer + 4) = (intLongValue And &HFF000000L) / &H1000000
+                    intDataPointer += 8
 
                     strFieldName = "RadioDeviceCode" & i
                     ' Device codes are 16-bit, high byte first, at 374 to 389 plus the offset;
@@ -1487,11 +1487,11 @@ Friend Class clsD24
     Friend Sub DecodeDataV1(ByVal CustomerProductDetails As clsCustomer, ByVal bytPanelData() As Byte)
         Dim strSQL As String
         Dim SQLList As New List(Of String)
-        Dim strDatabase As String
+        Dim strTable As String
         Dim strCustomerNumber As String
         Dim dtDatabaseTable As New DataTable
         Dim drDatabaseRow As DataRow
-        Dim i, intDataPointPair, intUserNumber As Integer
+        Dim i, intDataPointer, intUserNumber As Integer
         Dim bytPanelDataValue As Byte
         Dim blnWriteError As Boolean
         Dim strPanelDataValue As String
@@ -1509,11 +1509,11 @@ Friend Class clsD24
         strCustomerNumber = CustomerProductDetails.CustomerID.ToString
         Try
 
-            strDatabase = "tblD24"
-            strSQL = "SELECT * from " & strDatabase & " WHERE CustomerID = " & strCustomerNumber
+            strTable = "tblD24"
+            strSQL = "SELECT * from " & strTable & " WHERE CustomerID = " & strCustomerNumber
             If clsDatabase.FillDataTable(dtDatabaseTable, strSQL) Then
                 drDatabaseRow = dtDatabaseTable.Rows(0)
-                strSQL = "UPDATE " & strDatabase & " SET "
+                strSQL = "UPDATE " & strTable & " SET "
                 strSQL &= "MainEntryDelay = " & CheckData.CheckByte(bytPanelData(0), drDatabaseRow("MainEntryDelay"), ProductOption.MainEntryDelay).ToString
                 strSQL &= ", MainExitDelay = " & CheckData.CheckByte(bytPanelData(1), drDatabaseRow("MainExitDelay"), ProductOption.MainExitDelay).ToString
                 strSQL &= ", Area1EntryDelay = " & CheckData.CheckByte(bytPanelData(2), drDatabaseRow("Area1EntryDelay"), ProductOption.Area1EntryDelay).ToString
@@ -1588,10 +1588,10 @@ Friend Class clsD24
             End If
 
 
-            strDatabase = "tblD24Users"
-            strSQL = "SELECT * from " & strDatabase & " WHERE CustomerID = " & strCustomerNumber
+            strTable = "tblD24Users"
+            strSQL = "SELECT * from " & strTable & " WHERE CustomerID = " & strCustomerNumber
             If clsDatabase.FillDataTable(dtDatabaseTable, strSQL) Then
-                intDataPointPair = 8
+                intDataPointer = 8
                 intUserNumber = 1
                 Do Until intUserNumber > InstallerCode
                     If intUserNumber > NumberOfUserCodes Then
@@ -1606,9 +1606,9 @@ Friend Class clsD24
 
                     ' The low nibble of the first byte is bits 16 to 19 of the code; the high
                     ' nibble is the type.
-                    intIntegerValue = ((bytPanelData(intDataPointPair) And &HFS) * 65536) + (bytPanelData(intDataPointPair + 1) * 256) + bytPanelData(intDataPointPair + 2)
+                    intIntegerValue = ((bytPanelData(intDataPointer) And &HFS) * 65536) + (bytPanelData(intDataPointer + 1) * 256) + bytPanelData(intDataPointer + 2)
                     strPanelDataValue = intIntegerValue.ToString
-                    bytPanelDataValue = (bytPanelData(intDataPointPair) And &HF0S) / &H10S
+                    bytPanelDataValue = (bytPanelData(intDataPointer) And &HF0S) / &H10S
                     ' A zero installer code is shown as "000000" with type 5, as
                     ' AddProductDetailsSQLStatements creates it. A zero user code becomes empty
                     ' with type 1.
@@ -1621,10 +1621,10 @@ Friend Class clsD24
                             bytPanelDataValue = 1
                         End If
                     End If
-                    strSQL = "UPDATE " & strDatabase & " SET "
+                    strSQL = "UPDATE " & strTable & " SET "
                     strSQL &= " UserCode = '" & CheckData.CheckString(strPanelDataValue, drDatabaseRow("UserCode"), ProductOption.UserCode1 + i - 1).Replace("'", "''") & "', "
                     strSQL &= "UserCodeType = " & CheckData.CheckByte(bytPanelDataValue, drDatabaseRow("UserCodeType"), ProductOption.UserCodeType1 + i - 1).ToString
-                    intDataPointPair += 3
+                    intDataPointer += 3
                     strSQL &= " WHERE CustomerID = " & strCustomerNumber & " AND UserNumber = " & intUserNumber.ToString
 
                     SQLList.Add(strSQL)
@@ -1634,23 +1634,23 @@ Friend Class clsD24
                 blnWriteError = True
             End If
 
-            strDatabase = "tblD24Zones"
-            strSQL = "SELECT * from " & strDatabase & " WHERE CustomerID = " & strCustomerNumber
+            strTable = "tblD24Zones"
+            strSQL = "SELECT * from " & strTable & " WHERE CustomerID = " & strCustomerNumber
             If clsDatabase.FillDataTable(dtDatabaseTable, strSQL) Then
                 ' The base is 101 so that zone i reads 101 + i, which is 102 to 125, the same
                 ' bytes EncodeData writes.
-                intDataPointPair = 101
+                intDataPointer = 101
                 For i = 1 To 24
                     drDatabaseRow = dtDatabaseTable.Select("ZoneNumber = " & i.ToString)(0)
                     strColumnName = "Zone" & i
 
-                    strSQL = "UPDATE " & strDatabase & " SET "
+                    strSQL = "UPDATE " & strTable & " SET "
 
                     ' Bits 7 to 5 hold the level minus one, so this yields 1 to 8.
-                    bytPanelDataValue = ((bytPanelData(intDataPointPair + i) And &HE0S) / &H20S) + 1
+                    bytPanelDataValue = ((bytPanelData(intDataPointer + i) And &HE0S) / &H20S) + 1
                     strSQL &= " ZoneSensitivityLevel = " & CheckData.CheckByte(bytPanelDataValue, drDatabaseRow("ZoneSensitivityLevel"), ProductOption.Zone1SensitivityLevel + i - 1).ToString
 
-                    bytPanelDataValue = bytPanelData(intDataPointPair + i)
+                    bytPanelDataValue = bytPanelData(intDataPointer + i)
                     strSQL &= ", ZoneVibrationSensitivity = " & CheckData.CheckBoolean((bytPanelDataValue And &H10S) <> 0, drDatabaseRow("ZoneVibrationSensitivity"), ProductOption.Zone1VibrationSensitivity + i - 1).ToString
                     strSQL &= ", ZoneTwoTrigger = " & CheckData.CheckBoolean((bytPanelDataValue And &H8S) <> 0, drDatabaseRow("ZoneTwoTrigger"), ProductOption.Zone1TwoTrigger + i - 1).ToString
                     strSQL &= ", ZoneEntryDelayType = " & CheckData.CheckByte(bytPanelDataValue And &H7S, drDatabaseRow("ZoneEntryDelayType"), ProductOption.Zone1EntryDelayType + i - 1).ToString
@@ -1682,27 +1682,27 @@ Friend Class clsD24
                 blnWriteError = True
             End If
 
-            strDatabase = "tblD24Radio"
-            strSQL = "SELECT * from " & strDatabase & " WHERE CustomerID = " & strCustomerNumber
+            strTable = "tblD24Radio"
+            strSQL = "SELECT * from " & strTable & " WHERE CustomerID = " & strCustomerNumber
             If clsDatabase.FillDataTable(dtDatabaseTable, strSQL) Then
                 drDatabaseRow = dtDatabaseTable.Rows(0)
-                strSQL = "UPDATE " & strDatabase & " SET "
-                intDataPointPair = 398 + intVersionOffset
+                strSQL = "UPDATE " & strTable & " SET "
+                intDataPointer = 398 + intVersionOffset
                 ' intUserNumber is reused here as the supervision bit mask: 1 for device 1,
                 ' doubling up to 128 for device 8.
                 intUserNumber = 1
                 For i = 1 To 8
-                    intIntegerValue = bytPanelData(intDataPointPair) * 256 + bytPanelData(intDataPointPair + 1)
+                    intIntegerValue = bytPanelData(intDataPointer) * 256 + bytPanelData(intDataPointer + 1)
                     strColumnName = "RadioKeyCode" & i
                     If i > 1 Then strSQL &= ", "
                     strSQL &= strColumnName & " = " & CheckData.CheckInteger(intIntegerValue, drDatabaseRow(strColumnName), ProductOption.RadioKeyCode1 + i - 1).ToString
                     strColumnName = "RadioKeyCounter" & i
                     ' Counter and encryption values have no ProductOption members, so they are
                     ' written straight from the panel without going through CheckData.
-                    strSQL &= ", " & strColumnName & " = " & (bytPanelData(intDataPointPair + 2) * 256 + bytPanelData(intDataPointPair + 3))
+                    strSQL &= ", " & strColumnName & " = " & (bytPanelData(intDataPointer + 2) * 256 + bytPanelData(intDataPointer + 3))
                     strColumnName = "RadioKeyEncryption" & i
-                    strSQL &= ", " & strColumnName & " = " & (CLng(bytPanelData(intDataPointPair + 4)) * &H1000000 + bytPanelData(intDataPointPair + 5) * 65536 + bytPanelData(intDataPointPair + 6) * 256 + CLng(bytPanelData(intDataPointPair + 7)))
-                    intDataPointPair += 8
+                    strSQL &= ", " & strColumnName & " = " & (CLng(bytPanelData(intDataPointer + 4)) * &H1000000 + bytPanelData(intDataPointer + 5) * 65536 + bytPanelData(intDataPointer + 6) * 256 + CLng(bytPanelData(intDataPointer + 7)))
+                    intDataPointer += 8
 
                     ' Low byte at 375 + 2(i - 1) and high byte at 374 + 2(i - 1), plus the offset,
                     ' as EncodeData writes them.
@@ -1734,11 +1734,11 @@ Friend Class clsD24
                 blnWriteError = True
             End If
 
-            strDatabase = "tblD24Outputs"
-            strSQL = "SELECT * from " & strDatabase & " WHERE CustomerID = " & strCustomerNumber
+            strTable = "tblD24Outputs"
+            strSQL = "SELECT * from " & strTable & " WHERE CustomerID = " & strCustomerNumber
             If clsDatabase.FillDataTable(dtDatabaseTable, strSQL) Then
                 drDatabaseRow = dtDatabaseTable.Rows(0)
-                strSQL = "UPDATE " & strDatabase & " SET "
+                strSQL = "UPDATE " & strTable & " SET "
                 For i = 1 To 15
                     strColumnName = "Output" & i
                     intIntegerValue = CInt(bytPanelData(228 + ((i - 1) * 2))) + (bytPanelData(227 + ((i - 1) * 2)) * 256)
@@ -1751,11 +1751,11 @@ Friend Class clsD24
                 blnWriteError = True
             End If
 
-            strDatabase = "tblD24Dialler"
-            strSQL = "SELECT * from " & strDatabase & " WHERE CustomerID = " & strCustomerNumber
+            strTable = "tblD24Dialler"
+            strSQL = "SELECT * from " & strTable & " WHERE CustomerID = " & strCustomerNumber
             If clsDatabase.FillDataTable(dtDatabaseTable, strSQL) Then
                 drDatabaseRow = dtDatabaseTable.Rows(0)
-                strSQL = "UPDATE " & strDatabase & " SET "
+                strSQL = "UPDATE " & strTable & " SET "
                 ' Single quotes are doubled because these values go into the statement text as SQL
                 ' string literals.
                 strSQL &= "DiallerPhone1 = '" & CheckData.CheckBCDPhone(bytPanelData, drDatabaseRow("DiallerPhone1"), 260, 18, ProductOption.DiallerPhone1).Replace("'", "''") & "'"
@@ -1787,15 +1787,15 @@ Friend Class clsD24
                 strSQL &= ", DiallerAlarmAbortDelay = " & CheckData.CheckByte(bytPanelData(302), drDatabaseRow("DiallerAlarmAbortDelay"), ProductOption.DiallerAlarmAbortDelay).ToString
 
                 ' The same low-bit-first walk over 303 to 305 that EncodeData uses.
-                intDataPointPair = 303
+                intDataPointer = 303
                 intIntegerValue = 1
                 For i = 1 To 24
                     strColumnName = "DiallerAlarmAbortZone" & i
-                    strSQL &= ", " & strColumnName & " = " & CheckData.CheckBoolean((bytPanelData(intDataPointPair) And intIntegerValue) <> 0, drDatabaseRow(strColumnName), ProductOption.DiallerAlarmAbortZone1 + i - 1).ToString
+                    strSQL &= ", " & strColumnName & " = " & CheckData.CheckBoolean((bytPanelData(intDataPointer) And intIntegerValue) <> 0, drDatabaseRow(strColumnName), ProductOption.DiallerAlarmAbortZone1 + i - 1).ToString
                     intIntegerValue *= 2
                     If intIntegerValue > 128 Then
                         intIntegerValue = 1
-                        intDataPointPair += 1
+                        intDataPointer += 1
                     End If
 
                 Next
@@ -1821,11 +1821,11 @@ Friend Class clsD24
                 blnWriteError = True
             End If
 
-            strDatabase = "tblD24ContactIDMapping"
-            strSQL = "SELECT * from " & strDatabase & " WHERE CustomerID = " & strCustomerNumber
+            strTable = "tblD24ContactIDMapping"
+            strSQL = "SELECT * from " & strTable & " WHERE CustomerID = " & strCustomerNumber
             If clsDatabase.FillDataTable(dtDatabaseTable, strSQL) Then
                 drDatabaseRow = dtDatabaseTable.Rows(0)
-                strSQL = "UPDATE " & strDatabase & " SET "
+                strSQL = "UPDATE " & strTable & " SET "
                 For i = 1 To 24
                     strColumnName = "Zone" & i & "Number"
                     intIntegerValue = RetrieveContactId(bytPanelData(309 + i - 1))
