@@ -114,7 +114,7 @@ Public Class pageD8_D16Users
 
         Dim intD16Version As Integer
 
-        intD16Version = CInt(Globals.cCustomer.Version)
+        intD16Version = Globals.cCustomer.Version
 
         'Assign page control properties including top and left
         If intD16Version >= 50 OrElse Globals.cCustomer.ProductModel = LorroTix.ProductModels.D16xCBus Then
@@ -456,7 +456,7 @@ Public Class pageD8_D16Users
 
         ' Older non-CBus firmware has no code-only-arm or reader columns. Their headers are
         ' hidden to match the checkboxes hidden in CreatePageControls.
-        If CInt(Globals.cCustomer.Version) < 50 AndAlso Globals.cCustomer.ProductModel <> LorroTix.ProductModels.D16xCBus Then
+        If Globals.cCustomer.Version < 50 AndAlso Globals.cCustomer.ProductModel <> LorroTix.ProductModels.D16xCBus Then
             lblUserArmOnly.Text = LocRM.GetString("P11E-P25E:ArmOnly")
             lblUserArea1.Text = LocRM.GetString("P47E-P48E:Area1")
             lblUserArea2.Text = LocRM.GetString("P49E-P50E:Area2")
@@ -471,7 +471,7 @@ Public Class pageD8_D16Users
             lblLineReader3.Visible = False
         End If
         'Automatic Arming Enable (D16 2.2 UK)
-        If CInt(Globals.cCustomer.Version) < 60 OrElse Globals.cCustomer.ProductModel = LorroTix.ProductModels.D16xCBus Then
+        If Globals.cCustomer.Version < 60 OrElse Globals.cCustomer.ProductModel = LorroTix.ProductModels.D16xCBus Then
             ' Mirrors blnAutomaticArmingEnable in CreatePageControls.
             lblUserAutoTimeEnable.Visible = False
             lblLineUserAutoTimeEnable.Visible = False
@@ -748,7 +748,7 @@ Public Class pageD8_D16Users
                 strSQL += "UserAutoTimeEnable = " + chkUserAutoTimeEnable(counter1).Checked.ToString() + ", "
                 strSQL += "UserCodeOnlyArm = " + chkUserCodeOnlyArm(counter1).Checked.ToString() + ", "
                 strSQL += "UserCode = '" + EscapeSqlText(strUserCode) + "', "
-                strSQL += "UserName = '" + EscapeSqlText(txtUserName(counter1).Text.ToString()) + "', "
+                strSQL += "UserName = '" + EscapeSqlText(txtUserName(counter1).Text) + "', "
                 strSQL += "UserArea1 = " + chkUserArea1(counter1).Checked.ToString() + ", "
                 strSQL += "UserArea2 = " + chkUserArea2(counter1).Checked.ToString()
             Else
