@@ -373,8 +373,7 @@ Partial Public Class pageD8_D16MainOptions
         ' A failed update only shows a message. SaveFormData still clears blnDataChanged
         ' afterwards, so the same edits are not written again unless a control is validated once
         ' more.
-        Dim blnUpdateOK = clsDatabase.ExecuteSQLUpdateStatement(strSQL)
-        If Not blnUpdateOK Then
+        If Not clsDatabase.ExecuteSQLUpdateStatement(strSQL) Then
             MsgBox("Update Failed.", MsgBoxStyle.Critical, "Update")
         End If
     End Sub
