@@ -13,7 +13,7 @@ Public Class pageD8_D16Options2
         blnFormLoaded = True
 
         ' Below version 46, only D16xCBus shows mains-fail and the P69E7E/P69E8E boxes.
-        Select Case GLOBALS.cCustomer.Version
+        Select Case Globals.cCustomer.Version
             Case Is < 46
                 If Globals.cCustomer.ProductModel <> LorroTix.ProductModels.D16xCBus Then
                     chkAlarmDisableMainsFail.Visible = False
@@ -27,7 +27,7 @@ Public Class pageD8_D16Options2
         ' This condition (version below 50 and not D16xCBus) also selects the columns loaded in
         ' RefreshFormData, the ChangedData indices in CheckChanges and the columns written in
         ' UpdateDatabase. All four places must stay in step.
-        If GLOBALS.cCustomer.Version < 50 AndAlso Globals.cCustomer.ProductModel <> LorroTix.ProductModels.D16xCBus Then
+        If Globals.cCustomer.Version < 50 AndAlso Globals.cCustomer.ProductModel <> LorroTix.ProductModels.D16xCBus Then
             grpP120E.Visible = False
             chkAlarmSupervisionP66E5E.Visible = True
             chkAlarmSupervisionAux2.Visible = True
@@ -36,7 +36,7 @@ Public Class pageD8_D16Options2
             chkAlarmRadioAuxTogglesAux1.Visible = True
             ' From version 46 to 49, these two boxes are relabelled as Aux2 radio toggle and
             ' pulse. They read and write Aux2RadioAuxButtonToggle and Aux2RadioAuxButtonPulse.
-            If GLOBALS.cCustomer.Version >= 46 Then
+            If Globals.cCustomer.Version >= 46 Then
                 chkP69E7E.Text = My.Resources.pageD8_D16MainOptionsText.P69E7ERadioAuxTogglesAux2
                 chkP69E8E.Text = My.Resources.pageD8_D16MainOptionsText.P69E8ERadioAuxPulsesAux2
                 chkP69E7E.Visible = True
@@ -46,7 +46,7 @@ Public Class pageD8_D16Options2
                 grpOutputExpander.Visible = False
             End If
         Else
-            If GLOBALS.cCustomer.Version < 52 AndAlso Globals.cCustomer.ProductModel <> LorroTix.ProductModels.D16xCBus Then
+            If Globals.cCustomer.Version < 52 AndAlso Globals.cCustomer.ProductModel <> LorroTix.ProductModels.D16xCBus Then
                 chkAlarmSupervisionP66E5E.Enabled = False
                 chkAlarmSupervisionP66E5E.Text = "P66E5E:"
             Else
@@ -56,8 +56,8 @@ Public Class pageD8_D16Options2
 
             ' Radio bit check, P120E7E and P120E8E stay disabled and show raw parameter labels.
             ' The version threshold is below 56 for other models but below 15 for D16xCBus.
-            If (Globals.cCustomer.ProductModel <> LorroTix.ProductModels.D16xCBus AndAlso GLOBALS.cCustomer.Version < 56) _
-            OrElse (Globals.cCustomer.ProductModel = LorroTix.ProductModels.D16xCBus AndAlso GLOBALS.cCustomer.Version < 15) Then
+            If (Globals.cCustomer.ProductModel <> LorroTix.ProductModels.D16xCBus AndAlso Globals.cCustomer.Version < 56) _
+            OrElse (Globals.cCustomer.ProductModel = LorroTix.ProductModels.D16xCBus AndAlso Globals.cCustomer.Version < 15) Then
                 chkAlarmRadioP68E3E.Enabled = False
                 chkAlarmRadioP68E3E.Text = "P68E3E:"
                 chkAlarmSlowEntryTimer1.Enabled = False
@@ -80,7 +80,7 @@ Public Class pageD8_D16Options2
 
             ' On D16xCBus these two are always disabled. They are still loaded and saved through
             ' the exit delay beep columns.
-            If (Globals.cCustomer.ProductModel <> LorroTix.ProductModels.D16xCBus AndAlso GLOBALS.cCustomer.Version < 57) _
+            If (Globals.cCustomer.ProductModel <> LorroTix.ProductModels.D16xCBus AndAlso Globals.cCustomer.Version < 57) _
             OrElse (Globals.cCustomer.ProductModel = LorroTix.ProductModels.D16xCBus) Then
                 chkP69E7E.Enabled = False
                 chkP69E7E.Text = "P69E7E:"
@@ -90,7 +90,7 @@ Public Class pageD8_D16Options2
         End If
 
         ' Visibility only. The EOL resistor value is still loaded and saved for every version.
-        If GLOBALS.cCustomer.Version >= 60 AndAlso Globals.cCustomer.ProductModel <> LorroTix.ProductModels.D16xCBus Then
+        If Globals.cCustomer.Version >= 60 AndAlso Globals.cCustomer.ProductModel <> LorroTix.ProductModels.D16xCBus Then
             lblOptionsEOLResistor.Visible = True
             cboOptionsEOLResistor.Visible = True
         Else
@@ -181,7 +181,7 @@ Public Class pageD8_D16Options2
 
         ' The same checkbox maps to different option indices by firmware. For example, the radio
         ' bit check box is 365 before version 50 but 92 afterwards.
-        If GLOBALS.cCustomer.Version < 50 AndAlso Globals.cCustomer.ProductModel <> LorroTix.ProductModels.D16xCBus Then
+        If Globals.cCustomer.Version < 50 AndAlso Globals.cCustomer.ProductModel <> LorroTix.ProductModels.D16xCBus Then
             If ChangedData(96) Then chkAlarmRadioAuxTogglesAux1.ForeColor = Color.Red
             If ChangedData(365) Then chkAlarmRadioP68E3E.ForeColor = Color.Red
             If ChangedData(366) Then chkAlarmRadioPanicPulsesAux1.ForeColor = Color.Red
@@ -205,7 +205,7 @@ Public Class pageD8_D16Options2
 
         ' From version 52 (or on D16xCBus) the P66E5E box means wired zone input supervision and
         ' uses index 135.
-        If GLOBALS.cCustomer.Version >= 52 OrElse GLOBALS.cCustomer.ProductModel = LorroTix.ProductModels.D16xCBus Then
+        If Globals.cCustomer.Version >= 52 OrElse Globals.cCustomer.ProductModel = LorroTix.ProductModels.D16xCBus Then
             If ChangedData(135) Then chkAlarmSupervisionP66E5E.ForeColor = Color.Red
         End If
 
@@ -271,7 +271,7 @@ Public Class pageD8_D16Options2
                     chkAlarmExcludeXpander.Checked = myRow.Item("AlarmExcludeXpander")
                     cboOptionsEOLResistor.SelectedValue = CInt(myRow.Item("OptionsEOLResistor"))
 
-                    If GLOBALS.cCustomer.Version < 50 AndAlso Globals.cCustomer.ProductModel <> LorroTix.ProductModels.D16xCBus Then
+                    If Globals.cCustomer.Version < 50 AndAlso Globals.cCustomer.ProductModel <> LorroTix.ProductModels.D16xCBus Then
                         chkAlarmRadioAuxTogglesAux1.Checked = myRow.Item("AlarmRadioAuxTogglesAux1")
                         chkAlarmSupervisionP66E5E.Checked = myRow.Item("Aux1Supervision")
                         chkAlarmSupervisionAux2.Checked = myRow.Item("Aux2Supervision")
@@ -294,7 +294,7 @@ Public Class pageD8_D16Options2
                     End If
                     ' Before version 50, on models other than D16xCBus, this box reads
                     ' Aux1Supervision instead.
-                    If GLOBALS.cCustomer.Version >= 50 OrElse GLOBALS.cCustomer.ProductModel = LorroTix.ProductModels.D16xCBus Then
+                    If Globals.cCustomer.Version >= 50 OrElse Globals.cCustomer.ProductModel = LorroTix.ProductModels.D16xCBus Then
                         chkAlarmSupervisionP66E5E.Checked = myRow.Item("AlarmSupervisionWiredZoneInputs")
                     End If
 
@@ -351,7 +351,7 @@ Public Class pageD8_D16Options2
 
         ' This must match the branch in RefreshFormData, or columns are read from one set and
         ' written to another.
-        If GLOBALS.cCustomer.Version < 50 AndAlso Globals.cCustomer.ProductModel <> LorroTix.ProductModels.D16xCBus Then
+        If Globals.cCustomer.Version < 50 AndAlso Globals.cCustomer.ProductModel <> LorroTix.ProductModels.D16xCBus Then
             strSQL = strSQL _
                 & "AlarmRadioAuxTogglesAux1 = " & chkAlarmRadioAuxTogglesAux1.Checked.ToString & ", " _
                 & "Aux1Supervision = " & chkAlarmSupervisionP66E5E.Checked.ToString & ", " _

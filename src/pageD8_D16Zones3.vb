@@ -588,7 +588,7 @@ Public Class pageD8_D16Zones3
             AddHandler chkZoneReportToClient2(i).Validated, AddressOf ControlValidated
 
             ' new v3.0.4.0
-            If CCustomer.Version >= 100 Then
+            If cCustomer.Version >= 100 Then
 
                 'alarm by sms
                 y = lblZoneReportAlarmSMS.Top
@@ -627,7 +627,7 @@ Public Class pageD8_D16Zones3
 
             ' These rows are built when the version is 50 or higher, or when there are 16 zones.
             ' The column number labels sit 20 pixels above the No Memory Warning row.
-            If CCustomer.Version >= 50 OrElse intNumberOfZones = 16 Then
+            If cCustomer.Version >= 50 OrElse intNumberOfZones = 16 Then
 
                 y = lblZoneNoMemoryWarning.Top - 20
                 lblLabel = New Label
@@ -692,7 +692,7 @@ Public Class pageD8_D16Zones3
 
                 ' Input Enable boxes are created only when the version is 50 or higher, or the
                 ' model is D16xCBus. Load, save and change marking test the same condition.
-                If CCustomer.Version >= 50 OrElse CCustomer.ProductModel = LorroTix.ProductModels.D16xCBus Then
+                If cCustomer.Version >= 50 OrElse cCustomer.ProductModel = LorroTix.ProductModels.D16xCBus Then
                     y = lblZoneInputEnable.Top
                     ' Zone Input Enable
                     chkCheckBox = New System.Windows.Forms.CheckBox
@@ -714,7 +714,7 @@ Public Class pageD8_D16Zones3
 
 
         ' The row headings are hidden exactly when the loop above created no boxes for those rows.
-        If CCustomer.Version < 50 AndAlso intNumberOfZones = 8 Then
+        If cCustomer.Version < 50 AndAlso intNumberOfZones = 8 Then
             lblZoneNoMemoryWarning.Visible = False
             lblZoneXpandFollower.Visible = False
             lblZoneXpandLatch.Visible = False
@@ -749,7 +749,7 @@ Public Class pageD8_D16Zones3
         ' "Highest" in the older list and "Vibration1Highest" in the newer one. Value 7 is "Lower"
         ' in the older list but "Normal1second" in the newer one. The newer list also shows 7 and
         ' 8 right after 0, so display order does not follow stored value.
-        If CCustomer.Version < 50 AndAlso CCustomer.ProductModel <> LorroTix.ProductModels.D16xCBus Then
+        If cCustomer.Version < 50 AndAlso cCustomer.ProductModel <> LorroTix.ProductModels.D16xCBus Then
             aryZoneVibrationSensitivityValue(0) = New ListItemNumeric(LocRM.GetString("Normal"), 0)
             aryZoneVibrationSensitivityValue(1) = New ListItemNumeric(LocRM.GetString("Highest"), 1)
             aryZoneVibrationSensitivityValue(2) = New ListItemNumeric(LocRM.GetString("Higher"), 2)
@@ -871,7 +871,7 @@ Public Class pageD8_D16Zones3
                             chkZoneReportToClient2(i).Checked = CBool(.Item("ZoneReportToClient2"))
 
                             ' new v3.0.4.0
-                            If CCustomer.Version >= 100 Then
+                            If cCustomer.Version >= 100 Then
                                 ' Zone Alarms by SMS
                                 chkZoneReportAlarmSMS(i).Checked = CBool(.Item("ZoneReportAlarmSMS"))
                                 ' Zone Restore by SMS
@@ -881,7 +881,7 @@ Public Class pageD8_D16Zones3
                             ' These reads repeat the exact conditions used to create the controls.
                             ' A control that was not created is Nothing, and setting Checked on it
                             ' would throw.
-                            If CCustomer.Version >= 50 OrElse intNumberOfZones = 16 Then
+                            If cCustomer.Version >= 50 OrElse intNumberOfZones = 16 Then
 
                                 ' Zone No Memory Warning
                                 ' only zones 1-8 have no memory warning option
@@ -898,7 +898,7 @@ Public Class pageD8_D16Zones3
                                 chkZoneXpandLatch(i).Checked = CBool(.Item("ZoneXpandLatch"))
 
                                 ' Zone Input Enable
-                                If CCustomer.Version >= 50 OrElse CCustomer.ProductModel = LorroTix.ProductModels.D16xCBus Then
+                                If cCustomer.Version >= 50 OrElse cCustomer.ProductModel = LorroTix.ProductModels.D16xCBus Then
                                     ' The inner condition matches CreatePageControls. With
                                     ' D16xCBus the zone count is always 16, so the outer test
                                     ' already holds.
@@ -1000,7 +1000,7 @@ Public Class pageD8_D16Zones3
             strSQL &= "ZoneReportMultiple = " & chkZoneReportMultiple(strZoneNum).Checked.ToString & ", "
 
             'new v3.0.4.0
-            If CCustomer.Version >= 100 Then
+            If cCustomer.Version >= 100 Then
                 ' Zone Alarm by SMS
                 strSQL &= "ZoneReportAlarmSMS = " & chkZoneReportAlarmSMS(strZoneNum).Checked.ToString & ", "
 
@@ -1010,7 +1010,7 @@ Public Class pageD8_D16Zones3
 
             ' Columns for options this version or model does not show are left out of the UPDATE.
             ' Their stored values stay as they were.
-            If CCustomer.Version >= 50 OrElse intNumberOfZones = 16 Then
+            If cCustomer.Version >= 50 OrElse intNumberOfZones = 16 Then
 
                 ' Zone No Memory Warning
                 ' only zones 1-8 have no memory warning option
@@ -1023,7 +1023,7 @@ Public Class pageD8_D16Zones3
                 strSQL &= "ZoneXpandLatch = " & chkZoneXpandLatch(strZoneNum).Checked.ToString & ", "
 
                 ' Zone Input Enable
-                If CCustomer.Version >= 50 OrElse CCustomer.ProductModel = LorroTix.ProductModels.D16xCBus Then
+                If cCustomer.Version >= 50 OrElse cCustomer.ProductModel = LorroTix.ProductModels.D16xCBus Then
                     strSQL &= "ZoneInputEnable = " & chkZoneInputEnable(strZoneNum).Checked.ToString & ", "
                 End If
             End If
@@ -1111,7 +1111,7 @@ Public Class pageD8_D16Zones3
             If OptChanged(1504 + i - 1) Then chkZoneReportToClient2(i).BackColor = Color.Red
 
             'new v3.0.4.0
-            If CCustomer.Version >= 100 Then
+            If cCustomer.Version >= 100 Then
                 ' Zone Alarms by SMS
                 If OptChanged(1536 + i - 1) Then chkZoneReportAlarmSMS(i).BackColor = Color.Red
 
@@ -1119,7 +1119,7 @@ Public Class pageD8_D16Zones3
                 If OptChanged(1552 + i - 1) Then chkZoneReportRestoreSMS(i).BackColor = Color.Red
             End If
 
-            If CCustomer.Version >= 50 OrElse intNumberOfZones = 16 Then
+            If cCustomer.Version >= 50 OrElse intNumberOfZones = 16 Then
 
                 ' Zone Xpander Follower
                 If OptChanged(1568 + i - 1) Then chkZoneXpandFollower(i).BackColor = Color.Red
@@ -1136,12 +1136,12 @@ Public Class pageD8_D16Zones3
             End If
 
             ' Zone Input Enable
-            If CCustomer.Version >= 50 OrElse CCustomer.ProductModel = LorroTix.ProductModels.D16xCBus Then
+            If cCustomer.Version >= 50 OrElse cCustomer.ProductModel = LorroTix.ProductModels.D16xCBus Then
                 If OptChanged(1600 + i - 1) Then chkZoneInputEnable(i).BackColor = Color.Red
             End If
         Next i
 
-        If CCustomer.Version >= 50 OrElse CCustomer.ProductModel = LorroTix.ProductModels.D16xCBus Then
+        If cCustomer.Version >= 50 OrElse cCustomer.ProductModel = LorroTix.ProductModels.D16xCBus Then
             If OptChanged(2) Then chkZoneInputEnable(8).BackColor = Color.Red
         End If
 
