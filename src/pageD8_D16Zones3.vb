@@ -927,85 +927,85 @@ Public Class pageD8_D16Zones3
 
     Private Sub UpdateDatabase()
         Dim strSQL As String
-        Dim strZoneNum As Integer
+        Dim intZoneNum As Integer
         Dim intTmp As Integer
         Dim lstSQL As List(Of String) = New List(Of String)
 
         ' One UPDATE statement is built per zone and all of them are handed over together. Every
         ' zone is rewritten, whether or not its controls were touched.
-        For strZoneNum = 1 To intNumberOfZones
+        For intZoneNum = 1 To intNumberOfZones
             strSQL = "UPDATE tblD8_D16Zones SET "
 
             ' Every zone's combo boxes must have a selected item by now. SelectedItem would be
             ' Nothing otherwise, and reading .Value from it throws.
-            intTmp = CType(cboZoneType(strZoneNum).SelectedItem, ListItemNumeric).Value
+            intTmp = CType(cboZoneType(intZoneNum).SelectedItem, ListItemNumeric).Value
             strSQL &= "ZoneType = " & intTmp.ToString & ", "
             ' Choosing the wired type, value 0, also writes the "FFFF" id code. That is the same
             ' code the loader treats as no radio device enrolled, so the zone type combo comes
             ' back disabled at wired on the next load.
             If intTmp = 0 Then strSQL &= "ZoneIdCode = 'FFFF', "
 
-            strSQL &= "ZoneEntryDelayType = " & CType(cboZoneEntryDelayType(strZoneNum).SelectedItem, ListItemNumeric).Value.ToString & ", "
-            strSQL &= "ZoneVibrationSensitivityValue = " & CType(cboZoneVibrationSensitivityValue(strZoneNum).SelectedItem, ListItemNumeric).Value.ToString & ", "
+            strSQL &= "ZoneEntryDelayType = " & CType(cboZoneEntryDelayType(intZoneNum).SelectedItem, ListItemNumeric).Value.ToString & ", "
+            strSQL &= "ZoneVibrationSensitivityValue = " & CType(cboZoneVibrationSensitivityValue(intZoneNum).SelectedItem, ListItemNumeric).Value.ToString & ", "
 
             ' Zone Two Trigger
-            strSQL &= "ZoneTwoTrigger = " & chkZoneTwoTrigger(strZoneNum).Checked.ToString & ", "
+            strSQL &= "ZoneTwoTrigger = " & chkZoneTwoTrigger(intZoneNum).Checked.ToString & ", "
 
             ' Zone Lockout
-            strSQL &= "ZoneLockout = " & chkZoneLockout(strZoneNum).Checked.ToString & ", "
+            strSQL &= "ZoneLockout = " & chkZoneLockout(intZoneNum).Checked.ToString & ", "
 
             ' Zone operate Area 1
-            strSQL &= "ZoneOperateArea1 = " & chkZoneOperateArea1(strZoneNum).Checked.ToString & ", "
+            strSQL &= "ZoneOperateArea1 = " & chkZoneOperateArea1(intZoneNum).Checked.ToString & ", "
 
             ' Zone operate Area 2
-            strSQL &= "ZoneOperateArea2 = " & chkZoneOperateArea2(strZoneNum).Checked.ToString & ", "
+            strSQL &= "ZoneOperateArea2 = " & chkZoneOperateArea2(intZoneNum).Checked.ToString & ", "
 
             'Zone Operate in Monitor Mode
-            strSQL &= "ZoneOperateMonitor = " & chkZoneOperateMonitor(strZoneNum).Checked.ToString & ", "
+            strSQL &= "ZoneOperateMonitor = " & chkZoneOperateMonitor(intZoneNum).Checked.ToString & ", "
 
             ' Zone operate 24 Hours
-            strSQL &= "ZoneOperate24Hours = " & chkZoneOperate24Hours(strZoneNum).Checked.ToString & ", "
+            strSQL &= "ZoneOperate24Hours = " & chkZoneOperate24Hours(intZoneNum).Checked.ToString & ", "
 
             ' Zone operate Day
-            strSQL &= "ZoneOperateDay = " & chkZoneOperateDay(strZoneNum).Checked.ToString & ", "
+            strSQL &= "ZoneOperateDay = " & chkZoneOperateDay(intZoneNum).Checked.ToString & ", "
 
             ' Zone Output Reset
-            strSQL &= "ZoneOutputReset = " & chkZoneOutputReset(strZoneNum).Checked.ToString & ", "
+            strSQL &= "ZoneOutputReset = " & chkZoneOutputReset(intZoneNum).Checked.ToString & ", "
 
             ' Zone Output Strobe
-            strSQL &= "ZoneOutputStrobe = " & chkZoneOutputStrobe(strZoneNum).Checked.ToString & ", "
+            strSQL &= "ZoneOutputStrobe = " & chkZoneOutputStrobe(intZoneNum).Checked.ToString & ", "
 
             ' Zone Output Sonalert
-            strSQL &= "ZoneOutputSonalert = " & chkZoneOutputSonalert(strZoneNum).Checked.ToString & ", "
+            strSQL &= "ZoneOutputSonalert = " & chkZoneOutputSonalert(intZoneNum).Checked.ToString & ", "
 
             ' Zone Output Siren
-            strSQL &= "ZoneOutputSiren = " & chkZoneOutputSiren(strZoneNum).Checked.ToString & ", "
+            strSQL &= "ZoneOutputSiren = " & chkZoneOutputSiren(intZoneNum).Checked.ToString & ", "
 
             ' Zone Output Auxilary 1
-            strSQL &= "ZoneOutputAuxilary1 = " & chkZoneOutputAuxilary1(strZoneNum).Checked.ToString & ", "
+            strSQL &= "ZoneOutputAuxilary1 = " & chkZoneOutputAuxilary1(intZoneNum).Checked.ToString & ", "
 
             ' Zone Output Auxilary 2
-            strSQL &= "ZoneOutputAuxilary2 = " & chkZoneOutputAuxilary2(strZoneNum).Checked.ToString & ", "
+            strSQL &= "ZoneOutputAuxilary2 = " & chkZoneOutputAuxilary2(intZoneNum).Checked.ToString & ", "
 
             ' Zone Report Supervisory
-            strSQL &= "ZoneReportSupervisory = " & chkZoneReportSupervisory(strZoneNum).Checked.ToString & ", "
+            strSQL &= "ZoneReportSupervisory = " & chkZoneReportSupervisory(intZoneNum).Checked.ToString & ", "
 
             ' Zone Report Alarm
-            strSQL &= "ZoneReportAlarm = " & chkZoneReportAlarm(strZoneNum).Checked.ToString & ", "
+            strSQL &= "ZoneReportAlarm = " & chkZoneReportAlarm(intZoneNum).Checked.ToString & ", "
 
             ' Zone Report Restore
-            strSQL &= "ZoneReportRestore = " & chkZoneReportRestore(strZoneNum).Checked.ToString & ", "
+            strSQL &= "ZoneReportRestore = " & chkZoneReportRestore(intZoneNum).Checked.ToString & ", "
 
             ' Zone Report Multiple
-            strSQL &= "ZoneReportMultiple = " & chkZoneReportMultiple(strZoneNum).Checked.ToString & ", "
+            strSQL &= "ZoneReportMultiple = " & chkZoneReportMultiple(intZoneNum).Checked.ToString & ", "
 
             'new v3.0.4.0
             If cCustomer.Version >= 100 Then
                 ' Zone Alarm by SMS
-                strSQL &= "ZoneReportAlarmSMS = " & chkZoneReportAlarmSMS(strZoneNum).Checked.ToString & ", "
+                strSQL &= "ZoneReportAlarmSMS = " & chkZoneReportAlarmSMS(intZoneNum).Checked.ToString & ", "
 
                 ' Zone Restore by SMS
-                strSQL &= "ZoneReportRestoreSMS = " & chkZoneReportRestoreSMS(strZoneNum).Checked.ToString & ", "
+                strSQL &= "ZoneReportRestoreSMS = " & chkZoneReportRestoreSMS(intZoneNum).Checked.ToString & ", "
             End If
 
             ' Columns for options this version or model does not show are left out of the UPDATE.
@@ -1014,27 +1014,27 @@ Public Class pageD8_D16Zones3
 
                 ' Zone No Memory Warning
                 ' only zones 1-8 have no memory warning option
-                If strZoneNum <= 8 Then
-                    strSQL &= "ZoneNoMemoryWarning = " & chkZoneNoMemoryWarning(strZoneNum).Checked.ToString & ", "
+                If intZoneNum <= 8 Then
+                    strSQL &= "ZoneNoMemoryWarning = " & chkZoneNoMemoryWarning(intZoneNum).Checked.ToString & ", "
                 End If
 
                 ' Zone Xpander Follower
-                strSQL &= "ZoneXpandFollower = " & chkZoneXpandFollower(strZoneNum).Checked.ToString & ", "
-                strSQL &= "ZoneXpandLatch = " & chkZoneXpandLatch(strZoneNum).Checked.ToString & ", "
+                strSQL &= "ZoneXpandFollower = " & chkZoneXpandFollower(intZoneNum).Checked.ToString & ", "
+                strSQL &= "ZoneXpandLatch = " & chkZoneXpandLatch(intZoneNum).Checked.ToString & ", "
 
                 ' Zone Input Enable
                 If cCustomer.Version >= 50 OrElse cCustomer.ProductModel = LorroTix.ProductModels.D16xCBus Then
-                    strSQL &= "ZoneInputEnable = " & chkZoneInputEnable(strZoneNum).Checked.ToString & ", "
+                    strSQL &= "ZoneInputEnable = " & chkZoneInputEnable(intZoneNum).Checked.ToString & ", "
                 End If
             End If
 
             ' Zone Report to Client 2
-            strSQL &= "ZoneReportToClient2 = " & chkZoneReportToClient2(strZoneNum).Checked.ToString
+            strSQL &= "ZoneReportToClient2 = " & chkZoneReportToClient2(intZoneNum).Checked.ToString
             ' Each customer has one row per zone, so the update is keyed on both CustomerID and
             ' ZoneNumber. ZoneReportToClient2 is appended last because it is the only column
             ' written without a trailing ", ". A column added after it must supply the separator
             ' itself.
-            strSQL &= " WHERE CustomerID = " & cCustomer.CustomerID.ToString & " AND ZoneNumber = " & strZoneNum.ToString
+            strSQL &= " WHERE CustomerID = " & cCustomer.CustomerID.ToString & " AND ZoneNumber = " & intZoneNum.ToString
 
             ' The statements are collected first and executed once, after the loop.
             lstSQL.Add(strSQL)
