@@ -585,10 +585,10 @@ Public Class pageD16CBus
     Private Sub CBusOutputControl_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs)
         ' Validate the Value field according to the manual (V2) cbusManual.pdf pages 13-17
         Dim txt As TextBox
-        Dim intIdentity As Integer
+        Dim intEventCode As Integer
         Dim intApplicationIdentity As Integer
         Dim intFunctionality As Integer
-        Dim intArgument As Integer
+        Dim intIdentity As Integer
         Dim intValue As Integer
         Dim blnValid As Boolean
         Dim StrMsgboxText As String
@@ -624,19 +624,19 @@ Public Class pageD16CBus
                 ' digits 6-8 are the Identity
                 ' digits 9-11 are the Argument Value
 
-                intIdentity = CInt(txt.Text.Substring(0, 2))
+                intEventCode = CInt(txt.Text.Substring(0, 2))
                 intApplicationIdentity = CInt(txt.Text.Substring(2, 1))
                 intFunctionality = CInt(txt.Text.Substring(3, 2))
-                intArgument = CInt(txt.Text.Substring(5, 3))
+                intIdentity = CInt(txt.Text.Substring(5, 3))
                 ' get the mini message value note this is only used in the Lighting Pulse OFF/ON and Lighting Ramp functions
                 If txt.Text.Length = 11 Then
                     intValue = CInt(txt.Text.Substring(8, 3))
                 End If
                 ' now check the values
-                Select Case intIdentity
+                Select Case intEventCode
                     Case 1 To 16, 41 To 56, 71 To 86, intKeyCodeOff To 99
                         ' valid events
-                        If intArgument >= 0 AndAlso intArgument <= 254 Then
+                        If intIdentity >= 0 AndAlso intIdentity <= 254 Then
                             Select Case intApplicationIdentity
                                 Case 1
                                     ' for lighting check various functions
@@ -949,14 +949,14 @@ Public Class pageD16CBus
         ' what happens when the argument value changes
         ' for most functions the Value for the argument text box is up to three digits (255 max).
         ' for lighting ramps (identity 1, Function >20) the Value for the argument text box is up to 3 digits (100 max).
-        Dim cbox As Integer
+        Dim CBoxNo As Integer
 
         ' Set changed flag on valid entry
         blnDataChanged = True
         ' get the combo box number from the tag 
-        cbox = CInt(CType(sender, TextBox).Tag)
+        CBoxNo = CInt(CType(sender, TextBox).Tag)
         ' Update the value text
-        txtValue(cbox).Text = txtValue(cbox).Text.Substring(0, 8) & txtArgument(cbox).Text
+        txtValue(CBoxNo).Text = txtValue(CBoxNo).Text.Substring(0, 8) & txtArgument(CBoxNo).Text
     End Sub
 
     Private Sub UpdateOutputControlDisplay(ByVal OutputControlNumber As Integer)
