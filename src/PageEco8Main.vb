@@ -13,7 +13,7 @@ Public Class pageEco8Main
     Public Event RequestFactoryDefaultP97E(ByVal sender As Object)
 #End Region
 
-    Private Sub pageD8_D16Main_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub pageEco8Main_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Must be set before RefreshFormData, which returns at once while the flag is false.
         blnFormLoaded = True                 'Set the form loaded flag
         RefreshFormData()                    'Reload the form data
