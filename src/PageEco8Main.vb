@@ -28,53 +28,53 @@ Public Class pageEco8Main
             ' The array needs at least 40 entries. 0-2 are the time fields, 3-7 P60, 8-15 P62,
             ' 16-23 P64 and 24-39 the P61/P63 outputs. P60 E2, E5 and E8 have no slot and are
             ' neither loaded nor saved.
-            Dim blnMemoryOffset() As Boolean = CheckData.OptionsChanged
-            If blnMemoryOffset(0) = True Then lblAlarmEntryDelayTime.ForeColor = Color.Red 'P26
-            If blnMemoryOffset(1) = True Then lblAlarmExitDelay.ForeColor = Color.Red 'P28
-            If blnMemoryOffset(2) = True Then lblAlarmResetTime.ForeColor = Color.Red 'P29
+            Dim blnChanged() As Boolean = CheckData.OptionsChanged
+            If blnChanged(0) = True Then lblAlarmEntryDelayTime.ForeColor = Color.Red 'P26
+            If blnChanged(1) = True Then lblAlarmExitDelay.ForeColor = Color.Red 'P28
+            If blnChanged(2) = True Then lblAlarmResetTime.ForeColor = Color.Red 'P29
 
-            If blnMemoryOffset(3) = True Then chkAlarmEntryBeeps.ForeColor = Color.Red 'P60-E1
-            If blnMemoryOffset(4) = True Then chkAlarmKeyswitchArmDisarm.ForeColor = Color.Red 'P60-E3
-            If blnMemoryOffset(5) = True Then chkAlarmTamperLockout.ForeColor = Color.Red 'P60-E4
-            If blnMemoryOffset(6) = True Then chkAlarmAutoExclude.ForeColor = Color.Red 'P60-E6
-            If blnMemoryOffset(7) = True Then chkAlarmDisableDisplay.ForeColor = Color.Red 'P60-E7
+            If blnChanged(3) = True Then chkAlarmEntryBeeps.ForeColor = Color.Red 'P60-E1
+            If blnChanged(4) = True Then chkAlarmKeyswitchArmDisarm.ForeColor = Color.Red 'P60-E3
+            If blnChanged(5) = True Then chkAlarmTamperLockout.ForeColor = Color.Red 'P60-E4
+            If blnChanged(6) = True Then chkAlarmAutoExclude.ForeColor = Color.Red 'P60-E6
+            If blnChanged(7) = True Then chkAlarmDisableDisplay.ForeColor = Color.Red 'P60-E7
 
-            If blnMemoryOffset(8) = True Then chkAlarmShortcutViewMemory.ForeColor = Color.Red 'P62-E1
-            If blnMemoryOffset(9) = True Then chkAlarmShortcutZoneExclude.ForeColor = Color.Red 'P62-E2
-            If blnMemoryOffset(10) = True Then chkAlarmShortcutMonitor.ForeColor = Color.Red 'P62-E3
-            If blnMemoryOffset(11) = True Then chkAlarmSmokeOutputResetOnAux1.ForeColor = Color.Red 'P62-E4
-            If blnMemoryOffset(12) = True Then chkAlarmShortcutArea1Arm.ForeColor = Color.Red 'P62-E5
-            If blnMemoryOffset(13) = True Then chkAlarmShortcutArea2Arm.ForeColor = Color.Red 'P62-E6
-            If blnMemoryOffset(22) = True Then chkAlarmShortcutFire.ForeColor = Color.Red 'P64-E7
-            If blnMemoryOffset(23) = True Then chkAlarmShortcutMedical.ForeColor = Color.Red 'P64-E8
+            If blnChanged(8) = True Then chkAlarmShortcutViewMemory.ForeColor = Color.Red 'P62-E1
+            If blnChanged(9) = True Then chkAlarmShortcutZoneExclude.ForeColor = Color.Red 'P62-E2
+            If blnChanged(10) = True Then chkAlarmShortcutMonitor.ForeColor = Color.Red 'P62-E3
+            If blnChanged(11) = True Then chkAlarmSmokeOutputResetOnAux1.ForeColor = Color.Red 'P62-E4
+            If blnChanged(12) = True Then chkAlarmShortcutArea1Arm.ForeColor = Color.Red 'P62-E5
+            If blnChanged(13) = True Then chkAlarmShortcutArea2Arm.ForeColor = Color.Red 'P62-E6
+            If blnChanged(22) = True Then chkAlarmShortcutFire.ForeColor = Color.Red 'P64-E7
+            If blnChanged(23) = True Then chkAlarmShortcutMedical.ForeColor = Color.Red 'P64-E8
 
-            If blnMemoryOffset(14) = True Then chkAlarmSirenAutoExclude.ForeColor = Color.Red 'P62-E7
-            If blnMemoryOffset(15) = True Then chkAlarmExitDelayFactor.ForeColor = Color.Red 'P62-E8
+            If blnChanged(14) = True Then chkAlarmSirenAutoExclude.ForeColor = Color.Red 'P62-E7
+            If blnChanged(15) = True Then chkAlarmExitDelayFactor.ForeColor = Color.Red 'P62-E8
 
-            If blnMemoryOffset(16) = True Then chkAlarmMonitor2Second.ForeColor = Color.Red 'P64-E1
-            If blnMemoryOffset(17) = True Then chkAlarmDay2Second.ForeColor = Color.Red 'P64-E2
-            If blnMemoryOffset(18) = True Then chkAlarmChime.ForeColor = Color.Red 'P64-E3
-            If blnMemoryOffset(19) = True Then chkAlarmArmDisarmChirp.ForeColor = Color.Red 'P64-E4
-            If blnMemoryOffset(20) = True Then chkAlarm50Hz.ForeColor = Color.Red 'P64-E5
-            If blnMemoryOffset(21) = True Then chkAlarmDoubleKeyPanic.ForeColor = Color.Red 'P64-E6
+            If blnChanged(16) = True Then chkAlarmMonitor2Second.ForeColor = Color.Red 'P64-E1
+            If blnChanged(17) = True Then chkAlarmDay2Second.ForeColor = Color.Red 'P64-E2
+            If blnChanged(18) = True Then chkAlarmChime.ForeColor = Color.Red 'P64-E3
+            If blnChanged(19) = True Then chkAlarmArmDisarmChirp.ForeColor = Color.Red 'P64-E4
+            If blnChanged(20) = True Then chkAlarm50Hz.ForeColor = Color.Red 'P64-E5
+            If blnChanged(21) = True Then chkAlarmDoubleKeyPanic.ForeColor = Color.Red 'P64-E6
 
             'P61 and P63
-            If blnMemoryOffset(24) = True Then chkTamperReset.ForeColor = Color.Red 'P61-1
-            If blnMemoryOffset(25) = True Then chkTamperStrobe.ForeColor = Color.Red 'P61-2
-            If blnMemoryOffset(26) = True Then chkTamperSonalert.ForeColor = Color.Red 'P61-3
-            If blnMemoryOffset(27) = True Then chkTamperSiren.ForeColor = Color.Red 'P61-4
-            If blnMemoryOffset(28) = True Then chkPanicReset.ForeColor = Color.Red 'P61-5
-            If blnMemoryOffset(29) = True Then chkPanicStrobe.ForeColor = Color.Red 'P61-6
-            If blnMemoryOffset(30) = True Then chkPanicSonalert.ForeColor = Color.Red 'P61-7
-            If blnMemoryOffset(31) = True Then chkPanicSiren.ForeColor = Color.Red 'P61-8
-            If blnMemoryOffset(32) = True Then chkMonitorReset.ForeColor = Color.Red 'P63-1
-            If blnMemoryOffset(33) = True Then chkMonitorStrobe.ForeColor = Color.Red 'P63-2
-            If blnMemoryOffset(34) = True Then chkMonitorSonalert.ForeColor = Color.Red 'P63-3
-            If blnMemoryOffset(35) = True Then chkMonitorSiren.ForeColor = Color.Red 'P63-4
-            If blnMemoryOffset(36) = True Then chkDayReset.ForeColor = Color.Red 'P63-5
-            If blnMemoryOffset(37) = True Then chkDayStrobe.ForeColor = Color.Red 'P63-6
-            If blnMemoryOffset(38) = True Then chkDaySonalert.ForeColor = Color.Red 'P63-7
-            If blnMemoryOffset(39) = True Then chkDaySiren.ForeColor = Color.Red 'P63-8
+            If blnChanged(24) = True Then chkTamperReset.ForeColor = Color.Red 'P61-1
+            If blnChanged(25) = True Then chkTamperStrobe.ForeColor = Color.Red 'P61-2
+            If blnChanged(26) = True Then chkTamperSonalert.ForeColor = Color.Red 'P61-3
+            If blnChanged(27) = True Then chkTamperSiren.ForeColor = Color.Red 'P61-4
+            If blnChanged(28) = True Then chkPanicReset.ForeColor = Color.Red 'P61-5
+            If blnChanged(29) = True Then chkPanicStrobe.ForeColor = Color.Red 'P61-6
+            If blnChanged(30) = True Then chkPanicSonalert.ForeColor = Color.Red 'P61-7
+            If blnChanged(31) = True Then chkPanicSiren.ForeColor = Color.Red 'P61-8
+            If blnChanged(32) = True Then chkMonitorReset.ForeColor = Color.Red 'P63-1
+            If blnChanged(33) = True Then chkMonitorStrobe.ForeColor = Color.Red 'P63-2
+            If blnChanged(34) = True Then chkMonitorSonalert.ForeColor = Color.Red 'P63-3
+            If blnChanged(35) = True Then chkMonitorSiren.ForeColor = Color.Red 'P63-4
+            If blnChanged(36) = True Then chkDayReset.ForeColor = Color.Red 'P63-5
+            If blnChanged(37) = True Then chkDayStrobe.ForeColor = Color.Red 'P63-6
+            If blnChanged(38) = True Then chkDaySonalert.ForeColor = Color.Red 'P63-7
+            If blnChanged(39) = True Then chkDaySiren.ForeColor = Color.Red 'P63-8
         End With
 
     End Sub
