@@ -3,7 +3,7 @@ Partial Public Class pageD24Dialler
 
     Public Delegate Sub RequestDefaultDiallerOptionsEventHandler(sender As Object)
 
-    Private Sub lblDiallerAlarmMainsFailDelay_Validating(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles txtDiallerAlarmMainsFailDelay.Validating
+    Private Sub txtDiallerAlarmMainsFailDelay_Validating(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles txtDiallerAlarmMainsFailDelay.Validating
         If Not CheckData.ValidateNumber(sender, 0, 255, "Mains fail delay can be from 0 to 255 minutes.", strOriginalValue) Then
             ' Cancelling Validating keeps focus in the control until an accepted value is entered.
             e.Cancel = True
