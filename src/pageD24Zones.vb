@@ -404,7 +404,7 @@ Public Class pageD24Zones
                     ' ZoneNumber.
                     clsCommand.CommandText = "SELECT * from tblD24Zones WHERE CustomerID = ? AND ZoneNumber = ?"
                     clsCommand.Parameters.Clear()
-                    clsCommand.Parameters.AddWithValue("@CustomerID", CInt(Globals.cCustomer.CustomerID))
+                    clsCommand.Parameters.AddWithValue("@CustomerID", Globals.cCustomer.CustomerID)
                     clsCommand.Parameters.AddWithValue("@ZoneNumber", i)
                     clsReader = clsCommand.ExecuteReader
                     ' If a zone has no row, its controls keep whatever they held before.
@@ -499,7 +499,7 @@ Public Class pageD24Zones
                 clsCommand.Parameters.AddWithValue("@ZoneArmOutput", Me.txtZoneArmOutput(n).Text)
                 clsCommand.Parameters.AddWithValue("@ZoneDisarmOutput", Me.txtZoneDisarmOutput(n).Text)
                 clsCommand.Parameters.AddWithValue("@ZoneMonitorOutput", Me.txtZoneMonitorOutput(n).Text)
-                clsCommand.Parameters.AddWithValue("@CustomerID", CInt(Globals.cCustomer.CustomerID))
+                clsCommand.Parameters.AddWithValue("@CustomerID", Globals.cCustomer.CustomerID)
                 clsCommand.Parameters.AddWithValue("@ZoneNumber", n)
                 ' UPDATE never inserts. A zone with no row for this customer affects 0 rows and
                 ' shows this message, and the loop then goes on to the next zone.
