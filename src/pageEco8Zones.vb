@@ -24,7 +24,7 @@ Public Class pageEco8Zones
   Friend WithEvents chkCheckBox As System.Windows.Forms.CheckBox
 
   Private Sub CreatePageControls()
-    Const intVerticalSpacing As Integer = 16
+    Const intCheckBoxSize As Integer = 16
     Const intDropDownHeight As Integer = 21
 
     ' Must be set before the ReDims below and before Load, which sizes strZoneIdCode from it. Each
@@ -125,7 +125,7 @@ Public Class pageEco8Zones
       ' Trigger.
       chkCheckBox.Location = New Point(490, intRowLocation + 2)
       chkCheckBox.Name = "chkZone" + i.ToString + "TwoTrigger"
-      chkCheckBox.Size = New Size(intVerticalSpacing, intVerticalSpacing)
+      chkCheckBox.Size = New Size(intCheckBoxSize, intCheckBoxSize)
       chkCheckBox.TabIndex = 0
       chkCheckBox.FlatStyle = FlatStyle.Standard
       chkZoneTwoTrigger(i) = chkCheckBox
@@ -137,7 +137,7 @@ Public Class pageEco8Zones
       chkCheckBox.CheckAlign = ContentAlignment.MiddleCenter
       chkCheckBox.Location = New Point(510, intRowLocation + 2)
       chkCheckBox.Name = "chkZone" + i.ToString + "Lockout"
-      chkCheckBox.Size = New Size(intVerticalSpacing, intVerticalSpacing)
+      chkCheckBox.Size = New Size(intCheckBoxSize, intCheckBoxSize)
       chkCheckBox.TabIndex = 0
       chkCheckBox.FlatStyle = FlatStyle.Standard
       chkZoneLockout(i) = chkCheckBox
@@ -162,7 +162,7 @@ Public Class pageEco8Zones
       chkCheckBox.CheckAlign = ContentAlignment.MiddleCenter
       chkCheckBox.Location = New Point(600, intRowLocation + 2)
       chkCheckBox.Name = "chkZone" + i.ToString + "OperateArea1"
-      chkCheckBox.Size = New Size(intVerticalSpacing, intVerticalSpacing)
+      chkCheckBox.Size = New Size(intCheckBoxSize, intCheckBoxSize)
       chkCheckBox.TabIndex = 0
       chkCheckBox.FlatStyle = FlatStyle.Standard
       chkZoneOperateArea1(i) = chkCheckBox
@@ -174,7 +174,7 @@ Public Class pageEco8Zones
       chkCheckBox.CheckAlign = ContentAlignment.MiddleCenter
       chkCheckBox.Location = New Point(620, intRowLocation + 2)
       chkCheckBox.Name = "chkZone" + i.ToString + "OperateArea2"
-      chkCheckBox.Size = New Size(intVerticalSpacing, intVerticalSpacing)
+      chkCheckBox.Size = New Size(intCheckBoxSize, intCheckBoxSize)
       chkCheckBox.TabIndex = 0
       chkCheckBox.FlatStyle = FlatStyle.Standard
       chkZoneOperateArea2(i) = chkCheckBox
@@ -186,7 +186,7 @@ Public Class pageEco8Zones
       chkCheckBox.CheckAlign = ContentAlignment.MiddleCenter
       chkCheckBox.Location = New Point(640, intRowLocation + 2)
       chkCheckBox.Name = "chkZone" + i.ToString + "OperateMonitor"
-      chkCheckBox.Size = New Size(intVerticalSpacing, intVerticalSpacing)
+      chkCheckBox.Size = New Size(intCheckBoxSize, intCheckBoxSize)
       chkCheckBox.TabIndex = 0
       chkCheckBox.FlatStyle = FlatStyle.Standard
       chkZoneOperateMonitor(i) = chkCheckBox
@@ -198,7 +198,7 @@ Public Class pageEco8Zones
       chkCheckBox.CheckAlign = ContentAlignment.MiddleCenter
       chkCheckBox.Location = New Point(660, intRowLocation + 2)
       chkCheckBox.Name = "chkZone" + i.ToString + "Operate24Hours"
-      chkCheckBox.Size = New Size(intVerticalSpacing, intVerticalSpacing)
+      chkCheckBox.Size = New Size(intCheckBoxSize, intCheckBoxSize)
       chkCheckBox.TabIndex = 0
       chkCheckBox.FlatStyle = FlatStyle.Standard
       chkZoneOperate24Hours(i) = chkCheckBox
@@ -210,7 +210,7 @@ Public Class pageEco8Zones
       chkCheckBox.CheckAlign = ContentAlignment.MiddleCenter
       chkCheckBox.Location = New Point(680, intRowLocation + 2)
       chkCheckBox.Name = "chkZone" + i.ToString + "OperateDay"
-      chkCheckBox.Size = New Size(intVerticalSpacing, intVerticalSpacing)
+      chkCheckBox.Size = New Size(intCheckBoxSize, intCheckBoxSize)
       chkCheckBox.TabIndex = 0
       chkCheckBox.FlatStyle = FlatStyle.Standard
       chkZoneOperateDay(i) = chkCheckBox
@@ -235,7 +235,7 @@ Public Class pageEco8Zones
       chkCheckBox.CheckAlign = ContentAlignment.MiddleCenter
       chkCheckBox.Location = New Point(770, intRowLocation + 2)
       chkCheckBox.Name = "chkZone" + i.ToString + "OutputReset"
-      chkCheckBox.Size = New Size(intVerticalSpacing, intVerticalSpacing)
+      chkCheckBox.Size = New Size(intCheckBoxSize, intCheckBoxSize)
       chkCheckBox.TabIndex = 0
       chkCheckBox.FlatStyle = FlatStyle.Standard
       chkZoneOutputReset(i) = chkCheckBox
@@ -247,7 +247,7 @@ Public Class pageEco8Zones
       chkCheckBox.CheckAlign = ContentAlignment.MiddleCenter
       chkCheckBox.Location = New Point(790, intRowLocation + 2)
       chkCheckBox.Name = "chkZone" + i.ToString + "OutputStrobe"
-      chkCheckBox.Size = New Size(intVerticalSpacing, intVerticalSpacing)
+      chkCheckBox.Size = New Size(intCheckBoxSize, intCheckBoxSize)
       chkCheckBox.TabIndex = 0
       chkCheckBox.FlatStyle = FlatStyle.Standard
       chkZoneOutputStrobe(i) = chkCheckBox
@@ -259,7 +259,7 @@ Public Class pageEco8Zones
       chkCheckBox.CheckAlign = ContentAlignment.MiddleCenter
       chkCheckBox.Location = New Point(810, intRowLocation + 2)
       chkCheckBox.Name = "chkZone" + i.ToString + "OutputSonalert"
-      chkCheckBox.Size = New Size(intVerticalSpacing, intVerticalSpacing)
+      chkCheckBox.Size = New Size(intCheckBoxSize, intCheckBoxSize)
       chkCheckBox.TabIndex = 0
       chkCheckBox.FlatStyle = FlatStyle.Standard
       chkZoneOutputSonalert(i) = chkCheckBox
@@ -271,7 +271,7 @@ Public Class pageEco8Zones
       chkCheckBox.CheckAlign = ContentAlignment.MiddleCenter
       chkCheckBox.Location = New Point(830, intRowLocation + 2)
       chkCheckBox.Name = "chkZone" + i.ToString + "OutputSiren"
-      chkCheckBox.Size = New Size(intVerticalSpacing, intVerticalSpacing)
+      chkCheckBox.Size = New Size(intCheckBoxSize, intCheckBoxSize)
       chkCheckBox.TabIndex = 0
       chkCheckBox.FlatStyle = FlatStyle.Standard
       chkZoneOutputSiren(i) = chkCheckBox
@@ -283,7 +283,7 @@ Public Class pageEco8Zones
       chkCheckBox.CheckAlign = ContentAlignment.MiddleCenter
       chkCheckBox.Location = New Point(850, intRowLocation + 2)
       chkCheckBox.Name = "chkZone" + i.ToString + "OutputAuxilary2"
-      chkCheckBox.Size = New Size(intVerticalSpacing, intVerticalSpacing)
+      chkCheckBox.Size = New Size(intCheckBoxSize, intCheckBoxSize)
       chkCheckBox.TabIndex = 0
       chkCheckBox.FlatStyle = FlatStyle.Standard
       chkZoneOutputAuxilary2(i) = chkCheckBox
@@ -308,7 +308,7 @@ Public Class pageEco8Zones
       chkCheckBox.CheckAlign = ContentAlignment.MiddleCenter
       chkCheckBox.Location = New Point(940, intRowLocation + 2)
       chkCheckBox.Name = "chkZone" + i.ToString + "ReportAlarm"
-      chkCheckBox.Size = New Size(intVerticalSpacing, intVerticalSpacing)
+      chkCheckBox.Size = New Size(intCheckBoxSize, intCheckBoxSize)
       chkCheckBox.TabIndex = 0
       chkCheckBox.FlatStyle = FlatStyle.Standard
       chkZoneReportAlarm(i) = chkCheckBox
@@ -320,7 +320,7 @@ Public Class pageEco8Zones
       chkCheckBox.CheckAlign = ContentAlignment.MiddleCenter
       chkCheckBox.Location = New Point(960, intRowLocation + 2)
       chkCheckBox.Name = "chkZone" + i.ToString + "ReportRestore"
-      chkCheckBox.Size = New Size(intVerticalSpacing, intVerticalSpacing)
+      chkCheckBox.Size = New Size(intCheckBoxSize, intCheckBoxSize)
       chkCheckBox.TabIndex = 0
       chkCheckBox.FlatStyle = FlatStyle.Standard
       chkZoneReportRestore(i) = chkCheckBox
@@ -332,7 +332,7 @@ Public Class pageEco8Zones
       chkCheckBox.CheckAlign = ContentAlignment.MiddleCenter
       chkCheckBox.Location = New Point(980, intRowLocation + 2)
       chkCheckBox.Name = "chkZone" + i.ToString + "ReportMultiple"
-      chkCheckBox.Size = New Size(intVerticalSpacing, intVerticalSpacing)
+      chkCheckBox.Size = New Size(intCheckBoxSize, intCheckBoxSize)
       chkCheckBox.TabIndex = 0
       chkCheckBox.FlatStyle = FlatStyle.Standard
       chkZoneReportMultiple(i) = chkCheckBox
