@@ -496,7 +496,7 @@ Public Class pageEco8Users
                     ' string.
                     commandTemp.Parameters.AddWithValue("@UserCode", If(strCode, ""))
                     strSQL = strSQL & "UserName = ?, "
-                    commandTemp.Parameters.AddWithValue("@UserName", txtUserName(intLoop).Text.ToString)
+                    commandTemp.Parameters.AddWithValue("@UserName", txtUserName(intLoop).Text)
                     strSQL = strSQL & "UserArea1 = " & chkUserArea1(intLoop).Checked.ToString & ", "
                     strSQL = strSQL & "UserArea2 = " & chkUserArea2(intLoop).Checked.ToString & ", "
                     strSQL = strSQL & "UserCodeOnlyArm = " & chkUserCodeOnlyArm(intLoop).Checked.ToString
