@@ -911,8 +911,7 @@ Public Class pageUDLoad
         '---------------------------------------------------------------------------------------
         If cCustomer.DirectConnect Then
 
-            ' This passes 100, the same value as ProgressValues.Complete, so the bar is filled.
-            UpdateProgressDisplay(DefaultDirectConnectReceiveTransmitGap)
+            UpdateProgressDisplay(ProgressValues.Complete)
             InitiateSendCommFunctionState(CommFunctionStates.Complete, DefaultDirectConnectReceiveTransmitGap)
         Else
 
@@ -956,7 +955,7 @@ Public Class pageUDLoad
                         ' Direct connect shows 100% here because the session then closes; a modem
                         ' session shows 95% and leaves the call up.
                         If cCustomer.DirectConnect Then
-                            UpdateProgressDisplay(DefaultDirectConnectReceiveTransmitGap)
+                            UpdateProgressDisplay(ProgressValues.Complete)
                         Else
                             UpdateProgressDisplay(intPercentComplete)
                         End If
@@ -982,7 +981,7 @@ Public Class pageUDLoad
             Case PacketCommands.Ack
                 intRetryErrorCount = 0
                 If cCustomer.DirectConnect Then
-                    UpdateProgressDisplay(DefaultDirectConnectReceiveTransmitGap)
+                    UpdateProgressDisplay(ProgressValues.Complete)
                 Else
                     UpdateProgressDisplay(ProgressValues.FunctionComplete)
                 End If
@@ -1079,7 +1078,7 @@ Public Class pageUDLoad
             ' block has arrived.
             oProduct.UpdateProductData(cCustomer, DataType, bytProductData)
             If cCustomer.DirectConnect Then
-                UpdateProgressDisplay(DefaultDirectConnectReceiveTransmitGap)
+                UpdateProgressDisplay(ProgressValues.Complete)
             End If
             oProduct.UploadCompleted = True
             InitiateSendCommFunctionState(CommFunctionStates.Complete, DefaultDirectConnectReceiveTransmitGap)
@@ -1142,7 +1141,7 @@ Public Class pageUDLoad
 
             If cAddressManager.IsComplete = True Then
                 If cCustomer.DirectConnect Then
-                    UpdateProgressDisplay(DefaultDirectConnectReceiveTransmitGap)
+                    UpdateProgressDisplay(ProgressValues.Complete)
                 End If
 
                 InitiateSendCommFunctionState(CommFunctionStates.Complete, DefaultDirectConnectReceiveTransmitGap)
@@ -1201,7 +1200,7 @@ Public Class pageUDLoad
             ' Modem retry time grows with packet size in 100 ms steps, using integer division. For
             ' example, DataLength 32 gives ((32 + 13) \ 3 + 30) * 100 = (15 + 30) * 100 = 4500 ms.
             ' DataLength 0 still gives (4 + 30) * 100 = 3400 ms.
-            CalculatedTime = ((cAddressManager.DataLength + 13) \ 3 + 30) * DefaultDirectConnectReceiveTransmitGap
+            CalculatedTime = ((cAddressManager.DataLength + 13) \ 3 + 30) * 100
 
         End If
         Return CalculatedTime
