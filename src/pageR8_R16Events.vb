@@ -39,7 +39,7 @@ Public Class pageR8_R16Events
         lblEventTime(17) = lblEvent17Time
         lblEventTime(18) = lblEvent18Time
         lblEventTime(19) = lblEvent19Time
-        lblEventTime(NO_OF_EVENTS) = lblEvent20Time
+        lblEventTime(20) = lblEvent20Time
 
 
         lblEvent(1) = lblEvent1
@@ -61,7 +61,7 @@ Public Class pageR8_R16Events
         lblEvent(17) = lblEvent17
         lblEvent(18) = lblEvent18
         lblEvent(19) = lblEvent19
-        lblEvent(NO_OF_EVENTS) = lblEvent20
+        lblEvent(20) = lblEvent20
 
     End Sub
     '--------------------------------------------------------------------------------
