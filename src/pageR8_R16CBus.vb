@@ -526,7 +526,7 @@ Public Class pageR8_R16CBus
         ' Variables used in the validation
         Dim blnValid As Boolean
         Dim tbSelected As TextBox
-        Dim intCBusApplicationAddress, intCBusApplicationIdentity, intCBusFunctionality, intCBusIdentity, intCBusArgument As Integer
+        Dim intCBusEvent, intCBusApplicationIdentity, intCBusFunctionality, intCBusIdentity, intCBusArgument As Integer
 
         Dim intMaxEventCode As Integer
 
@@ -554,7 +554,7 @@ Public Class pageR8_R16CBus
             ' example 97115005 is event 97, Lighting, function 15, identity 005; 97116005030 adds
             ' argument 030.
             If tbSelected.Text.Length = 8 OrElse tbSelected.Text.Length = 11 Then
-                intCBusApplicationAddress = CInt(tbSelected.Text.Substring(0, 2))
+                intCBusEvent = CInt(tbSelected.Text.Substring(0, 2))
                 intCBusApplicationIdentity = CInt(tbSelected.Text.Substring(2, 1))
                 intCBusFunctionality = CInt(tbSelected.Text.Substring(3, 2))
                 intCBusIdentity = CInt(tbSelected.Text.Substring(5, 3))
@@ -563,7 +563,7 @@ Public Class pageR8_R16CBus
                     intCBusArgument = CInt(tbSelected.Text.Substring(8, 3))
                 End If
 
-                Select Case intCBusApplicationAddress
+                Select Case intCBusEvent
                     ' Accepted event codes match the event lists: zones 1 to 8 (or 16) unsealed,
                     ' 41 upward for the same zones with the area armed, 71 upward with the panel
                     ' disarmed, and 96 to 99 for panel-wide events. Event 0 is never accepted
@@ -674,26 +674,26 @@ Public Class pageR8_R16CBus
 
     Private Sub CBusEvent_SelectionChangeCommitted(ByVal sender As Object, ByVal e As EventArgs)
         Dim cboTag As ComboBox
-        Dim intOutputControlNumber, intApplicationIdentity As Integer
+        Dim intOutputControlNumber, intEventCode As Integer
 
         cboTag = CType(sender, ComboBox)
         intOutputControlNumber = CInt(cboTag.Tag)
 
         'Update Output Control text
-        intApplicationIdentity = CType(cboEvent(intOutputControlNumber).SelectedItem, ListItemNumeric).Value
+        intEventCode = CType(cboEvent(intOutputControlNumber).SelectedItem, ListItemNumeric).Value
         ' The event code becomes the first two digits, so choosing None (0) clears the whole
         ' value.
-        If intApplicationIdentity = 0 Then                                              'None
+        If intEventCode = 0 Then                                                        'None
             txtValue(intOutputControlNumber).Text = ""
         Else
             If txtValue(intOutputControlNumber).Text.Length < 8 Then                    'Enabling a disabled Output Control
                 ' A new output starts as Lighting, function 00 and identity 000 with no argument,
                 ' so choosing event 3 gives 03100000.
-                txtValue(intOutputControlNumber).Text = intApplicationIdentity.ToString("D2") & "100000"
+                txtValue(intOutputControlNumber).Text = intEventCode.ToString("D2") & "100000"
             Else
                 ' Only the two event digits are replaced; application, function, identity and any
                 ' argument are kept.
-                txtValue(intOutputControlNumber).Text = intApplicationIdentity.ToString("D2") _
+                txtValue(intOutputControlNumber).Text = intEventCode.ToString("D2") _
                         & txtValue(intOutputControlNumber).Text.Substring(2)
             End If
         End If
@@ -848,12 +848,12 @@ Public Class pageR8_R16CBus
     End Sub
 
     Private Sub txtArgument_Validating(ByVal sender As Object, ByVal e As CancelEventArgs)
-        Dim intFunctionality, intApplicationIdentity, intArgumentCode As Integer
+        Dim intFunctionality, intApplicationIdentity, intOutputControlNumber As Integer
 
-        intArgumentCode = CType(CType(sender, TextBox).Tag, Integer)
+        intOutputControlNumber = CType(CType(sender, TextBox).Tag, Integer)
 
-        intApplicationIdentity = CInt(txtValue(intArgumentCode).Text.Substring(2, 1))
-        intFunctionality = CInt(txtValue(intArgumentCode).Text.Substring(3, 2))
+        intApplicationIdentity = CInt(txtValue(intOutputControlNumber).Text.Substring(2, 1))
+        intFunctionality = CInt(txtValue(intOutputControlNumber).Text.Substring(3, 2))
         Dim intMaxArgument As Integer = 255
         ' Lighting functions from 20 upward limit the argument to 100, others to 255. The argument
         ' box is enabled only for 11-digit values, so the digits read here are present.
@@ -871,13 +871,13 @@ Public Class pageR8_R16CBus
     End Sub
 
     Private Sub txtArgument_Validated(ByVal sender As Object, ByVal e As EventArgs)
-        Dim intSlaveNumber As Integer
+        Dim intOutputControlNumber As Integer
 
         blnDataChanged = True
-        intSlaveNumber = CType(CType(sender, TextBox).Tag, Integer)
+        intOutputControlNumber = CType(CType(sender, TextBox).Tag, Integer)
         ' Everything from digit 8 onward is replaced by the argument text.
-        txtValue(intSlaveNumber).Text = txtValue(intSlaveNumber).Text.Substring(0, 8) _
-                        & txtArgument(intSlaveNumber).Text
+        txtValue(intOutputControlNumber).Text = txtValue(intOutputControlNumber).Text.Substring(0, 8) _
+                        & txtArgument(intOutputControlNumber).Text
 
     End Sub
 
@@ -886,22 +886,22 @@ Public Class pageR8_R16CBus
     ''' (None) and disables the rest of the row.
     ''' </summary>
     Private Sub UpdateOutputControlDisplay(ByVal OutputControlNumber As Integer)
-        Dim intApplicationCode, intApplicationIdentity, intFunctionality As Integer
+        Dim intEventCode, intApplicationIdentity, intFunctionality As Integer
 
         If txtValue(OutputControlNumber).Text.Length = 0 Then                                     'Empty Output Control
-            intApplicationCode = 0
+            intEventCode = 0
         Else
-            intApplicationCode = CInt(txtValue(OutputControlNumber).Text.Substring(0, 2))
+            intEventCode = CInt(txtValue(OutputControlNumber).Text.Substring(0, 2))
             intApplicationIdentity = CInt(txtValue(OutputControlNumber).Text.Substring(2, 1))
             intFunctionality = CInt(txtValue(OutputControlNumber).Text.Substring(3, 2))
         End If
-        FindComboItem(cboEvent(OutputControlNumber), intApplicationCode)
+        FindComboItem(cboEvent(OutputControlNumber), intEventCode)
         ' The lists are cleared each time because the application and function lists depend on the
         ' value shown.
         cboApplicationIdentity(OutputControlNumber).Items.Clear()
         cboFunctionality(OutputControlNumber).Items.Clear()
 
-        If intApplicationCode = 0 Then
+        If intEventCode = 0 Then
             cboApplicationIdentity(OutputControlNumber).Enabled = False
             cboFunctionality(OutputControlNumber).Enabled = False
             txtIdentity(OutputControlNumber).Enabled = False
