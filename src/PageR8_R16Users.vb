@@ -429,7 +429,7 @@ Public Class PageR8_R16Users
 
                 If intRow <= 15 Then
                     strSQL = strSQL & ", UserName = ?, UserType = " & bytUserType(intRow).ToString & ", UserOperation = " & bytUserOperation(intRow).ToString
-                    oCommand.Parameters.AddWithValue("@UserName", txtUserName(intRow).Text.ToString)
+                    oCommand.Parameters.AddWithValue("@UserName", txtUserName(intRow).Text)
                 End If
 
                 strSQL &= " WHERE CustomerID = " & Globals.cCustomer.CustomerID.ToString & " AND UserNumber = " & intRow.ToString

@@ -583,7 +583,7 @@ Public Class pageClients
 			i = CInt((CSng(txtProductVersion.Text) * 10))
 		End If
 
-		picLogo.Image = CType(LorroTix.getImageProductLogo(CType(cboProductType.SelectedValue, LorroTix.ProductModels)), Image)
+		picLogo.Image = LorroTix.getImageProductLogo(CType(cboProductType.SelectedValue, LorroTix.ProductModels))
 		picProduct.Image = LorroTix.getImageProduct(CType(cboProductType.SelectedValue, LorroTix.ProductModels), i)
 	End Sub
 
