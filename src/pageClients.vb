@@ -88,7 +88,6 @@ Public Class pageClients
     ''' Selects the item with the given ID, or clears the selection (-1) when no item matches.
     ''' </summary>
     Private Sub FindItem(ByVal cboCombo As ComboBox, ByVal intID As Integer)
-        Dim oItem As New RALTENORListItemNumeric
         Dim i As Integer
         Dim blnFound As Boolean
         For i = 0 To cboCombo.Items.Count - 1
@@ -105,7 +104,6 @@ Public Class pageClients
     ''' Same search as FindItem, but for product items, matched on Value.
     ''' </summary>
     Private Sub FindComboItem(ByVal cboCombo As ComboBox, ByVal intID As Integer)
-        Dim oItem As New ListItemNumeric
         Dim i As Integer
         Dim blnFound As Boolean
         For i = 0 To cboCombo.Items.Count - 1
