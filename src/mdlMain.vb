@@ -136,16 +136,16 @@ Module mdlMain
     '' Find a particular object in a ComboBox and assigns it to SelectedIndex
     Friend Sub FindComboItem(ByVal cboCombo As ComboBox, ByVal intID As Integer)
 
-        Dim intName As Integer
+        Dim intIndex As Integer
         Dim flgFound As Boolean
-        Dim intListItem As New ListItemNumeric
+        Dim oListItem As New ListItemNumeric
 
         ' Every item must be a ListItemNumeric, or the cast throws. The first matching Value wins.
         ' An empty list or no match leaves SelectedIndex at -1.
-        For intName = 0 To cboCombo.Items.Count - 1
-            intListItem = CType(cboCombo.Items(intName), ListItemNumeric)
-            If intListItem.Value = intID Then
-                cboCombo.SelectedIndex = intName
+        For intIndex = 0 To cboCombo.Items.Count - 1
+            oListItem = CType(cboCombo.Items(intIndex), ListItemNumeric)
+            If oListItem.Value = intID Then
+                cboCombo.SelectedIndex = intIndex
                 flgFound = True
                 Exit For
             End If
@@ -165,14 +165,14 @@ Module mdlMain
     '' Find a particular object in a ComboBox and assigns it to SelectedIndex
     Friend Sub FindComboItem(ByVal cboCombo As ComboBox, ByVal intID As Integer, ByVal DefaultValue As Integer)
 
-        Dim intName As Integer
+        Dim intIndex As Integer
         Dim flgFound As Boolean
-        Dim intListItem As New ListItemNumeric
+        Dim oListItem As New ListItemNumeric
 
-        For intName = 0 To cboCombo.Items.Count - 1
-            intListItem = CType(cboCombo.Items(intName), ListItemNumeric)
-            If intListItem.Value = intID Then
-                cboCombo.SelectedIndex = intName
+        For intIndex = 0 To cboCombo.Items.Count - 1
+            oListItem = CType(cboCombo.Items(intIndex), ListItemNumeric)
+            If oListItem.Value = intID Then
+                cboCombo.SelectedIndex = intIndex
                 flgFound = True
                 Exit For
             End If
