@@ -177,11 +177,11 @@ Public Class LorroTix
         End Select
     End Function
 
-    Shared Function getImageProductLogo(ByVal intProductNumber As ProductModels) As Bitmap
+    Shared Function getImageProductLogo(ByVal ProductModel As ProductModels) As Bitmap
 
         ' Among the D8 and D16 variants, only D8Version4 and D16 have a logo here. For example,
         ' D8Version5, D16Version5 and D16X4G return Nothing.
-        Select Case intProductNumber
+        Select Case ProductModel
             Case LorroTix.ProductModels.D8Version4
                 Return My.Resources.D8Logo103x46
             Case LorroTix.ProductModels.D16
