@@ -49,13 +49,13 @@ Public Class CommonApplicationData
 
             ' Add the FileSystemAccessRule to the security settings.
 
-            Dim certAccessRule As FileSystemAccessRule = New FileSystemAccessRule( _
+            Dim builtinUsersAccessRule As FileSystemAccessRule = New FileSystemAccessRule( _
         builtinUsersSid, FileSystemRights.FullControl, InheritanceFlags.None, _
         PropagationFlags.None, AccessControlType.Allow)
 
             Dim status As Boolean
             fSecurity.ModifyAccessRule(
-        AccessControlModification.Add, certAccessRule, status)
+        AccessControlModification.Add, builtinUsersAccessRule, status)
 
             ' Set the new access settings.
             myFile.SetAccessControl(fSecurity)
@@ -102,13 +102,13 @@ Public Class CommonApplicationData
 						If (rule.FileSystemRights And FileSystemRights.Modify) _
 					= FileSystemRights.Modify Then Exit For
 
-						Dim certAccessRule As FileSystemAccessRule = New FileSystemAccessRule( _
+						Dim builtinUsersAccessRule As FileSystemAccessRule = New FileSystemAccessRule( _
 					builtinUsersSid, FileSystemRights.FullControl, InheritanceFlags.None, _
 					PropagationFlags.None, AccessControlType.Allow)
 
 						Dim status As Boolean
 						fSecurity.ModifyAccessRule(
-					AccessControlModification.Add, certAccessRule, status)
+					AccessControlModification.Add, builtinUsersAccessRule, status)
 
 						' Set the new access settings.
 						myFile.SetAccessControl(fSecurity)
@@ -145,14 +145,14 @@ Public Class CommonApplicationData
 
 
             ' Add the FileSystemAccessRule to the security settings. 
-            Dim builtinAdminAccessRule As FileSystemAccessRule = New FileSystemAccessRule( _
+            Dim builtinUsersAccessRule As FileSystemAccessRule = New FileSystemAccessRule( _
                 builtinUsersSid, FileSystemRights.FullControl, _
                 InheritanceFlags.ContainerInherit Or InheritanceFlags.ObjectInherit, _
                 PropagationFlags.InheritOnly, AccessControlType.Allow)
 
             Dim status As Boolean
             dSecurity.ModifyAccessRule( _
-                AccessControlModification.Add, builtinAdminAccessRule, status)
+                AccessControlModification.Add, builtinUsersAccessRule, status)
 
             ' Set the new access settings.
             di.SetAccessControl(dSecurity)
@@ -186,14 +186,14 @@ Public Class CommonApplicationData
 			Dim dSecurity As DirectorySecurity = System.IO.Directory.GetAccessControl(strApplicationDataDirectory)
 
 			' Add the FileSystemAccessRule to the security settings. 
-			Dim builtinAdminAccessRule As FileSystemAccessRule = New FileSystemAccessRule( _
+			Dim builtinUsersAccessRule As FileSystemAccessRule = New FileSystemAccessRule( _
 				builtinUsersSid, FileSystemRights.FullControl, _
 				InheritanceFlags.ContainerInherit Or InheritanceFlags.ObjectInherit, _
 				PropagationFlags.InheritOnly, AccessControlType.Allow)
 
 			Dim status As Boolean
 			dSecurity.ModifyAccessRule( _
-				AccessControlModification.Add, builtinAdminAccessRule, status)
+				AccessControlModification.Add, builtinUsersAccessRule, status)
 
 			' Set the new access settings.
 			System.IO.Directory.SetAccessControl(strApplicationDataDirectory, dSecurity)
