@@ -40,9 +40,9 @@ Public Class StartTests
         Assert.Equal(2, clients.Rows.Count)
         Assert.Equal({"Ann", "22", "80"}, {clients.Rows(0)("Client").ToString(), clients.Rows(0)("LorroTixID").ToString(), clients.Rows(0)("ProductVersion").ToString()})
         Assert.Equal({"Bob", "Sampletown", "0123"}, {clients.Rows(1)("Client").ToString(), clients.Rows(1)("City").ToString(), clients.Rows(1)("AlarmPhone").ToString()})
-        Dim bobNow As Object = clients.Rows(1)("CustomerID")
-        Assert.Equal(123L, CLng(TestData.Query("SELECT AlarmSupervisoryTime FROM tblD8_D16 WHERE CustomerID = ?", bobNow).Rows(0)(0)))
-        Assert.Equal("9999", TestData.Query("SELECT ZoneIdCode FROM tblD8_D16Zones WHERE CustomerID = ? AND ZoneNumber = ?", bobNow, 16).Rows(0)(0).ToString())
+        Dim bobNewID As Object = clients.Rows(1)("CustomerID")
+        Assert.Equal(123L, CLng(TestData.Query("SELECT AlarmSupervisoryTime FROM tblD8_D16 WHERE CustomerID = ?", bobNewID).Rows(0)(0)))
+        Assert.Equal("9999", TestData.Query("SELECT ZoneIdCode FROM tblD8_D16Zones WHERE CustomerID = ? AND ZoneNumber = ?", bobNewID, 16).Rows(0)(0).ToString())
         Assert.Equal(16, TestData.Query("SELECT * FROM tblD8_D16Zones WHERE CustomerID = ?", clients.Rows(0)("CustomerID")).Rows.Count)
     End Sub
 
