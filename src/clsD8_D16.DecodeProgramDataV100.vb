@@ -374,7 +374,7 @@ Partial Friend Class clsD8_D16
                     ' word with this zone's bit set gives a value of 0 to 8. If no word has the
                     ' bit, or only the first does, the value is 0.
                     For UserOffsetPosition = 0 To 8
-                        If (getBigIndianValue16(bytPanelData, 45 + (UserOffsetPosition * 2)) And ZoneMask) > 0 Then TempValue = UserOffsetPosition
+                        If (getBigEndianValue16(bytPanelData, 45 + (UserOffsetPosition * 2)) And ZoneMask) > 0 Then TempValue = UserOffsetPosition
                     Next
 
                     'ZoneVibrationSensitivityValue
@@ -388,7 +388,7 @@ Partial Friend Class clsD8_D16
                     ' The same scan runs over four words from 65 (bytes 65-72) and gives an entry
                     ' delay type of 0 to 3.
                     For UserOffsetPosition = 0 To 3
-                        If (getBigIndianValue16(bytPanelData, 65 + (UserOffsetPosition * 2)) And ZoneMask) > 0 Then TempValue = UserOffsetPosition
+                        If (getBigEndianValue16(bytPanelData, 65 + (UserOffsetPosition * 2)) And ZoneMask) > 0 Then TempValue = UserOffsetPosition
                     Next
                     SQLStatement &= sqlEncode.getNewSQLByteV("ZoneEntryDelayType", TempValue, 1248 + LoopCounter, rowData)
 
@@ -425,7 +425,7 @@ Partial Friend Class clsD8_D16
                     SQLStatement &= sqlEncode.getNewSQLBooleanW16("ZoneInputEnable", 167, BitIndex, 1600 + LoopCounter, rowData)
 
                     'ZoneType
-                    Dim TempShortType As Integer = IIf((getBigIndianValue16(bytPanelData, 434) And ZoneMask) > 0, ZoneTypes.RadioReedSwitch, ZoneTypes.RadioPIR)
+                    Dim TempShortType As Integer = IIf((getBigEndianValue16(bytPanelData, 434) And ZoneMask) > 0, ZoneTypes.RadioReedSwitch, ZoneTypes.RadioPIR)
                     ' Each zone ID is 2 bytes from offset 234, read as four hex characters. Zone
                     ' 16 reads 264-265, ending just before the user codes at 266.
                     tempString = getHexString(bytPanelData, 234 + (LoopCounter * 2), 4)

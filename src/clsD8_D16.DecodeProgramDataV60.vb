@@ -346,7 +346,7 @@ Partial Friend Class clsD8_D16
                         ' set. It is spread over nine words at bytes 46-63. If the bit is set in
                         ' several words, the highest index wins; if it is set in none, the level
                         ' is 0.
-                        If (getBigIndianValue16(bytPanelData, 46 + (i * 2)) And value16) > 0 Then byt = i
+                        If (getBigEndianValue16(bytPanelData, 46 + (i * 2)) And value16) > 0 Then byt = i
                     Next i
                     ' The ...V helpers take an already computed value rather than a panel offset,
                     ' because the level is built from several words.
@@ -360,8 +360,8 @@ Partial Friend Class clsD8_D16
                     For i = 0 To 3
                         ' The value read here is not used. The test on the next line reads the
                         ' same word again.
-                        getBigIndianValue16(bytPanelData, 66 + (i * 2))
-                        If (getBigIndianValue16(bytPanelData, 66 + (i * 2)) And value16) > 0 Then byt = i
+                        getBigEndianValue16(bytPanelData, 66 + (i * 2))
+                        If (getBigEndianValue16(bytPanelData, 66 + (i * 2)) And value16) > 0 Then byt = i
                     Next i
                     SQL += SQLEncoder.getNewSQLByteV("ZoneEntryDelayType", byt, 1248 + EEPROMPosition, dr)
 
@@ -396,7 +396,7 @@ Partial Friend Class clsD8_D16
 
                     ' The zone type comes from one bit in the word at 499: set means reed switch,
                     ' clear means PIR.
-                    byt = IIf((getBigIndianValue16(bytPanelData, 499) And value16) > 0, ZoneTypes.RadioReedSwitch, ZoneTypes.RadioPIR)
+                    byt = IIf((getBigEndianValue16(bytPanelData, 499) And value16) > 0, ZoneTypes.RadioReedSwitch, ZoneTypes.RadioPIR)
                     ' Each zone ID is 2 bytes (4 hex digits) at 299 + 2 × (zone - 1). Zone 16 ends
                     ' at 330, just before the user codes at 331.
                     Dim strVal As String = DataConversion.getHexString(bytPanelData, 299 + (EEPROMPosition * 2), 4)

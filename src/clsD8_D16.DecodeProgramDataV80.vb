@@ -452,7 +452,7 @@ Partial Friend Class clsD8_D16
                     Dim bytIndex As Byte
                     bytIndex = 0
                     For I = 0 To 8
-                        If (getBigIndianValue16(bytPanelData, 46 + (I * 2)) And iBit) > 0 Then bytIndex = CByte(I)
+                        If (getBigEndianValue16(bytPanelData, 46 + (I * 2)) And iBit) > 0 Then bytIndex = CByte(I)
                     Next
                     SQLStatement &= SQLEncoder.getNewSQLByteV("ZoneVibrationSensitivityValue", bytIndex, 1216 + EEPROMPosition, DataRow)
 
@@ -466,8 +466,8 @@ Partial Friend Class clsD8_D16
                     ' from 0 to 3. As with sensitivity, the highest matching word wins, and the
                     ' result is 0 when no word has the bit.
                     For I = 0 To 3
-                        getBigIndianValue16(bytPanelData, 66 + (I * 2))
-                        If (getBigIndianValue16(bytPanelData, 66 + (I * 2)) And iBit) > 0 Then bytIndex = CByte(I)
+                        getBigEndianValue16(bytPanelData, 66 + (I * 2))
+                        If (getBigEndianValue16(bytPanelData, 66 + (I * 2)) And iBit) > 0 Then bytIndex = CByte(I)
                     Next
                     SQLStatement &= SQLEncoder.getNewSQLByteV("ZoneEntryDelayType", bytIndex, 1248 + EEPROMPosition, DataRow)
 
@@ -504,7 +504,7 @@ Partial Friend Class clsD8_D16
 
                     ' The bit in the word at 515 picks a reed switch type; otherwise the zone is
                     ' typed as a PIR.
-                    ZoneType = Microsoft.VisualBasic.IIf((getBigIndianValue16(bytPanelData, 515) And iBit) > 0, ZoneTypes.RadioReedSwitch, ZoneTypes.RadioPIR)
+                    ZoneType = Microsoft.VisualBasic.IIf((getBigEndianValue16(bytPanelData, 515) And iBit) > 0, ZoneTypes.RadioReedSwitch, ZoneTypes.RadioPIR)
                     ' Zone IDs are 2 bytes per zone at 315 + position * 2, read as 4 hex
                     ' characters. Zone 16 ends at 346, directly before the user code block at 347.
                     ' ZoneIdCode is appended last with no separator, so no Remove is needed.

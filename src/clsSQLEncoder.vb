@@ -21,7 +21,7 @@ Public Class clsSQLEncoder
 	End Function
 	Public Function getNewSQLBooleanW16(ByVal FieldName As String, ByVal Address As Integer, ByVal Bit As Integer, ByVal ProductOption As Integer, ByVal dbRow As DataRow) As String
 		' Bit may be 0 to 15, because it tests a 16-bit value.
-		Dim data16 As Integer = getBigIndianValue16(bytProductData, Address)
+		Dim data16 As Integer = getBigEndianValue16(bytProductData, Address)
 
 		Return FieldName & " = " & (CheckData.CheckBoolean((data16 And CInt(2 ^ Bit)) <> 0, CBool(dbRow.Item(FieldName)), ProductOption)).ToString & ", "
 	End Function
@@ -78,7 +78,7 @@ Public Class clsSQLEncoder
 		Return FieldName & " = '" & Replace(CheckData.CheckString(DataConversion.getPhoneNoOrIPAddressString(bytProductData, Address, Length), dbRow.Item(FieldName).ToString, ProductOption), "'", "''") & "', "
 	End Function
 
-	Public Shared Function getBigIndianValue16(ByVal DataArray() As Byte, ByVal MSBAddress As Integer) As Integer
+	Public Shared Function getBigEndianValue16(ByVal DataArray() As Byte, ByVal MSBAddress As Integer) As Integer
 		' Reads a big-endian 16-bit value, so both MSBAddress and MSBAddress + 1 must be in range.
 		' For example, &H01 and &H02 give 258.
 		Return DataArray(MSBAddress) * 256 + DataArray(MSBAddress + 1)

@@ -1,5 +1,5 @@
 ' Stands in for an alarm panel, and with --modem for the Hayes modem in front of it, at the far end
-' of a socat pty pair. It answers the packet protocol as the program's clsPacket (src/clsEco8x.10.vb)
+' of a socat pty pair. It answers the packet protocol as the program's clsPacket (src/clsEco8x.DecodeEventsEnumsAndPacket.vb)
 ' frames it and as pageUDLoad.vb and ModemComms.vb use it: identity, EEPROM read, write and save into
 ' a memory image file, events data, validate/callback with the client account number and hang-up;
 ' with --modem it first answers the AT commands (OK, CONNECT, RING for a call back, NO CARRIER).
