@@ -54,6 +54,30 @@ Public Class D8D16PageTests
     End Sub
 
     ''' <summary>
+    ''' A number past the Integer range typed in a numeric box is refused with one message, and the
+    ''' stored value stays.
+    ''' </summary>
+    <Fact>
+    Public Sub NumberPastTheIntegerRangeIsRefusedAndTheStoredValueStays()
+        TestData.UseFreshDatabase()
+        Dim customer As clsCustomer = TestData.AddClient("Client", LorroTix.ProductModels.D16, 80)
+        Dim product As ILorroTix = LorroTix.getProductClass(LorroTix.ProductModels.D16)
+        product.ResetProductOptionsChanged()
+        Dim stored As Object = TestData.Query("SELECT AlarmResetTime FROM tblD8_D16 WHERE CustomerID = ?", customer.CustomerID).Rows(0)(0)
+
+        Dim messages As List(Of String) = OnPage(product, "Main",
+            Sub(page)
+                Dim edited As System.Windows.Forms.Control = page.Controls.Find("txtAlarmResetTime", True)(0)
+                edited.Focus()
+                edited.Text = "99999999999"
+                page.SelectNextControl(edited, True, True, True, True)
+            End Sub)
+
+        Assert.Single(messages)
+        Assert.Equal(stored, TestData.Query("SELECT AlarmResetTime FROM tblD8_D16 WHERE CustomerID = ?", customer.CustomerID).Rows(0)(0))
+    End Sub
+
+    ''' <summary>
     ''' Every page of the tree opens without an error, even with every option marked as changed (as
     ''' after a receive that changed them all), and none of its input controls lies under another.
     ''' </summary>
