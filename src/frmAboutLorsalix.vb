@@ -1,6 +1,6 @@
 Public Class frmAboutLorsalix
 
-    Private Sub frmAbout_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmAboutLorsalix_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
             Me.Text = "About " & My.Application.Info.Title
             ' Owner is Nothing unless the form is shown with an owner; the icon is then

@@ -6,7 +6,7 @@ Partial Public Class pageD8_D16AutoTime
     ''' data is loaded and compared. Each version branch must set every label it touches, because
     ''' neither branch falls back to designer text.
     ''' </summary>
-    Private Sub pageD8_D16AuxilaryOutput_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub pageD8_D16AutoTime_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' This is set before RefreshFormData and CheckChanges run, so anything they read of it
         ' already sees the page as loaded.
         blnFormLoaded = True

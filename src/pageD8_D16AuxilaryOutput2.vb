@@ -13,7 +13,7 @@ Public Class pageD8_D16AuxilaryOutput2
     ''' The flag must be set before RefreshFormData, because that method does nothing until the page
     ''' has loaded. Any earlier outside call is ignored.
     ''' </summary>
-    Private Sub pageD8_D16AuxilaryOutput_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub pageD8_D16AuxilaryOutput2_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         blnFormLoaded = True
         RefreshFormData()
         CheckChanges()

@@ -28,7 +28,7 @@ Public Class pageD8_D16AuxilaryOutputV60
     ''' blnFormLoaded must be set before RefreshFormData runs, because RefreshFormData exits at once
     ''' while the flag is False.
     ''' </summary>
-    Private Sub pageD8_D16AuxilaryOutput_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub pageD8_D16AuxilaryOutputV60_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         blnFormLoaded = True
 
         ' From version 100, the telephone-line-fail option and the eight telephone remote toggles

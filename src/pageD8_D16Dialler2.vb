@@ -11,7 +11,7 @@ Public Class pageD8_D16Dialler2
     ''' </summary>
     Private blnDataChanged, blnFormLoaded As Boolean
 
-    Private Sub pageD8_D16Dialler_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub pageD8_D16Dialler2_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' This must be set before RefreshFormData, which does nothing while the flag is False.
         blnFormLoaded = True
 

@@ -28,7 +28,7 @@ Public Class pageD8_D16DiallerV100
     ''' AddHandler rather than Handles. Each box gets exactly one of each, chosen by version. From
     ''' 110 on, the rules also allow IP addresses.
     ''' </summary>
-    Private Sub pageD8_D16Dialler_Load(sender As Object, e As EventArgs) Handles Me.Load
+    Private Sub pageD8_D16DiallerV100_Load(sender As Object, e As EventArgs) Handles Me.Load
         ' Must be set before RefreshFormData runs at the end of this handler, or that call returns
         ' without loading anything.
         blnFormLoaded = True

@@ -11,7 +11,7 @@ Partial Public Class pageD8_D16MainOptions
 
 #Region " Form Functions "
 
-    Private Sub pageD8_D16Main_Load(
+    Private Sub pageD8_D16MainOptions_Load(
         ByVal sender As System.Object,
         ByVal e As System.EventArgs) Handles MyBase.Load
 

@@ -403,7 +403,7 @@ Public Class pageEco8Zones
 
 #Region "Form Events"
 
-  Private Sub pageEcco8Zones_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+  Private Sub pageEco8Zones_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
     ReDim strZoneIdCode(intNumberOfZones)
     Dim bmpThumbnail As Bitmap
     bmpThumbnail = CType(Me.picVibrationSensor.Image, Bitmap)
