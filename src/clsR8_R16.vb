@@ -2094,9 +2094,10 @@ Implements ILorroTix
                 ' bytes 03 and E8 give 1000.
                 intTime = (bytEventsData(intOffset + 1) * 256 + bytEventsData(intOffset + 2))
                 ' A stamp larger than the current timer reading is treated as coming from before
-                ' the 16-bit counter rolled over, so 65536 is added to it before the subtraction.
+                ' the 16-bit counter rolled over, so 65536 is taken from it before the subtraction.
+                ' For example, a timer of 10 and a stamp of 65530 give an event 16 minutes ago.
                 If intTime > intPanelTimer Then
-                    intTime += 65536
+                    intTime -= 65536
                 End If
 
                 intTime = intPanelTimer - intTime 'Number of minutes ago

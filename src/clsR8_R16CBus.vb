@@ -1186,7 +1186,7 @@ Friend Class clsR8_R16CBus
                 bytEventData = bytPanelData(intOffset)
                 ' The stamp is 16 bits, high byte first, the same format as the timer.
                 intHours = CInt(bytPanelData(intOffset + 1)) * 256 + bytPanelData(intOffset + 2)
-                If intHours > intPanelTimer Then intHours += 65536
+                If intHours > intPanelTimer Then intHours -= 65536
                 intHours = intPanelTimer - intHours
                 ' One step of the panel timer is 600,000,000 ticks of 100 ns, which is one minute.
                 ' The event time is dateCurrentTime less the difference in minutes: timer 300 and

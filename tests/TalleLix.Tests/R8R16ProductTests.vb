@@ -100,6 +100,29 @@ Public Class R8R16ProductTests
         End If
     End Sub
 
+    ''' <summary>
+    ''' An event stamped before the panel's 16-bit minute timer rolled over (timer 10, stamp 65530)
+    ''' is stored 16 minutes before the moment the timer was read, not in the future.
+    ''' </summary>
+    <Theory>
+    <InlineData(LorroTix.ProductModels.R16, 20)>
+    <InlineData(LorroTix.ProductModels.R16CBus, 10)>
+    Public Sub EventStampedBeforeTheTimerWrappedLiesInThePast(Model As LorroTix.ProductModels, Version As Integer)
+        TestData.UseFreshDatabase()
+        Dim customer As clsCustomer = TestData.AddClient("Client", Model, Version)
+        Dim product As ILorroTix = LorroTix.getProductClass(Model)
+        Dim events(62) As Byte
+        Array.Copy(New Byte() {&H41, 255, 250}, 0, events, 3, 3)
+
+        Dim before As Date = Date.Now
+        product.UpdateProductData(customer, LorroTix.ProductDataTypes.EventsTime, New Byte() {1, 0, 10})
+        Dim after As Date = Date.Now
+        product.UpdateProductData(customer, LorroTix.ProductDataTypes.EventsHistoryData, events)
+
+        Dim stored As New Date(CLng(TestData.Query("SELECT EventTime FROM tblR8_R16Events WHERE CustomerID = ? AND EventNumber = 1", customer.CustomerID).Rows(0)(0)))
+        Assert.InRange(stored, before.AddMinutes(-16), after.AddMinutes(-16))
+    End Sub
+
     Private Sub SetOption(Customer As clsCustomer, Table As String, Number As Integer, Column As String, Value As Object)
         Assert.Equal(1, TestData.Execute("UPDATE " & Table & " SET " & Column & " = ? WHERE CustomerID = ?" & RowCondition(Table), Value, Customer.CustomerID, Number))
     End Sub
