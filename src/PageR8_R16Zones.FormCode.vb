@@ -377,9 +377,10 @@ Partial Public Class PageR8_R16Zones
                 drR8_R16Zones = cmR8_R16Zones.ExecuteReader
                 ' If a zone has no row, its controls are left as they were, not cleared.
                 If drR8_R16Zones.Read Then
-                    ' CInt and CBool throw on a DBNull field, which ends the loop, so later zones
+                    ' A DBNull type or entry delay type reads as 0, so the loop goes on to later
+                    ' zones. CBool throws on a DBNull field, which ends the loop, so later zones
                     ' keep whatever the controls held before.
-                    intZoneType = CInt(drR8_R16Zones!ZoneType)
+                    intZoneType = CInt(Val(drR8_R16Zones!ZoneType.ToString))
                     'filter sensor type
                     FindComboItem(cboZoneType(indexZone), intZoneType)
                     ' A zone stored as Unprogrammed (0) is shown with its type combo disabled, so
@@ -389,7 +390,7 @@ Partial Public Class PageR8_R16Zones
                     Else
                         cboZoneType(indexZone).Enabled = True
                     End If
-                    FindComboItem(cboZoneEntryDelayType(indexZone), CInt(drR8_R16Zones!ZoneEntryDelayType))
+                    FindComboItem(cboZoneEntryDelayType(indexZone), CInt(Val(drR8_R16Zones!ZoneEntryDelayType.ToString)))
                     chkZoneLockout(indexZone).Checked = CBool(drR8_R16Zones!ZoneLockout)
                     chkZoneOperateMonitor(indexZone).Checked = CBool(drR8_R16Zones!ZoneOperateMonitor)
                     chkZoneOperate24Hours(indexZone).Checked = CBool(drR8_R16Zones!ZoneOperate24Hours)
@@ -432,10 +433,12 @@ Partial Public Class PageR8_R16Zones
             ' Every shown zone is written on each save, not just the edited ones.
             For i As Integer = 1 To intNumberOfZones
 
+                ' A combo with no selection has no ? mark and no parameter, so its column keeps
+                ' the stored value.
                 dataupdate = "UPDATE tblR8_R16Zones SET " _
-                 & "ZoneType = ?" _
-                 & ", ZoneEntryDelayType = ?" _
-                 & ", ZoneLockout = ?" _
+                 & If(cboZoneType(i).SelectedItem Is Nothing, "", "ZoneType = ?, ") _
+                 & If(cboZoneEntryDelayType(i).SelectedItem Is Nothing, "", "ZoneEntryDelayType = ?, ") _
+                 & "ZoneLockout = ?" _
                  & ", ZoneOperateMonitor = ?" _
                  & ", ZoneOperate24Hours = ?" _
                  & ", ZoneOperateDay = ?" _
@@ -450,8 +453,8 @@ Partial Public Class PageR8_R16Zones
                 cmR8Zones.Parameters.Clear()
                 ' OLE DB matches these by position to the ? marks, not by name, so the
                 ' AddWithValue order must follow the SET list and then the WHERE clause.
-                cmR8Zones.Parameters.AddWithValue("@ZoneType", CType(cboZoneType(i).SelectedItem, ListItemNumeric).Value)
-                cmR8Zones.Parameters.AddWithValue("@ZoneEntryDelayType", CType(cboZoneEntryDelayType(i).SelectedItem, ListItemNumeric).Value)
+                If cboZoneType(i).SelectedItem IsNot Nothing Then cmR8Zones.Parameters.AddWithValue("@ZoneType", CType(cboZoneType(i).SelectedItem, ListItemNumeric).Value)
+                If cboZoneEntryDelayType(i).SelectedItem IsNot Nothing Then cmR8Zones.Parameters.AddWithValue("@ZoneEntryDelayType", CType(cboZoneEntryDelayType(i).SelectedItem, ListItemNumeric).Value)
                 cmR8Zones.Parameters.AddWithValue("@ZoneLockout", chkZoneLockout(i).Checked)
                 cmR8Zones.Parameters.AddWithValue("@ZoneOperateMonitor", chkZoneOperateMonitor(i).Checked)
                 cmR8Zones.Parameters.AddWithValue("@ZoneOperate24Hours", chkZoneOperate24Hours(i).Checked)

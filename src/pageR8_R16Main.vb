@@ -95,10 +95,10 @@ Public Class pageR8_R16Main
                         txtAlarmExitDelayTime.Text = DBDataReader("AlarmExitDelayTime").ToString
                         txtAlarmResetTime.Text = DBDataReader("AlarmResetTime").ToString
                         txtAlarmSupervisoryTime.Text = DBDataReader("AlarmSupervisoryTime").ToString
-                        ' A null column throws on conversion. The message box is shown and the
-                        ' controls after it are not loaded.
-                        FindComboItem(cboAlarmDoorBellVolume, CInt(DBDataReader("AlarmDoorBellVolume")))
-                        FindComboItem(cboAlarmDoorBellType, CInt(DBDataReader("AlarmDoorBellType")))
+                        ' A null column reads as 0, which matches no item and leaves the combo
+                        ' box with no selection; the controls after it are still loaded.
+                        FindComboItem(cboAlarmDoorBellVolume, CInt(Val(DBDataReader("AlarmDoorBellVolume").ToString)))
+                        FindComboItem(cboAlarmDoorBellType, CInt(Val(DBDataReader("AlarmDoorBellType").ToString)))
                         chkAlarmEntryBeeps.Checked = CBool(DBDataReader("AlarmEntryBeeps"))
                         chkAlarmTamperLockout.Checked = CBool(DBDataReader("AlarmTamperLockout"))
                         chkAlarmAutoExclude.Checked = CBool(DBDataReader("AlarmAutoExclude"))
@@ -143,15 +143,16 @@ Public Class pageR8_R16Main
 
         ' Only the four time fields go in as parameters. OleDb binds the ? markers by position and
         ' ignores the names, so the AddWithValue calls below must stay in the same order as the
-        ' markers. Check boxes are written as the literal text True or False.
+        ' markers. Check boxes are written as the literal text True or False. A combo box with no
+        ' selection leaves its column as stored.
         sqlString = "UPDATE tblR8_R16Main " & _
                     "SET AlarmEntryDelayTime = ?" & _
                     ", AlarmExitDelayTime = ?" & _
                     ", AlarmResetTime = ?" & _
-                    ", AlarmSupervisoryTime = ?" & _
-                    ", AlarmDoorBellVolume = " & DirectCast(cboAlarmDoorBellVolume.SelectedItem, ListItemNumeric).Value.ToString & _
-                    ", AlarmDoorBellType = " & DirectCast(cboAlarmDoorBellType.SelectedItem, ListItemNumeric).Value.ToString & _
-                    ", AlarmEntryBeeps = " & chkAlarmEntryBeeps.Checked.ToString & _
+                    ", AlarmSupervisoryTime = ?, " & _
+                    ComboFragment("AlarmDoorBellVolume", cboAlarmDoorBellVolume) & _
+                    ComboFragment("AlarmDoorBellType", cboAlarmDoorBellType) & _
+                    "AlarmEntryBeeps = " & chkAlarmEntryBeeps.Checked.ToString & _
                     ", AlarmTamperLockout = " & chkAlarmTamperLockout.Checked.ToString & _
                     ", AlarmAutoExclude = " & chkAlarmAutoExclude.Checked.ToString & _
                     ", AlarmDisableBacklighting = " & chkAlarmDisableBacklighting.Checked.ToString & _

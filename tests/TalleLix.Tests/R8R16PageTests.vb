@@ -68,6 +68,61 @@ Public Class R8R16PageTests
     End Sub
 
     ''' <summary>
+    ''' A list whose stored value matches none of its items (a door bell volume of 0, as a blank
+    ''' image leaves it, or zone type 2) shows no selection; saving keeps that stored value and
+    ''' writes the other changes of the page, on later zones too.
+    ''' </summary>
+    <Fact>
+    Public Sub AListWithNoSelectionKeepsItsStoredValueOnSave()
+        TestData.UseFreshDatabase()
+        Dim id As Integer = TestData.AddClient("Client", LorroTix.ProductModels.R8, 19).CustomerID
+        TestData.Execute("UPDATE tblR8_R16Main SET AlarmDoorBellVolume = 0 WHERE CustomerID = ?", id)
+        TestData.Execute("UPDATE tblR8_R16Zones SET ZoneType = 2 WHERE CustomerID = ? AND ZoneNumber = 3", id)
+
+        Assert.Empty(ShowScreen(FromClientPage(LorroTix.ProductModels.R8), LorroTix.PagesToShow.FirstPage,
+            Sub(screen)
+                Dim main As pageR8_R16Main = SelectPage(Of pageR8_R16Main)(screen, "Main")
+                Type(main.txtAlarmResetTime, "7")
+                Dim zones As PageR8_R16Zones = SelectPage(Of PageR8_R16Zones)(screen, "Zones")
+                zones.chkZone3Lockout.Focus() : zones.chkZone3Lockout.Checked = True
+                zones.chkZone8Lockout.Focus() : zones.chkZone8Lockout.Checked = True
+                screen.btnCloseProductForms.PerformClick()
+            End Sub))
+
+        Assert.Equal({"7", "0"}, Row("SELECT AlarmResetTime, AlarmDoorBellVolume FROM tblR8_R16Main WHERE CustomerID = ?", id))
+        Assert.Equal({"2", "True"}, Row("SELECT ZoneType, ZoneLockout FROM tblR8_R16Zones WHERE CustomerID = ? AND ZoneNumber = 3", id))
+        Assert.Equal({"True"}, Row("SELECT ZoneLockout FROM tblR8_R16Zones WHERE CustomerID = ? AND ZoneNumber = 8", id))
+    End Sub
+
+    ''' <summary>
+    ''' A client whose door bell volume or zone type is NULL, shown after another client, gets the
+    ''' rest of its row on the pages, not the other client's values.
+    ''' </summary>
+    <Fact>
+    Public Sub ANullColumnAfterAnotherClientLoadsTheRestOfTheRow()
+        TestData.UseFreshDatabase()
+        Dim first As clsCustomer = TestData.AddClient("First", LorroTix.ProductModels.R8, 19)
+        TestData.Execute("UPDATE tblR8_R16Main SET AlarmShortFire = 1 WHERE CustomerID = ?", first.CustomerID)
+        TestData.Execute("UPDATE tblR8_R16Zones SET ZoneLockout = 1 WHERE CustomerID = ? AND ZoneNumber = 8", first.CustomerID)
+        Dim second As clsCustomer = TestData.AddClient("Second", LorroTix.ProductModels.R8, 19)
+        TestData.Execute("UPDATE tblR8_R16Main SET AlarmDoorBellVolume = NULL WHERE CustomerID = ?", second.CustomerID)
+        TestData.Execute("UPDATE tblR8_R16Zones SET ZoneType = NULL WHERE CustomerID = ? AND ZoneNumber = 3", second.CustomerID)
+        Globals.cCustomer = first
+
+        Assert.Empty(ShowScreen(FromClientPage(LorroTix.ProductModels.R8), LorroTix.PagesToShow.FirstPage,
+            Sub(screen)
+                Dim main As pageR8_R16Main = SelectPage(Of pageR8_R16Main)(screen, "Main")
+                Dim zones As PageR8_R16Zones = SelectPage(Of PageR8_R16Zones)(screen, "Zones")
+                Globals.cCustomer = second
+                main.RefreshFormData()
+                zones.RefreshFormData()
+                Assert.Equal({-1, 0}, {main.cboAlarmDoorBellVolume.SelectedIndex, main.cboAlarmDoorBellType.SelectedIndex})
+                Assert.False(main.chkAlarmShortFire.Checked)
+                Assert.False(zones.chkZone8Lockout.Checked)
+            End Sub))
+    End Sub
+
+    ''' <summary>
     ''' Options that a received panel image changes are marked red on their pages when the screen
     ''' shows them; the options next to them stay as they were.
     ''' </summary>
