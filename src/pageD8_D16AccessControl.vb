@@ -36,7 +36,7 @@ Public Class pageD8_D16AccessControl
         Select Case Globals.cCustomer.ProductModel
             ' D8 models have no zones 9 to 16, so those boxes are hidden. For every other model
             ' they stay visible.
-            Case LorroTix.ProductModels.D8, LorroTix.ProductModels.D8Version4, LorroTix.ProductModels.D8Voice, LorroTix.ProductModels.D8Version5
+            Case LorroTix.ProductModels.D8, LorroTix.ProductModels.D8Version4, LorroTix.ProductModels.D8Voice, LorroTix.ProductModels.D8Version5, LorroTix.ProductModels.D8X3G, LorroTix.ProductModels.D8X4G
                 chkAccessDoorZone9.Visible = False
                 chkAccessDoorZone10.Visible = False
                 chkAccessDoorZone11.Visible = False
@@ -47,7 +47,7 @@ Public Class pageD8_D16AccessControl
                 chkAccessDoorZone16.Visible = False
         End Select
         Select Case Globals.cCustomer.ProductModel
-            Case LorroTix.ProductModels.D8, LorroTix.ProductModels.D8Version5, LorroTix.ProductModels.D8Version4, LorroTix.ProductModels.D8Voice, LorroTix.ProductModels.D16, LorroTix.ProductModels.D16Version5, LorroTix.ProductModels.D16Voice
+            Case LorroTix.ProductModels.D8, LorroTix.ProductModels.D8Version5, LorroTix.ProductModels.D8Version4, LorroTix.ProductModels.D8Voice, LorroTix.ProductModels.D16, LorroTix.ProductModels.D16Version5, LorroTix.ProductModels.D16Voice, LorroTix.ProductModels.D8X3G, LorroTix.ProductModels.D16X3G, LorroTix.ProductModels.D8X4G, LorroTix.ProductModels.D16X4G
                 ' At version 80 or later, Aux 5-8 and the two DOTL options get full labels and are
                 ' enabled. Below that they stay visible but disabled, with the code-only label.
                 ' Their values are still loaded and saved either way.
@@ -212,7 +212,7 @@ Public Class pageD8_D16AccessControl
                         chkAccessDoorZone8.Checked = CBool(.Item("AccessDoorZone8"))
                         ' Zones 9 to 16 are read only for these models, and other models leave
                         ' those boxes untouched. This list must match the one in UpdateDatabase.
-                        If (Globals.cCustomer.ProductModel = LorroTix.ProductModels.D16) OrElse (Globals.cCustomer.ProductModel = LorroTix.ProductModels.D16xCBus) OrElse (Globals.cCustomer.ProductModel = LorroTix.ProductModels.D16Voice) Then
+                        If (Globals.cCustomer.ProductModel = LorroTix.ProductModels.D16) OrElse (Globals.cCustomer.ProductModel = LorroTix.ProductModels.D16xCBus) OrElse (Globals.cCustomer.ProductModel = LorroTix.ProductModels.D16Voice) OrElse (Globals.cCustomer.ProductModel = LorroTix.ProductModels.D16Version5) OrElse (Globals.cCustomer.ProductModel = LorroTix.ProductModels.D16X3G) OrElse (Globals.cCustomer.ProductModel = LorroTix.ProductModels.D16X4G) Then
                             chkAccessDoorZone9.Checked = CBool(.Item("AccessDoorZone9"))
                             chkAccessDoorZone10.Checked = CBool(.Item("AccessDoorZone10"))
                             chkAccessDoorZone11.Checked = CBool(.Item("AccessDoorZone11"))
@@ -239,7 +239,7 @@ Public Class pageD8_D16AccessControl
                                 If Globals.cCustomer.Version >= 11 Then
                                     chkAccessReaderEnableStrobe.Checked = CBool(.Item("AccessReaderEnableStrobe"))
                                 End If
-                            Case LorroTix.ProductModels.D16, LorroTix.ProductModels.D8, LorroTix.ProductModels.D8Version4, LorroTix.ProductModels.D8Version5, LorroTix.ProductModels.D16Version5, LorroTix.ProductModels.D8Voice, LorroTix.ProductModels.D16Voice
+                            Case LorroTix.ProductModels.D16, LorroTix.ProductModels.D8, LorroTix.ProductModels.D8Version4, LorroTix.ProductModels.D8Version5, LorroTix.ProductModels.D16Version5, LorroTix.ProductModels.D8Voice, LorroTix.ProductModels.D16Voice, LorroTix.ProductModels.D8X3G, LorroTix.ProductModels.D16X3G, LorroTix.ProductModels.D8X4G, LorroTix.ProductModels.D16X4G
                                 If Globals.cCustomer.Version >= 53 Then
                                     chkAccessReaderEnableStrobe.Checked = CBool(.Item("AccessReaderEnableStrobe"))
                                 End If
@@ -307,7 +307,7 @@ Public Class pageD8_D16AccessControl
         strSQL &= "AccessDoorZone8 = " & chkAccessDoorZone8.Checked.ToString & ", "
         ' For models outside this list, zone 9 to 16 columns are left out of the statement and
         ' keep their stored values.
-        If (Globals.cCustomer.ProductModel = LorroTix.ProductModels.D16) OrElse (Globals.cCustomer.ProductModel = LorroTix.ProductModels.D16xCBus) OrElse (Globals.cCustomer.ProductModel = LorroTix.ProductModels.D16Voice) Then
+        If (Globals.cCustomer.ProductModel = LorroTix.ProductModels.D16) OrElse (Globals.cCustomer.ProductModel = LorroTix.ProductModels.D16xCBus) OrElse (Globals.cCustomer.ProductModel = LorroTix.ProductModels.D16Voice) OrElse (Globals.cCustomer.ProductModel = LorroTix.ProductModels.D16Version5) OrElse (Globals.cCustomer.ProductModel = LorroTix.ProductModels.D16X3G) OrElse (Globals.cCustomer.ProductModel = LorroTix.ProductModels.D16X4G) Then
             strSQL &= "AccessDoorZone9 = " & chkAccessDoorZone9.Checked.ToString & ", "
             strSQL &= "AccessDoorZone10 = " & chkAccessDoorZone10.Checked.ToString & ", "
             strSQL &= "AccessDoorZone11 = " & chkAccessDoorZone11.Checked.ToString & ", "

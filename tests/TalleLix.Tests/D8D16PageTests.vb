@@ -22,6 +22,8 @@ Public Class D8D16PageTests
     <InlineData(LorroTix.ProductModels.D16, 100, "Dialler", "chkDiallerTestCallEnabled", "tblD8_D16Dialler", "DiallerTestCallEnabled", 0, "True")>
     <InlineData(LorroTix.ProductModels.D16xCBus, 14, "Zones", "chkZone3Lockout", "tblD8_D16Zones", "ZoneLockout", 3, "True")>
     <InlineData(LorroTix.ProductModels.D16xCBus, 14, "C-Bus", "chkCBusEnable", "tblD16CBus", "CBusEnable", 0, "True")>
+    <InlineData(LorroTix.ProductModels.D16Version5, 55, "AccessControl", "chkAccessDoorZone9", "tblD8_D16AccessControl", "AccessDoorZone9", 0, "True")>
+    <InlineData(LorroTix.ProductModels.D16X4G, 100, "AccessControl", "chkAccessDoorZone9", "tblD8_D16AccessControl", "AccessDoorZone9", 0, "True", "AccessReaderEnableStrobe = 1")>
     Public Sub PageEditIsSavedOnCloseAndShownAgain(Model As LorroTix.ProductModels, Version As Integer, Node As String, ControlName As String,
                                                    Table As String, Column As String, Number As Integer, Value As String, Optional Before As String = Nothing)
         TestData.UseFreshDatabase()
