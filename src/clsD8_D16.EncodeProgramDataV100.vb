@@ -593,10 +593,10 @@ Partial Friend Class clsD8_D16
 
                     ' D8_EEPROM_ZONE_FLAGS_9
                     If index <= 8 Then
-                        ' No-memory warnings are kept for zones 1 to 8 only, so only byte 140 is
-                        ' set here.
+                        ' No-memory warnings are kept for zones 1 to 8 only, in the single byte
+                        ' 139 (byte 140 starts reader 1's user bitmap).
                         If dr("ZoneNoMemoryWarning") = True Then
-                            bData(139 + i) += bitValue
+                            bData(139) += bitValue
                         End If
                     End If
 

@@ -60,6 +60,30 @@ Public Class D8D16ProductTests
         Assert.True(CBool(TestData.Query("SELECT " & Column & " FROM " & Table & where, customer.CustomerID).Rows(0)(0)))
     End Sub
 
+    ''' <summary>
+    ''' From version 100, zone 1's no-memory warning (byte 139) and user 1's reader 1 enable (byte
+    ''' 140) go out in their own bytes and both come back.
+    ''' </summary>
+    <Fact>
+    Public Sub ZoneNoMemoryWarningAndReader1UserAreBothDecodedBack()
+        TestData.UseFreshDatabase()
+        Dim customer As clsCustomer = TestData.AddClient("Flags", LorroTix.ProductModels.D16, 100)
+        Dim product As ILorroTix = LorroTix.getProductClass(customer.ProductModel)
+        TestData.Execute("UPDATE tblD8_D16Zones SET ZoneNoMemoryWarning = ? WHERE CustomerID = ? AND ZoneNumber = 1", True, customer.CustomerID)
+        TestData.Execute("UPDATE tblD8_D16Users SET UserReader1Enable = ? WHERE CustomerID = ? AND UserNumber = 1", True, customer.CustomerID)
+
+        Dim memory() As Byte = Nothing
+        Assert.Empty(TestData.CloseDialogs(Sub() memory = CType(product.getProductData(customer, LorroTix.ProductDataTypes.ProgramOptionsData), Byte())))
+        Assert.Equal({1, 1}, {memory(139) And 1, memory(140) And 1})
+
+        TestData.Execute("UPDATE tblD8_D16Zones SET ZoneNoMemoryWarning = ? WHERE CustomerID = ?", False, customer.CustomerID)
+        TestData.Execute("UPDATE tblD8_D16Users SET UserReader1Enable = ? WHERE CustomerID = ?", False, customer.CustomerID)
+        Assert.Empty(TestData.CloseDialogs(Sub() product.UpdateProductData(customer, LorroTix.ProductDataTypes.ProgramOptionsData, memory)))
+        Dim users As DataTable = TestData.Query("SELECT UserReader1Enable FROM tblD8_D16Users WHERE CustomerID = ? AND UserNumber IN (1, 2) ORDER BY UserNumber", customer.CustomerID)
+        Assert.True(CBool(TestData.Query("SELECT ZoneNoMemoryWarning FROM tblD8_D16Zones WHERE CustomerID = ? AND ZoneNumber = 1", customer.CustomerID).Rows(0)(0)))
+        Assert.Equal({True, False}, {CBool(users.Rows(0)(0)), CBool(users.Rows(1)(0))})
+    End Sub
+
     <Fact>
     Public Sub FactoryDefaultResetsOptionsAndUserAreasAndKeepsUsersEventsClockAndStatus()
         TestData.UseFreshDatabase()
