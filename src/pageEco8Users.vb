@@ -354,7 +354,7 @@ Public Class pageEco8Users
                 ' On last pass (or first pass if we only have 3 fields), set the loop
                 ' variable to the value of those fields
                 If intLoop > intNumberOfUsers Then intLoop = InstallerCode
-                Command.CommandText = "SELECT * from tblEco8Users WHERE CustomerID = " + Globals.cCustomer.CustomerID.ToString + "AND UserNumber = " + intLoop.ToString
+                Command.CommandText = "SELECT * from tblEco8Users WHERE CustomerID = " + Globals.cCustomer.CustomerID.ToString + " AND UserNumber = " + intLoop.ToString
                 myReader = Command.ExecuteReader
                 ' With no row for a user, that row's controls keep whatever they already showed.
                 If myReader.Read Then
