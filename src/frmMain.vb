@@ -109,7 +109,7 @@ Public Class frmMain
         Else
             ClientsPage.RefreshFormData()
             DisplayClientPage(True)
-            cAlarmPanel.CloseProductForms()
+            cAlarmPanel?.CloseProductForms()
             cAlarmPanel = Nothing
         End If
         Me.ResumeLayout()

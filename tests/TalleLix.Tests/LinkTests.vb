@@ -83,6 +83,28 @@ Public Class LinkTests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' Client > Client database picked while the panel of a client of no model is being read (no
+    ''' product screen yet) shows the client list again.
+    ''' </summary>
+    <Fact>
+    Public Sub ClientDatabasePickedWhileAClientWithNoModelIsReadShowsTheClients()
+        Dim folder As String = TestData.UseFreshDatabase()
+        TestData.Execute("INSERT INTO tblCustomer (Client, AlarmPhone, LorroTixID, CurrentProductIDDetails, ProductVersion) VALUES (?, ?, 0, 0, 0)", "New panel", "5551234")
+
+        Using link As New PanelLink(folder, New Byte(PanelLink.D8V55MemorySize - 1) {}, "D8Version5 5.5 1234", "--modem"), main As New frmMain
+            GetType(mdlMain).GetField("StartUpForm", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).SetValue(Nothing, New Windows.Forms.Form)
+            main.Show()
+            Global.TalleLix.My.MySettings.Default.SerialPort = link.ProgramEnd
+            ClientDatabaseTests.Answer(Sub() main.mnuClientProductDetails.PerformClick())
+
+            main.mnuClientDatabase.PerformClick()
+
+            Assert.True(main.pnlDisplay.Controls.OfType(Of pageClients).Single().Visible)
+            ClientDatabaseTests.Answer(AddressOf main.Close)
+        End Using
+    End Sub
+
     ''' <summary>Each result line the modem may give is read as its code; any other line is passed over.</summary>
     <Theory>
     <InlineData("OK", "Ok")>
