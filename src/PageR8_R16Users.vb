@@ -369,7 +369,7 @@ Public Class PageR8_R16Users
             ' Row 16 holds only the installer code. If a row is missing, that slot keeps its
             ' earlier values.
             For intRow As Integer = 1 To 16 'Last record is Installer Code
-                oCommand.CommandText = "SELECT * from tblR8_R16Users" & " WHERE CustomerID = " & Globals.cCustomer.CustomerID.ToString & "AND UserNumber = " & intRow.ToString
+                oCommand.CommandText = "SELECT * from tblR8_R16Users" & " WHERE CustomerID = " & Globals.cCustomer.CustomerID.ToString & " AND UserNumber = " & intRow.ToString
                 oReader = oCommand.ExecuteReader()
 
                 If oReader.Read Then

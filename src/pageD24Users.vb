@@ -204,7 +204,7 @@ Public Class pageD24Users
                 For intUserNumber As Integer = 1 To 30
 
                     'Get the current users
-                    dbConn.CommandText = "SELECT * from tblD24Users WHERE CustomerID = " & Globals.cCustomer.CustomerID.ToString & "AND UserNumber = " & intUserNumber.ToString
+                    dbConn.CommandText = "SELECT * from tblD24Users WHERE CustomerID = " & Globals.cCustomer.CustomerID.ToString & " AND UserNumber = " & intUserNumber.ToString
                     rsUsers = dbConn.ExecuteReader()
                     ' With no row, the controls keep whatever they held before.
                     If rsUsers.Read() Then  'User was found
@@ -220,7 +220,7 @@ Public Class pageD24Users
                 Next intUserNumber
 
                 'Get the installer code
-                dbConn.CommandText = "SELECT * from tblD24Users WHERE CustomerID = " & Globals.cCustomer.CustomerID.ToString & "AND UserNumber = " & InstallerCode.ToString
+                dbConn.CommandText = "SELECT * from tblD24Users WHERE CustomerID = " & Globals.cCustomer.CustomerID.ToString & " AND UserNumber = " & InstallerCode.ToString
                 rsUsers = dbConn.ExecuteReader()
                 If rsUsers.Read() Then
                     txtInstallerCode.Text = CStr(rsUsers.Item("UserCode"))
